@@ -1,0 +1,911 @@
+Imports System.Drawing.Drawing2D
+Imports System.Threading.Thread
+Imports System.Globalization
+
+Partial Public Class FrmMain
+    Inherits System.Windows.Forms.Form
+
+
+    Private Sub btnSynAllRelay_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSynAllRelay_MK2200L.Click
+
+        Dim stat_addrl As Byte
+        Dim stat_addrh As Byte
+        Dim rtn As Boolean
+        Dim sendbuff() As Byte
+        Dim now_time As Date
+
+        Dim cnt As Integer = 0
+
+        If OpenSerialPort() = False Then GoTo err_label
+
+        Me.Cursor = Cursors.WaitCursor
+        StopAutoUpdate()
+        ' The frame is sent six times unless a send fails, and the first failure stops the loop.
+        For cnt = 0 To 5
+
+            ' Modbus function 16 layout: slave 0, start register 0x0206, 4 registers, 8 data
+            ' bytes. Byte 7 stays zero from the new array and is the high byte of the year
+            ' register.
+            sendbuff = New Byte(16) {}
+            sendbuff(0) = 0
+            sendbuff(1) = &H10
+            sendbuff(2) = &H2
+            sendbuff(3) = &H6
+            sendbuff(4) = 0
+            sendbuff(5) = &H4
+            sendbuff(6) = 8
+
+            now_time = Now
+            ' A clock set before 2000 would give a negative offset that cannot fit in a Byte, so
+            ' 10 is sent instead. From 2000 on the offset is sent, for example 2024 gives 24.
+            If now_time.Year < 2000 Then
+                sendbuff(8) = 10
+            Else
+                now_time = Now
+                sendbuff(8) = CType(now_time.Year - 2000, Byte)
+            End If
+
+
+            now_time = Now
+            sendbuff(9) = now_time.Month
+            now_time = Now
+            sendbuff(10) = now_time.Day
+            now_time = Now
+            sendbuff(11) = now_time.Hour
+            now_time = Now
+            sendbuff(12) = now_time.Minute
+
+            now_time = Now
+            ' Seconds and milliseconds travel as one value split across two bytes. For example, 42
+            ' s 375 ms gives 42375.
+            Split_Int(CType(now_time.Second * 1000 + Now.Millisecond, UInt32), stat_addrh, stat_addrl)
+            sendbuff(13) = stat_addrh
+            sendbuff(14) = stat_addrl
+
+
+            'CRC
+            sendbuff(15) = 0
+            sendbuff(16) = 0
+
+            rtn = True
+            If SendSerialData2(sendbuff) <> 1 Then
+                rtn = False
+                Exit For
+            End If
+        Next cnt
+        Me.Cursor = Cursors.Default
+        If rtn = False Then GoTo err_label
+        Show_Status1("Synchronize date && time command sent", 0)
+        Exit Sub
+err_label:
+        Show_Status1("Write Error", 1)
+
+
+    End Sub
+
+    Private Sub ctrDateFormat_MK2200L_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctrDateFormat_MK2200L.SelectedIndexChanged
+
+        DateFormat = CType(ctrDateFormat_MK2200L.SelectedIndex, UInt32)
+        show_date_time(ctrReadDate_MK2200L, ctrReadTime_MK2200L)
+    End Sub
+
+    Private Function getPersianDateYYYY_MM_DD(ByVal JulianDate As Date) As String
+        Return getPersianDateYYYY_MM_DD(JulianDate.Year, JulianDate.Month, JulianDate.Day)
+    End Function
+
+
+    Private Function getPersianDateYYYY_MM_DD(ByVal read_year As Object, ByVal read_month As Object, ByVal read_day As Object) As String
+        Dim JulianDate As Date = New Date(read_year, read_month, read_day)
+        Dim c As PersianCalendar = New PersianCalendar
+
+        ' The Persian year, month and day come from the .NET PersianCalendar, and the month number
+        ' is shown as its pMonth member name.
+        Return String.Format("{0} {1} {2}", c.GetYear(JulianDate), [Enum].Parse(GetType(Global_Module.pMonth), c.GetMonth(JulianDate)), c.GetDayOfMonth(JulianDate))
+
+    End Function
+
+    Private Sub show_date_time(ByVal dateControl As Label, ByVal timeControl As Label)
+
+        Dim read_time12 As Integer
+
+        Dim read_date_f As String = ""
+        Dim read_time_f As String = ""
+
+        Dim read_time_a As String = ""
+
+        ' With no date read, both labels are cleared.
+        If read_year <> 0 Then ' read_year = 0 means no date time information
+
+            If DateFormat = 0 Then
+                ' "0#" pads to two digits, so day 5 shows as 05.
+                read_date_f = Format(read_day, "0#") & "/" & Format(read_month, "0#") & "/" & Format(read_year, "0#")
+            ElseIf DateFormat = 1 Then
+                read_date_f = Format(read_month, "0#") & "/" & Format(read_day, "0#") & "/" & Format(read_year, "0#")
+            Else
+
+                ' Any other DateFormat uses the Persian calendar. The parts must form a valid date
+                ' or this throws. The month shows as the pMonth member name.
+                Dim JulianDate As Date = New Date(read_year, read_month, read_day)
+                Dim calendar As PersianCalendar = New PersianCalendar
+
+                read_date_f = String.Format("{0} {1} {2}", calendar.GetYear(JulianDate), [Enum].Parse(GetType(Global_Module.pMonth), calendar.GetMonth(JulianDate)), calendar.GetDayOfMonth(JulianDate))
+
+            End If
+
+
+            read_time12 = read_hour
+            If TimeFormat = 0 Then
+                ' Hour 0 shows as 12 AM, 12 as 12 PM and 13 as 1 PM. Any TimeFormat other than 0
+                ' keeps 24-hour time with no suffix.
+                If read_time12 >= 12 Then ' PM or P
+                    If read_time12 > 12 Then read_time12 -= 12
+                    read_time_a = " PM" ' or P
+
+                Else
+                    If read_time12 = 0 Then read_time12 = 12
+                    read_time_a = " AM" ' or A
+
+                End If
+            End If
+
+            read_time_f = Format(read_time12, "0#") & ":" & Format(read_minute, "0#") & ":" & Format(read_sec, "0#") & read_time_a
+
+
+        End If
+
+        dateControl.Text = read_date_f
+        timeControl.Text = read_time_f
+
+
+    End Sub
+
+    Private Sub ctrTimeFormat_MK2200L_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctrTimeFormat_MK2200L.SelectedIndexChanged
+
+        TimeFormat = CType(ctrTimeFormat_MK2200L.SelectedIndex, UInt32)
+        show_date_time(ctrReadDate_MK2200L, ctrReadTime_MK2200L)
+    End Sub
+
+    Private Sub ctrChangeGrp_MK2200L_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctrSettingGrp_MK2200L.SelectedIndexChanged, ctrChangeGrp_MK2200L.SelectedIndexChanged
+
+
+        ' The setting group can be chosen only when "Menu" is the change source.
+        If ctrChangeGrp_MK2200L.SelectedItem = "Menu" Then
+            ctrSettingGrp_MK2200L.Enabled = True
+            lblSettingGroup.Enabled = True
+        Else
+            ctrSettingGrp_MK2200L.Enabled = False
+            lblSettingGroup.Enabled = False
+        End If
+
+    End Sub
+
+    Private Sub ctrCLPUDelay_MK2200L_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctrCLPUDelay_MK2200L.ValueChanged
+        ' Value and Increment are properties passed ByRef, so Visual Basic copies the adjusted
+        ' values back into the control after the call, and the control raises ValueChanged again.
+        Call VarStep(g_oldvalue, ctrCLPUDelay_MK2200L.Value, ctrCLPUDelay_MK2200L.Increment)
+        ctrCLPUDelay_MK2200L.DecimalPlaces = DecimalPoint(CType(ctrCLPUDelay_MK2200L.Value, Single))
+        g_oldvalue = CType(ctrCLPUDelay_MK2200L.Value, Single)
+    End Sub
+
+    ''' <summary>
+    ''' Values of 1000 and above never assign a result, so the function returns the Integer default
+    ''' of 0 decimal places.
+    ''' </summary>
+    Public Function DecimalPoint(ByVal value As Single) As Integer
+        If value < 1 Then
+            DecimalPoint = 2
+        ElseIf value < 20 Then
+            DecimalPoint = 1
+        ElseIf value < 1000 Then
+            DecimalPoint = 0
+        Else
+            'No Action
+        End If
+    End Function
+
+    Private Sub VarStep(ByVal old_value As Single, ByRef new_value As Single, ByRef step_size As Single)
+
+        Dim direction As Integer
+        If new_value > old_value Then
+            direction = 1
+        Else
+            direction = 0
+        End If
+
+
+        ' When the change came from arrow stepping (no key typed), leaving exactly 1 or 20 jumps
+        ' to the finer or coarser grid. At 1.00, stepping down gives 0.99, not 0.90, and stepping
+        ' up from 20 gives 21.
+        If key_pressed = 0 Then
+            If old_value = 1 Then
+                If new_value < 1 Then
+                    new_value = 0.99
+                Else
+                    new_value = 1.1
+                End If
+            ElseIf old_value = 20 Then
+                If new_value < 20 Then
+                    new_value = 19.9
+                Else
+                    new_value = 21
+                End If
+            End If
+
+        Else
+            key_pressed = 0
+        End If
+
+        ' Step sizes are 0.01 below 1, 0.1 from 1 to 20 and 1 above 20. At exactly 1 or 20 the
+        ' step depends on direction, so the next step goes to the right grid. An unchanged value
+        ' counts as downward.
+        If new_value > 20 Then
+            step_size = 1
+        ElseIf new_value = 20 Then
+            If direction = 1 Then
+                step_size = 1
+            Else
+                step_size = 0.1
+            End If
+        ElseIf new_value > 1 Then
+            step_size = 0.1
+        ElseIf new_value = 1 Then
+            If direction = 1 Then
+                step_size = 0.1
+            Else
+                step_size = 0.01
+            End If
+        Else
+            step_size = 0.01
+        End If
+
+    End Sub
+
+    Private Sub ctrDmdYes_MK2200L_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctrDmdYes_MK2200L.CheckedChanged
+
+        If ctrDmdYes_MK2200L.Checked = True Then
+            lbl_ldemand.Enabled = True
+            ctrIdmdThreshold_MK2200L.Enabled = True
+            lbl_xln.Enabled = True
+            lbl_tldemand.Enabled = True
+            ctrtIdmdDly_MK2200L.Enabled = True
+            lbl_sec.Enabled = True
+        Else
+            lbl_ldemand.Enabled = False
+            ctrIdmdThreshold_MK2200L.Enabled = False
+            lbl_xln.Enabled = False
+            lbl_tldemand.Enabled = False
+            ctrtIdmdDly_MK2200L.Enabled = False
+            lbl_sec.Enabled = False
+
+        End If
+
+    End Sub
+
+    Private Sub ctrIdmdThreshold_MK2200L_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctrIdmdThreshold_MK2200L.ValueChanged
+        Call VarStep(h_oldvalue, ctrIdmdThreshold_MK2200L.Value, ctrIdmdThreshold_MK2200L.Increment)
+        ctrIdmdThreshold_MK2200L.DecimalPlaces = DecimalPoint(CType(ctrIdmdThreshold_MK2200L.Value, Single))
+        h_oldvalue = CType(ctrIdmdThreshold_MK2200L.Value, Single)
+    End Sub
+
+    Private Sub ctrtIdmdDly_MK2200L_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctrtIdmdDly_MK2200L.ValueChanged
+        Call VarStep(i_oldvalue, ctrtIdmdDly_MK2200L.Value, ctrtIdmdDly_MK2200L.Increment)
+        ctrtIdmdDly_MK2200L.DecimalPlaces = DecimalPoint(CType(ctrtIdmdDly_MK2200L.Value, Single))
+        i_oldvalue = CType(ctrtIdmdDly_MK2200L.Value, Single)
+    End Sub
+
+    Private Sub setDateFormat()
+        Dim relaytype As Integer = 0
+        Dim reltn1 As Integer
+        Dim rtn As Boolean = False
+        Dim cnt As Integer
+
+        For cnt = 0 To 5
+            ' A reply of 1 confirms the model, 2 means a different relay type, and any other reply
+            ' is retried up to six times.
+            reltn1 = checkModel()
+            If reltn1 = 1 Then
+                rtn = True
+                relaytype = 0
+                check_model()
+                Exit For
+            ElseIf reltn1 = 2 Then
+                relaytype = 1
+                Exit For
+            End If
+        Next
+
+        If rtn = False Then
+            If relaytype = 1 Then
+                Show_Status1("Error! Wrong target relay!", 1)
+            Else
+                Show_Status1("Read Error", 1)
+            End If
+        End If
+
+        ' This device code switches the display to the Persian calendar even when the model check
+        ' above failed.
+        If Device_code = "00020110" Then
+            DateFormat = 2
+        End If
+
+    End Sub
+
+    Private Sub BtnUpdateStatus_MK2200L_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnUpdateStatus_MK2200L.Click
+        ' The manual read is skipped while ReEntry is nonzero.
+        If ReEntry = 0 Then
+            ReadStatus_MK2200L()
+        End If
+    End Sub
+    Private Sub btnRstMaxAvg_MK2200L_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRstMaxAvg_MK2200L.Click
+        RstMaxAvg_MK2200L()
+
+    End Sub
+
+    Private Sub ctrAutoUpdate_X30_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctrAutoUpdate_X30.CheckedChanged
+
+        If ctrAutoUpdate_X30.Checked = True Then
+            ' The interval is in seconds, so 2.5 becomes 2500 ms. A Windows Forms Timer rejects an
+            ' Interval below 1 ms.
+            Timer2.Interval = ctrAutoUpdateInterval_X30.Value * 1000
+            Timer2.Enabled = True
+            BtnUpdateStatus_X30.Enabled = False
+            ' Reads once immediately so the grid doesn't wait a full interval.
+            ReadStatus_X30()
+            AutoUpdate = 1
+        Else
+            Timer2.Enabled = False
+            BtnUpdateStatus_X30.Enabled = True
+            AutoUpdate = 0
+        End If
+
+
+        to_Write_Window_settings("AutoUpdate")
+    End Sub
+    Private Sub BtnUpdateStatus_X30_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnUpdateStatus_X30.Click
+        If ReEntry = 0 Then
+            ReadStatus_X30()
+        End If
+    End Sub
+
+    Private Sub ReadStatus_X30()
+
+
+        ' Static, so the count survives between calls. Three failed reads in a row uncheck
+        ' auto-update, which stops Timer2 through its CheckedChanged handler.
+        Static fail_cnt As Integer = 0
+
+        Dim read_index As Integer
+        Dim Model As Integer
+        Dim relaytype As Integer = 0
+        Dim rtn As Boolean
+
+        Dim sendbuff() As Byte
+        Dim cnt As Integer
+
+        If OpenSerialPort() = False Then GoTo esc_label
+        FailCount = 0
+        Show_Status1("Reading from Relay...", 0)
+
+        rtn = False
+        ' Up to six tries. A reply of 2 means a different relay type and stops retrying at once.
+        For cnt = 0 To 5
+            Model = check_model_X30()
+            If Model = 1 Then  'MULTILIN_MODE 
+                rtn = True
+                relaytype = 0 'MULTILIN
+                Exit For
+
+            ElseIf Model = 2 Then
+                relaytype = 1 'esclar
+                Exit For
+            End If
+        Next cnt
+        If rtn = False Then
+            If relaytype = 1 Then 'esclar
+                GoTo esc_label
+            Else
+                GoTo err_label
+            End If
+        End If
+
+        rtn = False
+        For cnt = 0 To 5
+
+            ' Modbus function 3: read 0x1F (31) holding registers starting at 0x0010.
+            sendbuff = New Byte(7) {}
+            sendbuff(0) = CType(RelayAddress, Byte)
+            sendbuff(1) = 3
+            sendbuff(2) = &H0
+            sendbuff(3) = &H10
+            sendbuff(4) = &H0
+            sendbuff(5) = &H1F
+            'crc 
+            sendbuff(6) = &H0
+            sendbuff(7) = &H0
+            If SendSerialData(sendbuff) = 1 Then
+                rtn = True
+                Comm_to_Status()
+                Check_status_Limits()
+                Exit For
+            End If
+
+        Next
+        If rtn = False Then
+
+
+            GoTo err_label
+
+        End If
+
+        If (RlyStatus And &H2000) <> 0 Then
+            If (RlyStatus And &H8000) <> 0 Then
+                Force_read_rcrd = 1
+            End If
+
+        ElseIf (RlyStatus And &H4000) <> 0 Then
+            Force_read_rcrd = 1
+
+        End If
+
+        Force_read_rcrd = 0
+
+        ' read_index takes only 0 and 15; the display below walks 30 record slots.
+        For read_index = 0 To 15 Step 15
+
+            rtn = Read_record(read_index)
+            If rtn = False Then
+                GoTo err_label
+            End If
+
+        Next
+
+        Check_RCRD_Limits()
+        RCRD_to_Display_X30()
+
+        ' A pending forcestop ends the read as "Read OK" and skips the status display, on every
+        ' exit path.
+        If forcestop = 1 Then
+            forcestop = 0
+            Show_Status1("Read OK", 0)
+            Exit Sub
+        End If
+
+        Status_to_Display_X30()
+
+        Show_Status1("Read OK", 0)
+
+        fail_cnt = 0
+        Exit Sub
+
+err_label:
+        If forcestop = 1 Then
+            forcestop = 0
+            Show_Status1("Read OK", 0)
+            Exit Sub
+        End If
+        Show_Status1("Read Error", 1)
+        fail_cnt = fail_cnt + 1
+        If fail_cnt > 2 Then
+            ctrAutoUpdate_X30.Checked = False
+        End If
+        Exit Sub
+
+esc_label:
+
+        If forcestop = 1 Then
+            forcestop = 0
+            Show_Status1("Read OK", 0)
+            Exit Sub
+        End If
+
+        If relaytype = 1 Then
+            Show_Status1("Error! Wrong target relay!", 1)
+        Else
+            Show_Status1("Read Error", 1)
+        End If
+
+        ' A wrong relay type turns auto-update off on the first failure, not after three.
+        ctrAutoUpdate_X30.Checked = False
+        Exit Sub
+
+    End Sub
+    Private Sub RCRD_to_Display_X30()
+
+        Dim record_as_second As Integer
+        Dim mystr As String
+        Dim cnt As Integer
+        Dim DescrieODF As New DataTable()
+        Dim date_listvew As Date
+
+
+        DescrieODF.Clear()
+        DescrieODF.Columns.Clear()
+        DescrieODF.Columns.Add("Records", GetType(String))
+
+        For cnt = 0 To 29
+            ' Code 0 marks an empty slot.
+            If RCRD_code(cnt) <> 0 Then
+                ' The leading space makes numbers 1 to 9 line up with 10 and above.
+                If cnt < 9 Then mystr = " " & cnt + 1 & ". " Else mystr = cnt + 1 & ". "
+
+                ' A record whose year, month, day, hour or minute don't form a valid date throws
+                ' here and is left out of the grid without any message.
+                Try
+                    ' RCRD_mSecond holds seconds times 1000 plus milliseconds. Subtracting 499.5
+                    ' before the rounding conversion makes it act as a floor, so the quotient
+                    ' never lands on an exact .5 tie: 42375 gives 41.8755, which rounds to 42 s
+                    ' with 375 ms left, and 42000 gives 41.5005, which rounds to 42 s with 0 ms.
+                    record_as_second = CType((RCRD_mSecond(cnt) - 499.5) / 1000, Integer)
+                    date_listvew = New Date(CType(RCRD_Year(cnt) + 2000, Integer), CType(RCRD_Month(cnt), Integer), CType(RCRD_Day(cnt), Integer), CType(RCRD_Hour(cnt), Integer), CType(RCRD_Minute(cnt), Integer), CType(record_as_second, Integer), CType(RCRD_mSecond(cnt) - record_as_second * 1000, Integer))
+                    mystr &= date_listvew.ToString("dd/MM/yy HH:mm:ss.fff") & ", "
+                    mystr &= RECORD_CODE(RCRD_code(cnt))
+
+                    ' Codes 21 and 22 use bit 15 as the trip flag. The L and R lists test the low
+                    ' three and four bits.
+                    If RCRD_code(cnt) = 21 Or RCRD_code(cnt) = 22 Then
+                        If (RCRD_value(cnt) And &H8000) <> 0 Then
+                            mystr &= " Trip"
+                        End If
+
+                    ElseIf RCRD_code(cnt) = 1 Or RCRD_code(cnt) = 2 Or RCRD_code(cnt) = 3 Or RCRD_code(cnt) = 4 Or RCRD_code(cnt) = 5 Or RCRD_code(cnt) = 6 Or RCRD_code(cnt) = 32 Then
+                        If (RCRD_value(cnt) And &H1) <> 0 Then
+                            mystr &= " L1"
+                        End If
+
+                        If (RCRD_value(cnt) And &H2) <> 0 Then
+                            mystr &= " L2"
+                        End If
+
+                        If (RCRD_value(cnt) And &H4) <> 0 Then
+                            mystr &= " L3"
+                        End If
+                    ElseIf RCRD_code(cnt) = 28 Or RCRD_code(cnt) = 29 Then
+
+                        If (RCRD_value(cnt) And &H1) <> 0 Then
+                            mystr &= " R1"
+                        End If
+
+                        If (RCRD_value(cnt) And &H2) <> 0 Then
+                            mystr &= " R2"
+                        End If
+
+                        If (RCRD_value(cnt) And &H4) <> 0 Then
+                            mystr &= " R3"
+                        End If
+
+                        If (RCRD_value(cnt) And &H8) <> 0 Then
+                            mystr &= " R4"
+                        End If
+                    End If
+
+                    DescrieODF.Rows.Add(mystr)
+
+                Catch ex As Exception
+
+                End Try
+
+            End If
+        Next
+
+        GridEX_AlarmRecX30.SetDataBinding(DescrieODF, "")
+
+        GridEX_AlarmRecX30.MoveFirst()
+        GridEX_AlarmRecX30.Focus()
+
+        ' Delete Selected is enabled only when the current row is selected. Delete All and Export
+        ' need at least one row.
+        If GridEX_AlarmRecX30.CurrentRow Is Nothing Then
+            btnDeleteSelectedRCRD_X30.Enabled = False
+            ClearSelectedToolStripMenuItem.Visible = False
+        ElseIf GridEX_AlarmRecX30.CurrentRow.Selected Then
+            btnDeleteSelectedRCRD_X30.Enabled = True
+            ClearSelectedToolStripMenuItem.Visible = True
+        Else
+            btnDeleteSelectedRCRD_X30.Enabled = False
+            ClearSelectedToolStripMenuItem.Visible = False
+        End If
+
+        If GridEX_AlarmRecX30.RecordCount > 0 Then
+            btnDeleteAllRCRD_X30.Enabled = True
+            ExportRecordsToolStripMenuItem.Enabled = True
+        Else
+            btnDeleteAllRCRD_X30.Enabled = False
+            ExportRecordsToolStripMenuItem.Enabled = False
+        End If
+
+    End Sub
+
+    Private Sub ctrAutoUpdateInterval_X30_KeyPress(sender As Object, e As KeyPressEventArgs) Handles ctrAutoUpdateInterval_X30.KeyPress
+        ' Marks the next ValueChanged as typed, so VarStep keeps the value without snapping.
+        key_pressed = 1
+    End Sub
+
+    Private Sub ctrAutoUpdateInterval_X30_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctrAutoUpdateInterval_X30.ValueChanged
+        Call VarStep(j_oldvalue, ctrAutoUpdateInterval_X30.Value, ctrAutoUpdateInterval_X30.Increment)
+        ctrAutoUpdateInterval_X30.DecimalPlaces = DecimalPoint(CType(ctrAutoUpdateInterval_X30.Value, Single))
+        j_oldvalue = CType(ctrAutoUpdateInterval_X30.Value, Single)
+        ' Each change applies to the running timer at once and is saved.
+        Timer2.Interval = ctrAutoUpdateInterval_X30.Value * 1000
+        to_Write_Window_settings("Interval")
+    End Sub
+    Private Sub ctrAutoUpdateInterval_MK2200L_KeyPress(sender As Object, e As KeyPressEventArgs) Handles ctrAutoUpdateInterval_MK2200L.KeyPress
+        key_pressed = 1
+    End Sub
+    Private Sub ctrAutoUpdateInterval_MK2200L_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctrAutoUpdateInterval_MK2200L.ValueChanged
+        Call VarStep(k_oldvalue, ctrAutoUpdateInterval_MK2200L.Value, ctrAutoUpdateInterval_MK2200L.Increment)
+        ctrAutoUpdateInterval_MK2200L.DecimalPlaces = DecimalPoint(CType(ctrAutoUpdateInterval_MK2200L.Value, Single))
+        k_oldvalue = CType(ctrAutoUpdateInterval_MK2200L.Value, Single)
+        Timer1.Interval = ctrAutoUpdateInterval_MK2200L.Value * 1000
+        to_Write_Window_settings("Interval")
+
+    End Sub
+
+    Private Sub btnRstMaxAvg_X30_Click(sender As Object, e As EventArgs)
+        RstMaxAvg_X30()
+    End Sub
+
+    Private Sub RstMaxAvg_X30()
+
+        Dim cnt As Integer
+        Dim rtn As Boolean
+        Dim sendbuff() As Byte
+        Dim Model As Integer
+        Dim relaytype As Integer = 0
+        ' While ReEntry is nonzero, the reset is queued through ResetMaxAvgRq only when
+        ' auto-update is on. Otherwise the request is dropped.
+        If ReEntry <> 0 Then
+            If ctrAutoUpdate_X30.Checked Then
+                ResetMaxAvgRq = 1
+            End If
+            Exit Sub
+        End If
+
+        If OpenSerialPort() = False Then GoTo err_label
+        ' bypass_auto_update is set for the whole transaction and cleared on both the success and
+        ' error exits.
+        bypass_auto_update = 1
+        FailCount = 0
+
+        rtn = False
+        For cnt = 0 To 5
+            Model = check_model_X30()
+            If Model = 1 Then  'MULTILIN_MODE 
+                rtn = True
+                relaytype = 0 'MULTILIN
+                Exit For
+
+            ElseIf Model = 2 Then
+                relaytype = 1 'esclar
+                Exit For
+            End If
+        Next cnt
+
+        If rtn = False Then
+            GoTo err_label
+        End If
+
+
+        rtn = False
+        For cnt = 0 To 5
+            sendbuff = New Byte(7) {}
+            sendbuff(0) = CType(RelayAddress, Byte)
+            ' Writes 0x0500 to register 0x0100 to reset the maximum and average values.
+            sendbuff(1) = 6 '06 write function
+            sendbuff(2) = &H1
+            sendbuff(3) = &H0
+            sendbuff(4) = &H5 ' data upper
+            sendbuff(5) = &H0 ' data low
+            'crc 
+            sendbuff(6) = &H0
+            sendbuff(7) = &H0
+
+            If SendSerialData(sendbuff) = 1 Then
+                rtn = True
+                Exit For
+            End If
+        Next
+        If rtn = False Then
+            GoTo err_label
+        End If
+
+        ReadStatus_X30()
+
+        Show_Status1("Reset Maximum && Average OK", 0)
+
+        bypass_auto_update = 0
+        ResetMaxAvgRq = 0
+        Exit Sub
+
+err_label:
+        If relaytype = 1 Then
+            Show_Status1("Error! Wrong target relay!", 1)
+        Else
+            Show_Status1("Write Error", 1)
+        End If
+
+        bypass_auto_update = 0
+        ResetMaxAvgRq = 0
+        Exit Sub
+
+    End Sub
+
+    Private Sub btnDeleteSelectedRCRD_X30_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDeleteSelectedRCRD_X30.Click
+        ClearSelected_X30()
+        enabledAlarmButton_X30()
+    End Sub
+
+    Private Sub ClearSelected_X30()
+        Dim relaytype As Integer = 0
+        Dim rtn As Boolean
+        Dim sendbuff() As Byte
+        Dim cnt As Integer
+        Dim Model As Integer
+        If ReEntry <> 0 Then
+            If ctrAutoUpdate_X30.Checked Then
+                ClearSelectedRq = 1
+            End If
+            Exit Sub
+        End If
+
+        If OpenSerialPort() = False Then GoTo err_label
+        bypass_auto_update = 1
+        FailCount = 0
+
+        rtn = False
+        For cnt = 0 To 5
+            Model = check_model_X30()
+            If Model = 1 Then  'MULTILIN_MODE 
+                rtn = True
+                relaytype = 0 'MULTILIN
+                Exit For
+
+            ElseIf Model = 2 Then
+                relaytype = 1 'esclar
+                Exit For
+            End If
+        Next cnt
+        If rtn = False Then
+            GoTo err_label
+        End If
+
+        rtn = False
+        For cnt = 0 To 5
+
+            sendbuff = New Byte(7) {}
+            sendbuff(0) = CType(RelayAddress, Byte)
+            sendbuff(1) = 6 '06 write function
+            sendbuff(2) = &H1
+            sendbuff(3) = &H0
+            sendbuff(4) = &HA ' data upper
+            ' The low byte carries the 1-based grid row, so the third row sends 0x0A03. A low byte
+            ' of 0 deletes all records.
+            sendbuff(5) = CType(GridEX_AlarmRecX30.CurrentRow.RowIndex + 1, Byte) ' data low
+            'crc 
+            sendbuff(6) = &H0
+            sendbuff(7) = &H0
+
+            Model = SendSerialData(sendbuff)
+            ' A return of 80 also ends the retries, but it is reported as a failed delete.
+            If Model = 1 Or Model = 80 Then
+                rtn = True
+                Exit For
+            End If
+        Next
+        If rtn = False Then
+            GoTo err_label
+        End If
+
+        ClearSelectedRq = 0
+        bypass_auto_update = 0
+        If Model = 80 Then
+            Show_Status1("Delete Record Failed", 1)
+            Exit Sub
+        Else
+
+            ' When auto-update is on, the timer's next read refreshes the grid, so a read is made
+            ' here only when it is off.
+            If Not ctrAutoUpdate_X30.Checked Then
+                ReadStatus_X30()
+            End If
+            Show_Status1("Delete 1 Record OK", 0)
+            Exit Sub
+        End If
+
+err_label:
+        If relaytype = 1 Then
+            Show_Status1("Error! Wrong target relay!", 1)
+        Else
+            Show_Status1("Write Error", 1)
+        End If
+
+        bypass_auto_update = 0
+        ClearSelectedRq = 0
+        Exit Sub
+
+    End Sub
+
+    Private Sub btnDeleteAllRCRD_X30_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDeleteAllRCRD_X30.Click
+        DeleteAllRCRD_X30()
+    End Sub
+
+    Private Sub DeleteAllRCRD_X30()
+        Dim relaytype As Integer = 0
+        Dim rtn As Boolean
+        Dim sendbuff() As Byte
+        Dim cnt As Integer
+        Dim Model As Integer
+
+        If ReEntry <> 0 Then
+            If ctrAutoUpdate_X30.Checked Then
+                DeleteAllRcrdRq = 1
+            End If
+            Exit Sub
+        End If
+
+
+        If OpenSerialPort() = False Then GoTo err_label
+        bypass_auto_update = 1
+        FailCount = 0
+
+        rtn = False
+        For cnt = 0 To 5
+            Model = check_model_X30()
+            If Model = 1 Then  'MULTILIN_MODE 
+                rtn = True
+                relaytype = 0 'MULTILIN
+                Exit For
+
+            ElseIf Model = 2 Then
+                relaytype = 1 'esclar
+                Exit For
+            End If
+        Next cnt
+        If rtn = False Then
+            GoTo err_label
+        End If
+
+        rtn = False
+        For cnt = 0 To 5
+
+            sendbuff = New Byte(7) {}
+            sendbuff(0) = CType(RelayAddress, Byte)
+            sendbuff(1) = 6 '06 write function
+            sendbuff(2) = &H1
+            sendbuff(3) = &H0
+            ' Register 0x0100 with 0x0A00 deletes all records. The single-record delete uses the
+            ' same command with a row number in the low byte.
+            sendbuff(4) = &HA ' data upper
+            sendbuff(5) = &H0 ' data low
+            'crc 
+            sendbuff(6) = &H0
+            sendbuff(7) = &H0
+            If SendSerialData(sendbuff) = 1 Then
+                rtn = True
+                Exit For
+            End If
+
+        Next
+        If rtn = False Then
+            GoTo err_label
+        End If
+
+        ReadStatus_X30()
+        Show_Status1("Clear All Command Sent", 0)
+
+        bypass_auto_update = 0
+        DeleteAllRcrdRq = 0
+        Exit Sub
+
+err_label:
+        If relaytype = 1 Then
+            Show_Status1("Error! Wrong target relay!", 1)
+        Else
+            Show_Status1("Write Error", 1)
+        End If
+
+        bypass_auto_update = 0
+        DeleteAllRcrdRq = 0
+        Exit Sub
+
+    End Sub
+End Class

@@ -1,0 +1,57 @@
+Partial Class FrmMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents lbl_ThetaGrp1 As System.Windows.Forms.Label
+    Friend WithEvents lblMinGrp1 As System.Windows.Forms.Label
+    Friend WithEvents lblPercentageGrp1 As System.Windows.Forms.Label
+    Friend WithEvents ctrThml_k_G1_MK2200L As System.Windows.Forms.NumericUpDown
+    Friend WithEvents lblTheta3Grp1 As System.Windows.Forms.Label
+    Friend WithEvents ctrThml_Trip_G1_MK2200L As System.Windows.Forms.NumericUpDown
+    Friend WithEvents lblPercentage1Grp1 As System.Windows.Forms.Label
+    Friend WithEvents ctrThml_Alrm_G1_MK2200L As System.Windows.Forms.NumericUpDown
+    Friend WithEvents lblAlarmGrp1 As System.Windows.Forms.Label
+    Friend WithEvents lblTrpGrp1 As System.Windows.Forms.Label
+    Friend WithEvents lbl_kGrp1 As System.Windows.Forms.Label
+    Friend WithEvents ctrThmlNo_G1_MK2200L As System.Windows.Forms.RadioButton
+    Friend WithEvents ctrThmlYes_G1_MK2200L As System.Windows.Forms.RadioButton
+    Friend WithEvents lbl_xln5Grp1 As System.Windows.Forms.Label
+    Friend WithEvents ctrThmlThreshold_G1_MK2200L As System.Windows.Forms.NumericUpDown
+    Friend WithEvents lbl_TGrp1 As System.Windows.Forms.Label
+    Friend WithEvents lblThreshold5Grp1 As System.Windows.Forms.Label
+    Friend WithEvents Label94 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox18 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox20 As System.Windows.Forms.GroupBox
+    Friend WithEvents ctrEFLowTMS_G1_MK2200L As System.Windows.Forms.NumericUpDown
+    Friend WithEvents ctrEFLowIDMTCurve_G1_MK2200L As System.Windows.Forms.ComboBox
+    Friend WithEvents ctrEFLowDlyType_G1_MK2200L As System.Windows.Forms.ComboBox
+    Friend WithEvents lbl_sec3Grp1 As System.Windows.Forms.Label
+    Friend WithEvents ctrEFLowDly_G1_MK2200L As System.Windows.Forms.NumericUpDown
+    Friend WithEvents lbl_tloGrp1 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ktloGrp1 As System.Windows.Forms.Label
+    Friend WithEvents lbl_IDMTCurve1Grp1 As System.Windows.Forms.Label
+    Friend WithEvents ctrEFLowNo_G1_MK2200L As System.Windows.Forms.RadioButton
+    Friend WithEvents ctrEFLowYes_G1_MK2200L As System.Windows.Forms.RadioButton
+    Friend WithEvents lbl_xln3Grp1 As System.Windows.Forms.Label
+    Friend WithEvents ctrEFLowThreshold_G1_MK2200L As System.Windows.Forms.NumericUpDown
+    Friend WithEvents lblDelayType1Grp1 As System.Windows.Forms.Label
+    Friend WithEvents lblThreshold3Grp1 As System.Windows.Forms.Label
+    Friend WithEvents Label87 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox21 As System.Windows.Forms.GroupBox
+    Friend WithEvents ctrEFHighNo_G1_MK2200L As System.Windows.Forms.RadioButton
+    Friend WithEvents ctrEFHighYes_G1_MK2200L As System.Windows.Forms.RadioButton
+    Friend WithEvents lbl_xln4Grp1 As System.Windows.Forms.Label
+    Friend WithEvents lbl_sec4Grp1 As System.Windows.Forms.Label
+    Friend WithEvents ctrEFHighThreshold_G1_MK2200L As System.Windows.Forms.NumericUpDown
+    Friend WithEvents ctrEFHighDly_G1_MK2200L As System.Windows.Forms.NumericUpDown
+    Friend WithEvents lbl_tlo1Grp1 As System.Windows.Forms.Label
+    Friend WithEvents lblThreshold4Grp1 As System.Windows.Forms.Label
+    Friend WithEvents Label92 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox16 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox17 As System.Windows.Forms.GroupBox
+    Friend WithEvents lbl_xln2Grp1 As System.Windows.Forms.Label
+    Friend WithEvents ctrIxHighThreshold_G1_MK2200L As System.Windows.Forms.NumericUpDown
+    Friend WithEvents ctrIxHighSample_G1_MK2200L As System.Windows.Forms.ComboBox
+    Friend WithEvents ctrIxHighNo_G1_MK2200L As System.Windows.Forms.RadioButton
+    Friend WithEvents ctrIxHighYes_G1_MK2200L As System.Windows.Forms.RadioButton
+    Friend WithEvents lbl_sec2Grp1 As System.Windows.Forms.Label
+End Class

@@ -1,0 +1,56 @@
+Partial Class FrmMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents ctrEFLowTms_G2_X20 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents ctrEFLowIDMTCurve_G2_X20 As System.Windows.Forms.ComboBox
+    Friend WithEvents ctrEFLowDlyType_G2_X20 As System.Windows.Forms.ComboBox
+    Friend WithEvents lbl_sec1Grp2_X20 As System.Windows.Forms.Label
+    Friend WithEvents ctrEFLowDly_G2_X20 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents lbl_tlo1Grp2_X20 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ktlo1Grp2_X20 As System.Windows.Forms.Label
+    Friend WithEvents lbl_IDMTCurve1Grp2_X20 As System.Windows.Forms.Label
+    Friend WithEvents ctrEFLowNo_G2_X20 As System.Windows.Forms.RadioButton
+    Friend WithEvents ctrEFLowYes_G2_X20 As System.Windows.Forms.RadioButton
+    Friend WithEvents lbl_xln1Grp2_X20 As System.Windows.Forms.Label
+    Friend WithEvents ctrEFLowThreshold_G2_X20 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents lblDelayType1Grp2_X20 As System.Windows.Forms.Label
+    Friend WithEvents lblThreshold1Grp2_X20 As System.Windows.Forms.Label
+    Friend WithEvents Label363 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox89 As System.Windows.Forms.GroupBox
+    Friend WithEvents ctrEFHighNo_G2_X20 As System.Windows.Forms.RadioButton
+    Friend WithEvents ctrEFHighYes_G2_X20 As System.Windows.Forms.RadioButton
+    Friend WithEvents lbl_xln2Grp2_X20 As System.Windows.Forms.Label
+    Friend WithEvents lbl_sec2Grp2_X20 As System.Windows.Forms.Label
+    Friend WithEvents ctrEFHighThreshold_G2_X20 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents ctrEFHighDly_G2_X20 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents lbl_tlo2Grp2_X20 As System.Windows.Forms.Label
+    Friend WithEvents lblThreshold2Grp2_X20 As System.Windows.Forms.Label
+    Friend WithEvents Label368 As System.Windows.Forms.Label
+    Friend WithEvents btnWriteProGrp2Set_X20 As System.Windows.Forms.Button
+    Friend WithEvents UiTabPage22 As Janus.Windows.UI.Tab.UITabPage
+    Friend WithEvents Panel23 As System.Windows.Forms.Panel
+    Friend WithEvents btnWriteInputSet_X20 As System.Windows.Forms.Button
+    Friend WithEvents GrpBoxInp1_X20 As System.Windows.Forms.GroupBox
+    Friend WithEvents ctrIp1Type_X20 As System.Windows.Forms.ComboBox
+    Friend WithEvents lblType1Inp1_X20 As System.Windows.Forms.Label
+    Friend WithEvents lblAusTimer1Inp1_X20 As System.Windows.Forms.Label
+    Friend WithEvents lblTCSDelay1Inp1_X20 As System.Windows.Forms.Label
+    Friend WithEvents lbl_Sec1Inp1_X20 As System.Windows.Forms.Label
+    Friend WithEvents ctrIp1AuxTimer_X20 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents lbl_Sec2Inp1_X20 As System.Windows.Forms.Label
+    Friend WithEvents ctrIp1BlkEFHigh_X20 As System.Windows.Forms.CheckBox
+    Friend WithEvents ctrIp1TCSDly_X20 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents ctrIp1BlkEFLow_X20 As System.Windows.Forms.CheckBox
+    Friend WithEvents ctrIp1Func_X20 As System.Windows.Forms.ComboBox
+    Friend WithEvents lblFunc1Inp1_X20 As System.Windows.Forms.Label
+    Friend WithEvents UiTabPage23 As Janus.Windows.UI.Tab.UITabPage
+    Friend WithEvents Panel24 As System.Windows.Forms.Panel
+    Friend WithEvents btnWriteOutputSet_X20 As System.Windows.Forms.Button
+    Friend WithEvents GrpBoxRly2Out_X20 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label400 As System.Windows.Forms.Label
+    Friend WithEvents ctrOp2CBFP_InclAux_X20 As System.Windows.Forms.CheckBox
+    Friend WithEvents ctrOp2Rst_X20 As System.Windows.Forms.ComboBox
+    Friend WithEvents lblReset1Rly2_X20 As System.Windows.Forms.Label
+    Friend WithEvents lbl_Sec1Rly2_X20 As System.Windows.Forms.Label
+    Friend WithEvents ctrOp2TCS_X20 As System.Windows.Forms.CheckBox
+End Class
