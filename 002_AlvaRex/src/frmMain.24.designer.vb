@@ -1,6 +1,60 @@
 Partial Class FrmMain
     Inherits System.Windows.Forms.Form
 
+    Friend WithEvents VisualStyleManager1 As Janus.Windows.Common.VisualStyleManager
+    Friend WithEvents SplitContainer1 As System.Windows.Forms.SplitContainer
+    Friend WithEvents explorerBarHome As Janus.Windows.ExplorerBar.ExplorerBar
+    Friend WithEvents SplitContainer3 As System.Windows.Forms.SplitContainer
+    Friend WithEvents SplitContainer4 As System.Windows.Forms.SplitContainer
+    Friend WithEvents ToolStrip1 As System.Windows.Forms.ToolStrip
+    Friend WithEvents tsbHelp As System.Windows.Forms.ToolStripSplitButton
+    Friend WithEvents tsmAbout As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsbExportRecords As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbRemoteTrip As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsbLoad As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbSave As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsbResetRelayPwd As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbCommSetting As System.Windows.Forms.ToolStripButton
+    Friend WithEvents UiTab1 As Janus.Windows.UI.Tab.UITab
+    Friend WithEvents UiTabPage1 As Janus.Windows.UI.Tab.UITabPage
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
+    Friend WithEvents GroupBox6 As System.Windows.Forms.GroupBox
+    Friend WithEvents GridEX_AlarmRecMK2200L As Janus.Windows.GridEX.GridEX
+    Friend WithEvents btnDeleteSelectedRCRD_MK2200L As System.Windows.Forms.Button
+    Friend WithEvents btnDeleteAllRCRD_MK2200L As System.Windows.Forms.Button
+    Friend WithEvents lbl_Rlystatus_MK2200L As System.Windows.Forms.Label
+    Friend WithEvents GroupBox10 As System.Windows.Forms.GroupBox
+    Friend WithEvents lbl_TripLED_MK2200L As System.Windows.Forms.Label
+    Friend WithEvents lbl_AlrmLED_MK2200L As System.Windows.Forms.Label
+    Friend WithEvents GroupBox9 As System.Windows.Forms.GroupBox
+    Friend WithEvents btnRstMaxAvg_MK2200L As System.Windows.Forms.Button
+    Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
+    Friend WithEvents lbl_I0_Max_MK2200L As System.Windows.Forms.Label
+    Friend WithEvents lbl_IL1_Max_MK2200L As System.Windows.Forms.Label
+    Friend WithEvents lbl_IL3_Max_MK2200L As System.Windows.Forms.Label
+    Friend WithEvents lbl_IL2_Max_MK2200L As System.Windows.Forms.Label
+    Friend WithEvents Label27 As System.Windows.Forms.Label
+    Friend WithEvents Label30 As System.Windows.Forms.Label
+    Friend WithEvents Label33 As System.Windows.Forms.Label
+    Friend WithEvents Label34 As System.Windows.Forms.Label
+    Friend WithEvents Label28 As System.Windows.Forms.Label
+    Friend WithEvents Label29 As System.Windows.Forms.Label
+    Friend WithEvents Label32 As System.Windows.Forms.Label
+    Friend WithEvents StatusLabel1 As System.Windows.Forms.Label
+    Friend WithEvents StatusLabel3 As System.Windows.Forms.Label
+    Friend WithEvents StatusLabel2 As System.Windows.Forms.Label
+    Friend WithEvents btnReadFrmRelay As System.Windows.Forms.Button
+    Friend WithEvents btnWriteAllSet As System.Windows.Forms.Button
+    Friend WithEvents Timer1 As System.Windows.Forms.Timer
+    Friend WithEvents Timer2 As System.Windows.Forms.Timer
+    Friend WithEvents Timer3 As System.Windows.Forms.Timer
+    Friend WithEvents Timer4 As System.Windows.Forms.Timer
+    Friend WithEvents ContextMenuStrip1 As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents Timer5 As System.Windows.Forms.Timer
+    Friend WithEvents Timer6 As System.Windows.Forms.Timer
+    Friend WithEvents TimerX10 As System.Windows.Forms.Timer
     Friend WithEvents Label35 As System.Windows.Forms.Label
     Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
     Friend WithEvents lbl_IL2_Avg_MK2200L As System.Windows.Forms.Label
