@@ -180,6 +180,7 @@ err_label:
     End Sub
 
     Private Sub ctrCLPUDelay_MK2200L_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctrCLPUDelay_MK2200L.ValueChanged
+        Static g_oldvalue As Single
         ' Value and Increment are properties passed ByRef, so Visual Basic copies the adjusted
         ' values back into the control after the call, and the control raises ValueChanged again.
         Call VarStep(g_oldvalue, ctrCLPUDelay_MK2200L.Value, ctrCLPUDelay_MK2200L.Increment)
@@ -282,12 +283,14 @@ err_label:
     End Sub
 
     Private Sub ctrIdmdThreshold_MK2200L_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctrIdmdThreshold_MK2200L.ValueChanged
+        Static h_oldvalue As Single
         Call VarStep(h_oldvalue, ctrIdmdThreshold_MK2200L.Value, ctrIdmdThreshold_MK2200L.Increment)
         ctrIdmdThreshold_MK2200L.DecimalPlaces = DecimalPoint(CType(ctrIdmdThreshold_MK2200L.Value, Single))
         h_oldvalue = CType(ctrIdmdThreshold_MK2200L.Value, Single)
     End Sub
 
     Private Sub ctrtIdmdDly_MK2200L_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctrtIdmdDly_MK2200L.ValueChanged
+        Static i_oldvalue As Single
         Call VarStep(i_oldvalue, ctrtIdmdDly_MK2200L.Value, ctrtIdmdDly_MK2200L.Increment)
         ctrtIdmdDly_MK2200L.DecimalPlaces = DecimalPoint(CType(ctrtIdmdDly_MK2200L.Value, Single))
         i_oldvalue = CType(ctrtIdmdDly_MK2200L.Value, Single)
@@ -621,6 +624,7 @@ esc_label:
     End Sub
 
     Private Sub ctrAutoUpdateInterval_X30_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctrAutoUpdateInterval_X30.ValueChanged
+        Static j_oldvalue As Single
         Call VarStep(j_oldvalue, ctrAutoUpdateInterval_X30.Value, ctrAutoUpdateInterval_X30.Increment)
         ctrAutoUpdateInterval_X30.DecimalPlaces = DecimalPoint(CType(ctrAutoUpdateInterval_X30.Value, Single))
         j_oldvalue = CType(ctrAutoUpdateInterval_X30.Value, Single)
@@ -632,6 +636,7 @@ esc_label:
         key_pressed = 1
     End Sub
     Private Sub ctrAutoUpdateInterval_MK2200L_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctrAutoUpdateInterval_MK2200L.ValueChanged
+        Static k_oldvalue As Single
         Call VarStep(k_oldvalue, ctrAutoUpdateInterval_MK2200L.Value, ctrAutoUpdateInterval_MK2200L.Increment)
         ctrAutoUpdateInterval_MK2200L.DecimalPlaces = DecimalPoint(CType(ctrAutoUpdateInterval_MK2200L.Value, Single))
         k_oldvalue = CType(ctrAutoUpdateInterval_MK2200L.Value, Single)

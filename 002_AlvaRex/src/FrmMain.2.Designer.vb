@@ -580,6 +580,7 @@ Partial Class FrmMain
         Me.Timer3 = New System.Windows.Forms.Timer(Me.components)
         Me.Timer4 = New System.Windows.Forms.Timer(Me.components)
         Me.ContextMenuStrip1 = New System.Windows.Forms.ContextMenuStrip(Me.components)
+        Me.mnuCommWithThisDevice = New System.Windows.Forms.ToolStripMenuItem()
         Me.ClearSelectedToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ExportRecordsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolTip1 = New System.Windows.Forms.ToolTip(Me.components)

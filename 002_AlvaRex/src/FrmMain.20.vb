@@ -183,6 +183,7 @@ Partial Public Class FrmMain
     ''' All value handlers on this screen follow the same three steps, and their order matters.
     ''' </summary>
     Private Sub ctrILowThreshold_G1_MK2200L_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctrILowThreshold_G1_MK2200L.ValueChanged
+        Static I1low As Single
 
         ' I1low still holds the previous value here. VarStep gets old value, new value and current
         ' Increment together, so the stored value must not be updated before this call, or both
@@ -208,6 +209,7 @@ Partial Public Class FrmMain
     ''' Same pattern as the threshold: VarStep sees the old I1lowTms before it is replaced.
     ''' </summary>
     Private Sub ctrILowTms_G1_MK2200L_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctrILowTms_G1_MK2200L.ValueChanged
+        Static I1lowTms As Single
 
         Call VarStep(I1lowTms, ctrILowTms_G1_MK2200L.Value, ctrILowTms_G1_MK2200L.Increment)
         ctrILowTms_G1_MK2200L.DecimalPlaces = DecimalPoint(ctrILowTms_G1_MK2200L.Value)
@@ -226,6 +228,7 @@ Partial Public Class FrmMain
     ''' Same pattern for the fixed delay, stored in I1lowTl.
     ''' </summary>
     Private Sub ctrILowDly_G1_MK2200L_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctrILowDly_G1_MK2200L.ValueChanged
+        Static I1lowTl As Single
 
         Call VarStep(I1lowTl, ctrILowDly_G1_MK2200L.Value, ctrILowDly_G1_MK2200L.Increment)
         ctrILowDly_G1_MK2200L.DecimalPlaces = DecimalPoint(ctrILowDly_G1_MK2200L.Value)
@@ -265,6 +268,7 @@ Partial Public Class FrmMain
     ''' VarStep sees the previous I1high before it is overwritten.
     ''' </summary>
     Private Sub ctrIHighThreshold_G1_MK2200L_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctrIHighThreshold_G1_MK2200L.ValueChanged
+        Static I1high As Single
 
         Call VarStep(I1high, ctrIHighThreshold_G1_MK2200L.Value, ctrIHighThreshold_G1_MK2200L.Increment)
         ctrIHighThreshold_G1_MK2200L.DecimalPlaces = DecimalPoint(ctrIHighThreshold_G1_MK2200L.Value)
@@ -277,6 +281,7 @@ Partial Public Class FrmMain
     End Sub
 
     Private Sub ctrIHighDly_G1_MK2200L_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctrIHighDly_G1_MK2200L.ValueChanged
+        Static I1highTl As Single
 
         Call VarStep(I1highTl, ctrIHighDly_G1_MK2200L.Value, ctrIHighDly_G1_MK2200L.Increment)
         ctrIHighDly_G1_MK2200L.DecimalPlaces = DecimalPoint(ctrIHighDly_G1_MK2200L.Value)
@@ -323,6 +328,7 @@ Partial Public Class FrmMain
     ''' VarStep sees the previous I1xHigh before it is overwritten.
     ''' </summary>
     Private Sub ctrIxHighThreshold_G1_MK2200L_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctrIxHighThreshold_G1_MK2200L.ValueChanged
+        Static I1xHigh As Single
 
         Call VarStep(I1xHigh, ctrIxHighThreshold_G1_MK2200L.Value, ctrIxHighThreshold_G1_MK2200L.Increment)
         ctrIxHighThreshold_G1_MK2200L.DecimalPlaces = DecimalPoint(ctrIxHighThreshold_G1_MK2200L.Value)
@@ -335,6 +341,7 @@ Partial Public Class FrmMain
     End Sub
 
     Private Sub ctrIxHighDly_G1_MK2200L_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctrIxHighDly_G1_MK2200L.ValueChanged
+        Static I1xHighTl As Single
 
         Call VarStep(I1xHighTl, ctrIxHighDly_G1_MK2200L.Value, ctrIxHighDly_G1_MK2200L.Increment)
         ctrIxHighDly_G1_MK2200L.DecimalPlaces = DecimalPoint(ctrIxHighDly_G1_MK2200L.Value)
@@ -415,6 +422,7 @@ Partial Public Class FrmMain
 
     End Sub
     Private Sub ctrEFLowThreshold_G1_MK2200L_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctrEFLowThreshold_G1_MK2200L.ValueChanged
+        Static EF1Low As Single
         ' VarStep sees the previous EF1Low before it is overwritten.
         Call VarStep(EF1Low, ctrEFLowThreshold_G1_MK2200L.Value, ctrEFLowThreshold_G1_MK2200L.Increment)
         ctrEFLowThreshold_G1_MK2200L.DecimalPlaces = DecimalPoint(ctrEFLowThreshold_G1_MK2200L.Value)
@@ -430,6 +438,7 @@ Partial Public Class FrmMain
     End Sub
 
     Private Sub ctrEFLowTMS_G1_MK2200L_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctrEFLowTMS_G1_MK2200L.ValueChanged
+        Static EF1lowTms As Single
         ' VarStep sees the previous EF1lowTms before it is overwritten.
         Call VarStep(EF1lowTms, ctrEFLowTMS_G1_MK2200L.Value, ctrEFLowTMS_G1_MK2200L.Increment)
         ctrEFLowTMS_G1_MK2200L.DecimalPlaces = DecimalPoint(ctrEFLowTMS_G1_MK2200L.Value)
@@ -441,6 +450,7 @@ Partial Public Class FrmMain
     End Sub
 
     Private Sub ctrEFLowDly_G1_MK2200L_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctrEFLowDly_G1_MK2200L.ValueChanged
+        Static EF1lowTl As Single
         ' VarStep sees the previous EF1lowTl before it is overwritten.
         Call VarStep(EF1lowTl, ctrEFLowDly_G1_MK2200L.Value, ctrEFLowDly_G1_MK2200L.Increment)
         ctrEFLowDly_G1_MK2200L.DecimalPlaces = DecimalPoint(ctrEFLowDly_G1_MK2200L.Value)
@@ -477,6 +487,7 @@ Partial Public Class FrmMain
         End If
     End Sub
     Private Sub ctrEFHighThreshold_G1_MK2200L_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctrEFHighThreshold_G1_MK2200L.ValueChanged
+        Static EF1high As Single
         ' VarStep sees the previous EF1high before it is overwritten.
         Call VarStep(EF1high, ctrEFHighThreshold_G1_MK2200L.Value, ctrEFHighThreshold_G1_MK2200L.Increment)
         ctrEFHighThreshold_G1_MK2200L.DecimalPlaces = DecimalPoint(ctrEFHighThreshold_G1_MK2200L.Value)
@@ -488,6 +499,7 @@ Partial Public Class FrmMain
     End Sub
 
     Private Sub ctrEFHighDly_G1_MK2200L_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctrEFHighDly_G1_MK2200L.ValueChanged
+        Static EF1highTl As Single
         Call VarStep(EF1highTl, ctrEFHighDly_G1_MK2200L.Value, ctrEFHighDly_G1_MK2200L.Increment)
         ctrEFHighDly_G1_MK2200L.DecimalPlaces = DecimalPoint(ctrEFHighDly_G1_MK2200L.Value)
         EF1highTl = ctrEFHighDly_G1_MK2200L.Value
@@ -548,6 +560,7 @@ Partial Public Class FrmMain
     End Sub
 
     Private Sub ctrThmlThreshold_G1_MK2200L_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctrThmlThreshold_G1_MK2200L.ValueChanged
+        Static Theta_Setting As Single
         ' VarStep sees the previous Theta_Setting before it is overwritten.
         Call VarStep(Theta_Setting, ctrThmlThreshold_G1_MK2200L.Value, ctrThmlThreshold_G1_MK2200L.Increment)
         ctrThmlThreshold_G1_MK2200L.DecimalPlaces = DecimalPoint(ctrThmlThreshold_G1_MK2200L.Value)

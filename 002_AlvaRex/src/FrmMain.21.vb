@@ -388,6 +388,7 @@ Partial Public Class FrmMain
     ''' Swapping the two lines would hand VarStep the new value as the old one.
     ''' </summary>
     Private Sub ctrILowThreshold_G2_MK2200L_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctrILowThreshold_G2_MK2200L.ValueChanged
+        Static ab As Single
 
         VarStep(ab, ctrILowThreshold_G2_MK2200L.Value, ctrILowThreshold_G2_MK2200L.Increment)
 
@@ -416,6 +417,7 @@ Partial Public Class FrmMain
     End Sub
 
     Private Sub ctrILowTms_G2_MK2200L_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctrILowTms_G2_MK2200L.ValueChanged
+        Static ac As Single
 
         VarStep(ac, ctrILowTms_G2_MK2200L.Value, ctrILowTms_G2_MK2200L.Increment)
 
@@ -433,6 +435,7 @@ Partial Public Class FrmMain
     End Sub
 
     Private Sub ctrILowDly_G2_MK2200L_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctrILowDly_G2_MK2200L.ValueChanged
+        Static ad As Single
 
         VarStep(ad, ctrILowDly_G2_MK2200L.Value, ctrILowDly_G2_MK2200L.Increment)
 
@@ -478,6 +481,7 @@ Partial Public Class FrmMain
     End Sub
 
     Private Sub ctrIHighThreshold_G2_MK2200L_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctrIHighThreshold_G2_MK2200L.ValueChanged
+        Static ae As Single
         VarStep(ae, ctrIHighThreshold_G2_MK2200L.Value, ctrIHighThreshold_G2_MK2200L.Increment)
 
         ctrIHighThreshold_G2_MK2200L.DecimalPlaces = DecimalPoint(ctrIHighThreshold_G2_MK2200L.Value)
@@ -492,6 +496,7 @@ Partial Public Class FrmMain
     End Sub
 
     Private Sub ctrIHighDly_G2_MK2200L_ValueChanged(sender As Object, e As EventArgs) Handles ctrIHighDly_G2_MK2200L.ValueChanged
+        Static af As Single
 
         VarStep(af, ctrIHighDly_G2_MK2200L.Value, ctrIHighDly_G2_MK2200L.Increment)
 
@@ -539,6 +544,7 @@ Partial Public Class FrmMain
     End Sub
 
     Private Sub ctrIxHighThreshold_G2_MK2200L_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctrIxHighThreshold_G2_MK2200L.ValueChanged
+        Static ag As Single
 
         VarStep(ag, ctrIxHighThreshold_G2_MK2200L.Value, ctrIxHighThreshold_G2_MK2200L.Increment)
 
@@ -555,6 +561,7 @@ Partial Public Class FrmMain
     End Sub
 
     Private Sub ctrIxHighDly_G2_MK2200L_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctrIxHighDly_G2_MK2200L.ValueChanged
+        Static ah As Single
 
         VarStep(ah, ctrIxHighDly_G2_MK2200L.Value, ctrIxHighDly_G2_MK2200L.Increment)
 
@@ -677,6 +684,7 @@ Partial Public Class FrmMain
     End Sub
 
     Private Sub ctrEFLowThreshold_G2_MK2200L_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctrEFLowThreshold_G2_MK2200L.ValueChanged
+        Static ai As Single
 
         VarStep(ai, ctrEFLowThreshold_G2_MK2200L.Value, ctrEFLowThreshold_G2_MK2200L.Increment)
 
@@ -702,6 +710,7 @@ Partial Public Class FrmMain
     End Sub
 
     Private Sub ctrEFLowTms_G2_MK2200L_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctrEFLowTms_G2_MK2200L.ValueChanged
+        Static aj As Single
 
 
         VarStep(aj, ctrEFLowTms_G2_MK2200L.Value, ctrEFLowTms_G2_MK2200L.Increment)
@@ -720,6 +729,7 @@ Partial Public Class FrmMain
     End Sub
 
     Private Sub ctrEFLowDly_G2_MK2200L_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctrEFLowDly_G2_MK2200L.ValueChanged
+        Static ak As Single
 
 
         VarStep(ak, ctrEFLowDly_G2_MK2200L.Value, ctrEFLowDly_G2_MK2200L.Increment)
@@ -765,6 +775,7 @@ Partial Public Class FrmMain
     End Sub
 
     Private Sub ctrEFHighThreshold_G2_MK2200L_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctrEFHighThreshold_G2_MK2200L.ValueChanged
+        Static al As Single
 
         VarStep(al, ctrEFHighThreshold_G2_MK2200L.Value, ctrEFHighThreshold_G2_MK2200L.Increment)
 
@@ -781,6 +792,7 @@ Partial Public Class FrmMain
     End Sub
 
     Private Sub ctrEFHighDly_G2_MK2200L_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctrEFHighDly_G2_MK2200L.ValueChanged
+        Static am As Single
 
         VarStep(am, ctrEFHighDly_G2_MK2200L.Value, ctrEFHighDly_G2_MK2200L.Increment)
 
@@ -846,6 +858,7 @@ Partial Public Class FrmMain
     End Sub
 
     Private Sub ctrThmlThreshold_G2_MK2200L_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctrThmlThreshold_G2_MK2200L.ValueChanged
+        Static an As Single
 
         VarStep(an, ctrThmlThreshold_G2_MK2200L.Value, ctrThmlThreshold_G2_MK2200L.Increment)
 

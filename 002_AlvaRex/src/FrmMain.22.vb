@@ -378,6 +378,7 @@ Err:
     End Sub
 
     Private Sub ctrIp1AuxTimer_MK2200L_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ctrIp1AuxTimer_MK2200L.ValueChanged
+        Static TH13 As Single
         ' VarStep runs while TH13 still holds the previous value. TH13 takes the new value only
         ' afterwards.
         VarStep(TH13, ctrIp1AuxTimer_MK2200L.Value, ctrIp1AuxTimer_MK2200L.Increment)
@@ -391,6 +392,7 @@ Err:
     End Sub
 
     Private Sub ctrIp1TCSDly_MK2200L_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ctrIp1TCSDly_MK2200L.ValueChanged
+        Static TH14 As Single
         VarStep(TH14, ctrIp1TCSDly_MK2200L.Value, ctrIp1TCSDly_MK2200L.Increment)
         ctrIp1TCSDly_MK2200L.DecimalPlaces = DecimalPoint(ctrIp1TCSDly_MK2200L.Value)
         TH14 = ctrIp1TCSDly_MK2200L.Value
@@ -493,6 +495,7 @@ Err:
     End Sub
 
     Private Sub ctrIp2AuxTimer_MK2200L_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ctrIp2AuxTimer_MK2200L.ValueChanged
+        Static TH15 As Single
         VarStep(TH15, ctrIp2AuxTimer_MK2200L.Value, ctrIp2AuxTimer_MK2200L.Increment)
         ctrIp2AuxTimer_MK2200L.DecimalPlaces = DecimalPoint(ctrIp2AuxTimer_MK2200L.Value)
         TH15 = ctrIp2AuxTimer_MK2200L.Value
@@ -503,6 +506,7 @@ Err:
     End Sub
 
     Private Sub ctrIp2TCSDly_MK2200L_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ctrIp2TCSDly_MK2200L.ValueChanged
+        Static TH16 As Single
         VarStep(TH16, ctrIp2TCSDly_MK2200L.Value, ctrIp2TCSDly_MK2200L.Increment)
         ctrIp2TCSDly_MK2200L.DecimalPlaces = DecimalPoint(ctrIp2TCSDly_MK2200L.Value)
         TH16 = ctrIp2TCSDly_MK2200L.Value

@@ -269,6 +269,7 @@ kirimsalah:
     End Sub
 
     Private Sub ctrEFLowThreshold_G1_X30_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctrEFLowThreshold_G1_X30.ValueChanged
+        Static EFLowThreshold_G1_X30_OLD As Single
 
         ' VarStep needs the value from before this change, so the _OLD field is updated only after
         ' it. The same order holds in every ValueChanged handler below.
@@ -306,6 +307,7 @@ kirimsalah:
     End Sub
 
     Private Sub ctrEFLowTMS_G1_X30_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctrEFLowTMS_G1_X30.ValueChanged
+        Static EFLowTms_G1_X30_OLD As Single
 
         VarStep(EFLowTms_G1_X30_OLD, ctrEFLowTMS_G1_X30.Value, ctrEFLowTMS_G1_X30.Increment)
         ctrEFLowTMS_G1_X30.DecimalPlaces = DecimalPoint(ctrEFLowTMS_G1_X30.Value)
@@ -318,6 +320,7 @@ kirimsalah:
     End Sub
 
     Private Sub ctrEFLowDly_G1_X30_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctrEFLowDly_G1_X30.ValueChanged
+        Static EFLowDly_G1_X30_OLD As Single
 
         VarStep(EFLowDly_G1_X30_OLD, ctrEFLowDly_G1_X30.Value, ctrEFLowDly_G1_X30.Increment)
         ctrEFLowDly_G1_X30.DecimalPlaces = DecimalPoint(ctrEFLowDly_G1_X30.Value)
@@ -342,6 +345,7 @@ kirimsalah:
     End Sub
 
     Private Sub ctrEFHighThreshold_G1_X30_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctrEFHighThreshold_G1_X30.ValueChanged
+        Static EFHighThreshold_G1_X30_OLD As Single
 
         VarStep(EFHighThreshold_G1_X30_OLD, ctrEFHighThreshold_G1_X30.Value, ctrEFHighThreshold_G1_X30.Increment)
         ctrEFHighThreshold_G1_X30.DecimalPlaces = DecimalPoint(ctrEFHighThreshold_G1_X30.Value)
@@ -354,6 +358,7 @@ kirimsalah:
     End Sub
 
     Private Sub ctrEFHighDly_G1_X30_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctrEFHighDly_G1_X30.ValueChanged
+        Static EFHighDly_G1_X30_OLD As Single
 
         VarStep(EFHighDly_G1_X30_OLD, ctrEFHighDly_G1_X30.Value, ctrEFHighDly_G1_X30.Increment)
         ctrEFHighDly_G1_X30.DecimalPlaces = DecimalPoint(ctrEFHighDly_G1_X30.Value)
@@ -649,6 +654,7 @@ kirimsalah:
     End Sub
 
     Private Sub ctrEFLowThreshold_G2_X30_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctrEFLowThreshold_G2_X30.ValueChanged
+        Static EFLowThreshold_G2_X30_OLD As Single
 
         VarStep(EFLowThreshold_G2_X30_OLD, ctrEFLowThreshold_G2_X30.Value, ctrEFLowThreshold_G2_X30.Increment)
         ctrEFLowThreshold_G2_X30.DecimalPlaces = DecimalPoint(ctrEFLowThreshold_G2_X30.Value)
@@ -667,6 +673,7 @@ kirimsalah:
     End Sub
 
     Private Sub ctrEFLowTms_G2_X30_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctrEFLowTms_G2_X30.ValueChanged
+        Static EFLowTms_G2_X30_OLD As Single
 
         VarStep(EFLowTms_G2_X30_OLD, ctrEFLowTms_G2_X30.Value, ctrEFLowTms_G2_X30.Increment)
         ctrEFLowTms_G2_X30.DecimalPlaces = DecimalPoint(ctrEFLowTms_G2_X30.Value)
@@ -679,6 +686,7 @@ kirimsalah:
     End Sub
 
     Private Sub ctrEFLowDly_G2_X30_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctrEFLowDly_G2_X30.ValueChanged
+        Static EFLowDly_G2_X30_OLD As Single
 
         VarStep(EFLowDly_G2_X30_OLD, ctrEFLowDly_G2_X30.Value, ctrEFLowDly_G2_X30.Increment)
         ctrEFLowDly_G2_X30.DecimalPlaces = DecimalPoint(ctrEFLowDly_G2_X30.Value)
@@ -703,6 +711,7 @@ kirimsalah:
     End Sub
 
     Private Sub ctrEFHighThreshold_G2_X30_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctrEFHighThreshold_G2_X30.ValueChanged
+        Static EFHighThreshold_G2_X30_OLD As Single
 
         VarStep(EFHighThreshold_G2_X30_OLD, ctrEFHighThreshold_G2_X30.Value, ctrEFHighThreshold_G2_X30.Increment)
         ctrEFHighThreshold_G2_X30.DecimalPlaces = DecimalPoint(ctrEFHighThreshold_G2_X30.Value)
@@ -715,6 +724,7 @@ kirimsalah:
     End Sub
 
     Private Sub ctrEFHighDly_G2_X30_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctrEFHighDly_G2_X30.ValueChanged
+        Static EFHighDly_G2_X30_OLD As Single
 
         VarStep(EFHighDly_G2_X30_OLD, ctrEFHighDly_G2_X30.Value, ctrEFHighDly_G2_X30.Increment)
         ctrEFHighDly_G2_X30.DecimalPlaces = DecimalPoint(ctrEFHighDly_G2_X30.Value)

@@ -229,6 +229,7 @@ WRITE_ERROR:
     ''' compares with this value.
     ''' </summary>
     Private Sub ctrIp1AuxTimer_X30_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ctrIp1AuxTimer_X30.ValueChanged
+        Static prev_Ip1AuxTimer_X30 As Single
         VarStep(prev_Ip1AuxTimer_X30, ctrIp1AuxTimer_X30.Value, ctrIp1AuxTimer_X30.Increment)
         ctrIp1AuxTimer_X30.DecimalPlaces = DecimalPoint(ctrIp1AuxTimer_X30.Value)
         prev_Ip1AuxTimer_X30 = ctrIp1AuxTimer_X30.Value
@@ -237,6 +238,7 @@ WRITE_ERROR:
         key_pressed = 1
     End Sub
     Private Sub ctrIp1TCSDly_X30_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ctrIp1TCSDly_X30.ValueChanged
+        Static prev_Ip1TCSDly_X30 As Single
         VarStep(prev_Ip1TCSDly_X30, ctrIp1TCSDly_X30.Value, ctrIp1TCSDly_X30.Increment)
         ctrIp1TCSDly_X30.DecimalPlaces = DecimalPoint(ctrIp1TCSDly_X30.Value)
         prev_Ip1TCSDly_X30 = ctrIp1TCSDly_X30.Value
@@ -290,6 +292,7 @@ WRITE_ERROR:
         key_pressed = 1
     End Sub
     Private Sub ctrIp2AuxTimer_X30_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ctrIp2AuxTimer_X30.ValueChanged
+        Static prev_Ip2AuxTimer_X30 As Single
         VarStep(prev_Ip2AuxTimer_X30, ctrIp2AuxTimer_X30.Value, ctrIp2AuxTimer_X30.Increment)
         ctrIp2AuxTimer_X30.DecimalPlaces = DecimalPoint(ctrIp2AuxTimer_X30.Value)
         prev_Ip2AuxTimer_X30 = ctrIp2AuxTimer_X30.Value
@@ -298,6 +301,7 @@ WRITE_ERROR:
         key_pressed = 1
     End Sub
     Private Sub ctrIp2TCSDly_X30_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ctrIp2TCSDly_X30.ValueChanged
+        Static prev_Ip2TCSDly_X30 As Single
         VarStep(prev_Ip2TCSDly_X30, ctrIp2TCSDly_X30.Value, ctrIp2TCSDly_X30.Increment)
         ctrIp2TCSDly_X30.DecimalPlaces = DecimalPoint(ctrIp2TCSDly_X30.Value)
         prev_Ip2TCSDly_X30 = ctrIp2TCSDly_X30.Value
@@ -488,6 +492,7 @@ WRITE_ERROR:
     ''' prev is updated after VarStep so the next change compares with this value.
     ''' </summary>
     Private Sub ctrOp2CBFP_Dly_X30_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ctrOp2CBFP_Dly_X30.ValueChanged
+        Static prev_Op2CBFPDly_X30 As Single
         VarStep(prev_Op2CBFPDly_X30, ctrOp2CBFP_Dly_X30.Value, ctrOp2CBFP_Dly_X30.Increment)
         ctrOp2CBFP_Dly_X30.DecimalPlaces = DecimalPoint(ctrOp2CBFP_Dly_X30.Value)
         prev_Op2CBFPDly_X30 = ctrOp2CBFP_Dly_X30.Value
@@ -565,6 +570,7 @@ WRITE_ERROR:
     ''' prev is updated after VarStep so the next change compares with this value.
     ''' </summary>
     Private Sub ctrOp3CBFP_Dly_X30_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ctrOp3CBFP_Dly_X30.ValueChanged
+        Static prev_Op3CBFPDly_X30 As Single
         VarStep(prev_Op3CBFPDly_X30, ctrOp3CBFP_Dly_X30.Value, ctrOp3CBFP_Dly_X30.Increment)
         ctrOp3CBFP_Dly_X30.DecimalPlaces = DecimalPoint(ctrOp3CBFP_Dly_X30.Value)
         prev_Op3CBFPDly_X30 = ctrOp3CBFP_Dly_X30.Value

@@ -81,6 +81,7 @@ Partial Public Class FrmMain
     End Sub
 
     Private Sub ctrOp4CBFP_Dly_X30_ValueChanged(ByVal sender As Object, ByVal e As EventArgs) Handles ctrOp4CBFP_Dly_X30.ValueChanged
+        Static old_OpDlyCBFP_Rly_X30 As Single
         ' old_ must be updated only after VarStep and DecimalPoint. VarStep compares the previous
         ' value with the new one, and updating first would make it compare the value with itself.
         VarStep(old_OpDlyCBFP_Rly_X30, ctrOp4CBFP_Dly_X30.Value, ctrOp4CBFP_Dly_X30.Increment)
@@ -89,6 +90,7 @@ Partial Public Class FrmMain
     End Sub
 
     Private Sub ctrECTPri_X20_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ctrECTPri_X20.ValueChanged
+        Static old_ECTPri_X20 As Integer
         CTStep(old_ECTPri_X20, ctrECTPri_X20.Value, ctrECTPri_X20.Increment)
         StepRound(ctrECTPri_X20.Value)
         old_ECTPri_X20 = ctrECTPri_X20.Value
@@ -209,6 +211,7 @@ Partial Public Class FrmMain
     End Sub
 
     Private Sub ctrCLPUDelay_X20_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctrCLPUDelay_X20.ValueChanged
+        Static old_CLPUDelay_X20 As Single
         VarStep(old_CLPUDelay_X20, ctrCLPUDelay_X20.Value, ctrCLPUDelay_X20.Increment)
         ctrCLPUDelay_X20.DecimalPlaces = DecimalPoint(ctrCLPUDelay_X20.Value)
         old_CLPUDelay_X20 = ctrCLPUDelay_X20.Value
@@ -587,6 +590,7 @@ Partial Public Class FrmMain
         End If
     End Sub
     Private Sub ctrEFLowThreshold_G1_X20_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctrEFLowThreshold_G1_X20.ValueChanged
+        Static old_EFLowThreshold_G1_X20 As Single
         VarStep(old_EFLowThreshold_G1_X20, ctrEFLowThreshold_G1_X20.Value, ctrEFLowThreshold_G1_X20.Increment)
         ctrEFLowThreshold_G1_X20.DecimalPlaces = DecimalPoint(ctrEFLowThreshold_G1_X20.Value)
         old_EFLowThreshold_G1_X20 = ctrEFLowThreshold_G1_X20.Value
@@ -628,6 +632,7 @@ Partial Public Class FrmMain
         End If
     End Sub
     Private Sub ctrEFLowTMS_G1_X20_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctrEFLowTMS_G1_X20.ValueChanged
+        Static old_EFLowTMS_G1_X20 As Single
         VarStep(old_EFLowTMS_G1_X20, ctrEFLowTMS_G1_X20.Value, ctrEFLowTMS_G1_X20.Increment)
         ctrEFLowTMS_G1_X20.DecimalPlaces = DecimalPoint(ctrEFLowTMS_G1_X20.Value)
         old_EFLowTMS_G1_X20 = ctrEFLowTMS_G1_X20.Value
@@ -638,6 +643,7 @@ Partial Public Class FrmMain
     End Sub
 
     Private Sub ctrEFLowDly_G1_X20_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctrEFLowDly_G1_X20.ValueChanged
+        Static old_EFLowDly_G1_X20 As Single
         VarStep(old_EFLowDly_G1_X20, ctrEFLowDly_G1_X20.Value, ctrEFLowDly_G1_X20.Increment)
         ctrEFLowDly_G1_X20.DecimalPlaces = DecimalPoint(ctrEFLowDly_G1_X20.Value)
         old_EFLowDly_G1_X20 = ctrEFLowDly_G1_X20.Value
@@ -666,6 +672,7 @@ Partial Public Class FrmMain
     End Sub
 
     Private Sub ctrEFHighThreshold_G1_X20_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctrEFHighThreshold_G1_X20.ValueChanged
+        Static old_EFHighThreshold_G1_X20 As Single
         VarStep(old_EFHighThreshold_G1_X20, ctrEFHighThreshold_G1_X20.Value, ctrEFHighThreshold_G1_X20.Increment)
         ctrEFHighThreshold_G1_X20.DecimalPlaces = DecimalPoint(ctrEFHighThreshold_G1_X20.Value)
         old_EFHighThreshold_G1_X20 = ctrEFHighThreshold_G1_X20.Value
@@ -676,6 +683,7 @@ Partial Public Class FrmMain
     End Sub
 
     Private Sub ctrEFHighDly_G1_X20_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctrEFHighDly_G1_X20.ValueChanged
+        Static old_EFHighDly_G1_X20 As Single
         VarStep(old_EFHighDly_G1_X20, ctrEFHighDly_G1_X20.Value, ctrEFHighDly_G1_X20.Increment)
         ctrEFHighDly_G1_X20.DecimalPlaces = DecimalPoint(ctrEFHighDly_G1_X20.Value)
         old_EFHighDly_G1_X20 = ctrEFHighDly_G1_X20.Value

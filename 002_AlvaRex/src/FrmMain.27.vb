@@ -322,6 +322,7 @@ ErrorHandler:
     End Sub
 
     Private Sub ctrEFLowThreshold_G2_X20_ValueChanged(sender As System.Object, e As System.EventArgs) Handles ctrEFLowThreshold_G2_X20.ValueChanged
+        Static PrevValue_EFLowThreshold_G2_X20 As Single
         ' PrevValue is stored last, so VarStep receives the value from before this change.
         VarStep(PrevValue_EFLowThreshold_G2_X20, ctrEFLowThreshold_G2_X20.Value, ctrEFLowThreshold_G2_X20.Increment)
         ' DecimalPlaces is recomputed from the new value on every change.
@@ -338,6 +339,7 @@ ErrorHandler:
     End Sub
 
     Private Sub ctrEFLowTms_G2_X20_ValueChanged(sender As System.Object, e As System.EventArgs) Handles ctrEFLowTms_G2_X20.ValueChanged
+        Static PrevValue_EFLowTms_G2_X20 As Single
         VarStep(PrevValue_EFLowTms_G2_X20, ctrEFLowTms_G2_X20.Value, ctrEFLowTms_G2_X20.Increment)
         ctrEFLowTms_G2_X20.DecimalPlaces = DecimalPoint(ctrEFLowTms_G2_X20.Value)
         PrevValue_EFLowTms_G2_X20 = ctrEFLowTms_G2_X20.Value
@@ -348,6 +350,7 @@ ErrorHandler:
     End Sub
 
     Private Sub ctrEFLowDly_G2_X20_ValueChanged(sender As System.Object, e As System.EventArgs) Handles ctrEFLowDly_G2_X20.ValueChanged
+        Static PrevValue_EFLowDly_G2_X20 As Single
         VarStep(PrevValue_EFLowDly_G2_X20, ctrEFLowDly_G2_X20.Value, ctrEFLowDly_G2_X20.Increment)
         ctrEFLowDly_G2_X20.DecimalPlaces = DecimalPoint(ctrEFLowDly_G2_X20.Value)
         PrevValue_EFLowDly_G2_X20 = ctrEFLowDly_G2_X20.Value
@@ -376,6 +379,7 @@ ErrorHandler:
     End Sub
 
     Private Sub ctrEFHighThreshold_G2_X20_ValueChanged(sender As System.Object, e As System.EventArgs) Handles ctrEFHighThreshold_G2_X20.ValueChanged
+        Static PrevValue_EFHighThreshold_G2_X20 As Single
         VarStep(PrevValue_EFHighThreshold_G2_X20, ctrEFHighThreshold_G2_X20.Value, ctrEFHighThreshold_G2_X20.Increment)
         ctrEFHighThreshold_G2_X20.DecimalPlaces = DecimalPoint(ctrEFHighThreshold_G2_X20.Value)
         PrevValue_EFHighThreshold_G2_X20 = ctrEFHighThreshold_G2_X20.Value
@@ -386,6 +390,7 @@ ErrorHandler:
     End Sub
 
     Private Sub ctrEFHighDly_G2_X20_ValueChanged(sender As System.Object, e As System.EventArgs) Handles ctrEFHighDly_G2_X20.ValueChanged
+        Static PrevValue_EFHighDly_G2_X20 As Single
         VarStep(PrevValue_EFHighDly_G2_X20, ctrEFHighDly_G2_X20.Value, ctrEFHighDly_G2_X20.Increment)
         ctrEFHighDly_G2_X20.DecimalPlaces = DecimalPoint(ctrEFHighDly_G2_X20.Value)
         PrevValue_EFHighDly_G2_X20 = ctrEFHighDly_G2_X20.Value
@@ -739,6 +744,7 @@ ErrorHandler:
     End Sub
 
     Private Sub ctrIp1AuxTimer_X20_ValueChanged(sender As System.Object, e As System.EventArgs) Handles ctrIp1AuxTimer_X20.ValueChanged
+        Static PrevValue_Ip1AuxTimer_X20 As Single
         VarStep(PrevValue_Ip1AuxTimer_X20, ctrIp1AuxTimer_X20.Value, ctrIp1AuxTimer_X20.Increment)
         ctrIp1AuxTimer_X20.DecimalPlaces = DecimalPoint(ctrIp1AuxTimer_X20.Value)
         PrevValue_Ip1AuxTimer_X20 = ctrIp1AuxTimer_X20.Value
@@ -749,6 +755,7 @@ ErrorHandler:
     End Sub
 
     Private Sub ctrIp1TCSDly_X20_ValueChanged(sender As System.Object, e As System.EventArgs) Handles ctrIp1TCSDly_X20.ValueChanged
+        Static PrevValue_Ip1TCSDly_X20 As Single
         VarStep(PrevValue_Ip1TCSDly_X20, ctrIp1TCSDly_X20.Value, ctrIp1TCSDly_X20.Increment)
         ctrIp1TCSDly_X20.DecimalPlaces = DecimalPoint(ctrIp1TCSDly_X20.Value)
         PrevValue_Ip1TCSDly_X20 = ctrIp1TCSDly_X20.Value

@@ -343,7 +343,7 @@ fine:
                     ' the record is dropped.
                     tmp_str = tmp_str & temp_date.ToString("dd/MM/yy HH:mm:ss") & ", "
 
-                    tmp_str = tmp_str & RECORD_CODE_MerCsELR(RCRD_code(i))
+                    tmp_str = tmp_str & RECORD_CODE_LanreBexELR(RCRD_code(i))
                     tmp_str = tmp_str & Show_RCRD_value_MerCsELR(i, 0)
 
                     dt.Rows.Add(New Object() {tmp_str})

@@ -596,6 +596,19 @@ A000:
         Show_Comm_setting()
     End Sub
 
+    ''' <summary>
+    ''' Shows the outcome of an exchange in the status bar; a failure (status_read_comm_fault) in red.
+    ''' </summary>
+    Public Sub Show_Status1(ByVal msg As String, Optional ByVal status As Integer = status_read_comm)
+        StatusLabel1.Text = msg
+        If status = status_read_comm_fault Then
+            StatusLabel1.ForeColor = Color.Red
+        Else
+            StatusLabel1.ForeColor = Color.Black
+        End If
+        StatusLabel1.Refresh()
+    End Sub
+
     Sub StopAutoUpdate()
         Dim anyax As Integer = 0
         If UiTab1.TabPages("MK2200L_Config").Selected = True Then

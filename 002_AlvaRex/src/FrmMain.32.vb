@@ -18,6 +18,27 @@ Partial Public Class FrmMain
     Private IL1 As UInt32
     Private IL2 As UInt32
     Private IL3 As UInt32
+    Private I0 As UInt32
+    Private IL1_Max As UInt32
+    Private IL2_Max As UInt32
+    Private IL3_Max As UInt32
+    Private I0_Max As UInt32
+    Private IL1_Avg As UInt32
+    Private IL2_Avg As UInt32
+    Private IL3_Avg As UInt32
+    Private I0_Avg As UInt32
+    Private Line_Freq As UInt32
+    Private ThermalState As UInt32
+    Private ActiveGroup As UInt32
+    Private RlyStatus As UInt32
+    Private RlyLEDStatus As UInt32
+    Private OutputStatus As UInt32
+    Private AlarmStatus As UInt32
+    Private TripStatus As UInt32
+    Private LeakageCurr As UInt32
+    Private DIPSW_Setting As UInt32
+    Private tlo As UInt32
+    Private alarm_LED As Integer
 
     ''' <summary>
     ''' Each used record slot goes to RTF when the chosen name ends in "rtf" and to plain text

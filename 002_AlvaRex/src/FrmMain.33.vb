@@ -280,7 +280,7 @@ WRITE_GET_OUR:
                     ' an offset from 2000, so 10 becomes 2010.
                     d = New DateTime(RCRD_Year(ret) + 2000, RCRD_Month(ret), RCRD_Day(ret), RCRD_Hour(ret), RCRD_Minute(ret), RCRD_mSecond(ret))
                     cellItemData = cellItemData & d.ToString("dd/MM/yy HH:mm:ss") & ", "
-                    cellItemData = cellItemData & RECORD_CODE_MerCsELR(CInt(RCRD_code(ret)))
+                    cellItemData = cellItemData & RECORD_CODE_LanreBexELR(CInt(RCRD_code(ret)))
                     cellItemData = cellItemData + Show_RCRD_value_MerCsELR(ret, 0)
 
                     data_table.Rows.Add(cellItemData)

@@ -5,6 +5,10 @@ Partial Public Class FrmMain
 
     '=========
     Public Const TOTAL_ALARM_RCRD As UInt32 = 30
+    Public Const TOTAL_FAULT_RCRD As UInt32 = 50
+    Public Const MASK_BIT13 As UInt32 = &H2000
+    Public Const MASK_BIT14 As UInt32 = &H4000
+    Public Const MASK_BIT15 As UInt32 = &H8000
 
     '=========
     Private key_pressed As Integer 'Event Happend it self.

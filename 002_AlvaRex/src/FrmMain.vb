@@ -32,6 +32,27 @@ Partial Public Class FrmMain
     Dim RCRD_I0_Value(250) As UInteger
     Dim Force_read_rcrd As Integer = 1 '¿önek beolvasási kényszer?
     Dim read_year As Object = 0
+    ' Path of the help file that showHelpPage opens.
+    Private file As String
+
+    ''' <summary>
+    ''' Requests queued while a status tab's auto update is running; the tab's timer serves each one
+    ''' on its next tick. bypass_auto_update holds the timers' status reads while a request runs.
+    ''' </summary>
+    Dim AutoUpdate As Integer
+    Dim AutoUpdateInterval As Single
+    Dim bypass_auto_update As Integer
+    Dim ResetMaxAvgRq As Integer
+    Dim ResetThmlRq As Integer
+    Dim ClearSelectedRq As Integer
+    Dim DeleteAllRcrdRq As Integer
+    Dim ControlTripRq As Integer
+
+    ''' <summary>
+    ''' The second argument of Show_Status1: a plain message or a failure shown in red.
+    ''' </summary>
+    Public Const status_read_comm As Integer = 0
+    Public Const status_read_comm_fault As Integer = 1
 
     Public Sub New()
         InitializeComponent()

@@ -840,4 +840,127 @@ Partial Module Global_Module
     Public OneDecimal As String = "0.0"
     Public TwoDecimal As String = "0.00"
 
+    ''' <summary>
+    ''' A reply starts with the relay address, the function code and, for a read, the byte count, so
+    ''' its data begins at this index of rx_data.
+    ''' </summary>
+    Public Const CMD_START As Integer = 3
+    ''' <summary>
+    ''' Milliseconds Timer1 waits for a complete reply.
+    ''' </summary>
+    Public Const REPLY_TIMEOUT As Integer = 500
+
+    ''' <summary>
+    ''' Sends one request and waits for the relay's reply in rx_data and rx_count. The callers leave
+    ''' the last two bytes zero: the Modbus CRC-16 goes there, low byte first. The reply is read by
+    ''' polling the port until it is complete or Timer1 ends the wait. Returns 1 for a complete reply
+    ''' from the addressed relay to the same function with a good CRC, and 0 otherwise.
+    ''' </summary>
+    Public Function SendSerialData(ByVal tx_data() As Byte) As Integer
+        Dim reply_len As Integer = 0
+        Dim result As Integer = 0
+
+        ReEntry = 1
+        Try
+            Fill_CRC(tx_data)
+            SerialPort1.DiscardInBuffer()
+            rx_count = 0
+            SerialPort1.Write(tx_data, 0, tx_data.Length)
+
+            Timer1.AutoReset = False
+            Timer1.Interval = REPLY_TIMEOUT
+            Timer1_Run = 1
+            Timer1.Start()
+            Do While Timer1_Run = 1
+                If SerialPort1.BytesToRead > 0 Then
+                    rx_count += SerialPort1.Read(rx_data, rx_count, Math.Min(SerialPort1.BytesToRead, rx_data.Length - rx_count))
+                    If rx_count >= 3 Then
+                        ' Function 3 replies carry a byte count; 6 and 16 echo address and quantity;
+                        ' an exception reply (function code + &H80) carries one code byte.
+                        If rx_data(1) = 3 Then
+                            reply_len = rx_data(2) + 5
+                        ElseIf rx_data(1) >= &H80 Then
+                            reply_len = 5
+                        Else
+                            reply_len = 8
+                        End If
+                        If rx_count >= reply_len Then Exit Do
+                    End If
+                Else
+                    System.Threading.Thread.Sleep(2)
+                End If
+            Loop
+            Timer1.Stop()
+
+            If reply_len > 0 AndAlso rx_count >= reply_len AndAlso rx_data(0) = tx_data(0) AndAlso rx_data(1) = tx_data(1) Then
+                If CRC16(rx_data, reply_len - 2) = Combine_byte(rx_data(reply_len - 1), rx_data(reply_len - 2)) Then result = 1
+            End If
+        Catch ex As Exception
+            result = 0
+        End Try
+        ReEntry = 0
+        If result <> 1 Then FailCount = FailCount + 1
+        Return result
+    End Function
+
+    ''' <summary>
+    ''' Sends a frame that gets no reply, such as a broadcast to address 0, and drops whatever comes
+    ''' back. Returns 1 once the frame is written and 0 when the port fails.
+    ''' </summary>
+    Public Function SendSerialData2(ByVal tx_data() As Byte) As Integer
+        Try
+            Fill_CRC(tx_data)
+            SerialPort1.Write(tx_data, 0, tx_data.Length)
+            System.Threading.Thread.Sleep(50)
+            SerialPort1.DiscardInBuffer()
+        Catch ex As Exception
+            FailCount = FailCount + 1
+            Return 0
+        End Try
+        Return 1
+    End Function
+
+    Private Sub Timer1_Elapsed(ByVal sender As Object, ByVal e As ElapsedEventArgs) Handles Timer1.Elapsed
+        Timer1_Run = 0
+    End Sub
+
+    Private Sub Fill_CRC(ByVal frame() As Byte)
+        Dim crc As UShort = CRC16(frame, frame.Length - 2)
+        frame(frame.Length - 2) = CByte(crc And &HFF)
+        frame(frame.Length - 1) = CByte(crc >> 8)
+    End Sub
+
+    ''' <summary>
+    ''' Modbus CRC-16 (polynomial &amp;HA001 reflected, start &amp;HFFFF) of the first count bytes.
+    ''' </summary>
+    Public Function CRC16(ByVal data() As Byte, ByVal count As Integer) As UShort
+        Dim crc As UInteger = &HFFFF
+        For i As Integer = 0 To count - 1
+            crc = crc Xor data(i)
+            For b As Integer = 1 To 8
+                If (crc And 1) <> 0 Then
+                    crc = (crc >> 1) Xor &HA001UI
+                Else
+                    crc = crc >> 1
+                End If
+            Next
+        Next
+        Return CUShort(crc)
+    End Function
+
+    ''' <summary>
+    ''' A register travels high byte first: Combine_byte(rx_data(n), rx_data(n + 1)).
+    ''' </summary>
+    Public Function Combine_byte(ByVal high_byte As Byte, ByVal low_byte As Byte) As UInteger
+        Return (CUInt(high_byte) << 8) Or low_byte
+    End Function
+
+    ''' <summary>
+    ''' The reverse of Combine_byte: the high byte of the register value goes in the first byte out.
+    ''' </summary>
+    Public Sub Split_Int(ByVal value As UInteger, ByRef high_byte As Byte, ByRef low_byte As Byte)
+        high_byte = CByte((value >> 8) And &HFF)
+        low_byte = CByte(value And &HFF)
+    End Sub
+
 End Module

@@ -52,6 +52,9 @@ Partial Class FrmMain
     Friend WithEvents Timer3 As System.Windows.Forms.Timer
     Friend WithEvents Timer4 As System.Windows.Forms.Timer
     Friend WithEvents ContextMenuStrip1 As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents mnuCommWithThisDevice As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents UiButton2 As System.Windows.Forms.Button
+    Friend WithEvents Panel76 As System.Windows.Forms.Panel
     Friend WithEvents Timer5 As System.Windows.Forms.Timer
     Friend WithEvents Timer6 As System.Windows.Forms.Timer
     Friend WithEvents TimerX10 As System.Windows.Forms.Timer
