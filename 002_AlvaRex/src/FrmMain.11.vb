@@ -295,6 +295,43 @@ OpenError:
     End Sub
 
     ''' <summary>
+    ''' Reads the device code from registers 0 to 3 (eight characters) into Device_code and compares
+    ''' it with the codes of the expected model. Returns 1 when the connected relay is that model, 2
+    ''' when another relay answered, and 0 when no good reply came.
+    ''' </summary>
+    Private Function check_device_code(ByVal ParamArray codes() As String) As Integer
+        Dim tx_mess() As Byte = New Byte() {RelayAddress, &H3, &H0, &H0, &H0, &H4, &H0, &H0}
+
+        If SendSerialData(tx_mess) <> 1 Then Return 0
+        Device_code = ""
+        For i As Integer = 0 To 7
+            Device_code = Device_code & Chr(rx_data(CMD_START + i))
+        Next
+        If Array.IndexOf(codes, Device_code) >= 0 Then Return 1
+        Return 2
+    End Function
+
+    Private Function check_model_1_Iraq_Dorlaria() As Integer
+        Return check_device_code(OC_EF_RLY_code_Dorlaria, OC_EF_RLY_code_Iran)
+    End Function
+
+    Private Function check_model_X30() As Integer
+        Return check_device_code(OC_EF_RLY_96_code)
+    End Function
+
+    Private Function check_model_X20() As Integer
+        Return check_device_code(EF_RLY_96_code)
+    End Function
+
+    Private Function check_model_X10() As Integer
+        Return check_device_code(EF_RLY_X10_code)
+    End Function
+
+    Private Function check_model_MerCsELR() As Integer
+        Return check_device_code(ELR_LanreBex_code)
+    End Function
+
+    ''' <summary>
     ''' This follows the same sequence as the X30 read. It also fetches the version code, adjusts
     ''' the date-format list and the IRF group for the detected unit, and reads configuration block
     ''' 2.

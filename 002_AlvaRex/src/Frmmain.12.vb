@@ -630,4 +630,96 @@ L1:
 
     End Sub
 
+    ''' <summary>
+    ''' Five records of 32 bytes from offset 4, filling slots rec_no to rec_no + 4: year, month, day,
+    ''' hour, minute and the two-byte millisecond field as in the other layouts, then threshold,
+    ''' source, value, setting group and the IL1, IL2, IL3 and Io currents, two bytes each. The
+    ''' last eight bytes of each record are not read.
+    ''' </summary>
+    Private Sub Comm_to_FaultRCRD(ByVal rec_no As Integer)
+        Dim i As Integer
+        Dim b As Integer
+        For rec_index As Integer = 0 To 4
+            i = rec_index + rec_no
+            b = 4 + rec_index * 32
+            RCRD_Year(i) = rx_data(b)
+            RCRD_Month(i) = rx_data(b + 1)
+            RCRD_Day(i) = rx_data(b + 2)
+            RCRD_Hour(i) = rx_data(b + 3)
+            RCRD_Minute(i) = rx_data(b + 4)
+            RCRD_mSecond(i) = Combine_byte(rx_data(b + 5), rx_data(b + 6))
+            RCRD_Threshold(i) = Combine_byte(rx_data(b + 7), rx_data(b + 8))
+            RCRD_Source(i) = Combine_byte(rx_data(b + 9), rx_data(b + 10))
+            RCRD_value(i) = Combine_byte(rx_data(b + 11), rx_data(b + 12))
+            RCRD_Set_Grp(i) = Combine_byte(rx_data(b + 13), rx_data(b + 14))
+            RCRD_IL1_Value(i) = Combine_byte(rx_data(b + 15), rx_data(b + 16))
+            RCRD_IL2_Value(i) = Combine_byte(rx_data(b + 17), rx_data(b + 18))
+            RCRD_IL3_Value(i) = Combine_byte(rx_data(b + 19), rx_data(b + 20))
+            RCRD_I0_Value(i) = Combine_byte(rx_data(b + 21), rx_data(b + 22))
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Five records of 10 bytes from offset 3: the leakage magnitude in mA, one skipped byte, then
+    ''' year, month, day, hour, minute and the whole seconds, which the MerCs ELR views show without
+    ''' milliseconds.
+    ''' </summary>
+    Private Sub Comm_to_FaultRCRD_MerCsELR(ByVal rec_no As Integer)
+        Dim i As Integer
+        Dim b As Integer
+        For rec_index As Integer = 0 To 4
+            i = rec_index + rec_no
+            b = 3 + rec_index * 10
+            RCRD_value(i) = Combine_byte(rx_data(b), rx_data(b + 1))
+            RCRD_Year(i) = rx_data(b + 3)
+            RCRD_Month(i) = rx_data(b + 4)
+            RCRD_Day(i) = rx_data(b + 5)
+            RCRD_Hour(i) = rx_data(b + 6)
+            RCRD_Minute(i) = rx_data(b + 7)
+            RCRD_mSecond(i) = Combine_byte(rx_data(b + 8), rx_data(b + 9))
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' The status block read from register 0x0010, one register per value, high byte first:
+    ''' relay status, LED status, inputs, outputs, active group, thermal state, line frequency, the
+    ''' IL1, IL2, IL3 and Io currents, their maximum and average values, then the alarm and trip
+    ''' status and the leakage current that the X10 view shows.
+    ''' </summary>
+    Private Sub Comm_to_Status()
+        Dim v(21) As UInt32
+        For k As Integer = 0 To 21
+            v(k) = Combine_byte(rx_data(CMD_START + 2 * k), rx_data(CMD_START + 2 * k + 1))
+        Next
+        RlyStatus = v(0)
+        RlyLEDStatus = v(1)
+        InputStatus = v(2)
+        OutputStatus = v(3)
+        ActiveGroup = v(4)
+        ThermalState = v(5)
+        Line_Freq = v(6)
+        IL1 = v(7)
+        IL2 = v(8)
+        IL3 = v(9)
+        I0 = v(10)
+        IL1_Max = v(11)
+        IL2_Max = v(12)
+        IL3_Max = v(13)
+        I0_Max = v(14)
+        IL1_Avg = v(15)
+        IL2_Avg = v(16)
+        IL3_Avg = v(17)
+        I0_Avg = v(18)
+        AlarmStatus = v(19)
+        TripStatus = v(20)
+        LeakageCurr = v(21)
+    End Sub
+
+    ''' <summary>
+    ''' The relay has two setting groups, so the group shown is kept to 1 or 2.
+    ''' </summary>
+    Private Sub Check_status_Limits()
+        If ActiveGroup > 1 Then ActiveGroup = 1
+    End Sub
+
 End Class

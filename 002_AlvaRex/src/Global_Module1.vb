@@ -854,7 +854,8 @@ Partial Module Global_Module
     ''' Sends one request and waits for the relay's reply in rx_data and rx_count. The callers leave
     ''' the last two bytes zero: the Modbus CRC-16 goes there, low byte first. The reply is read by
     ''' polling the port until it is complete or Timer1 ends the wait. Returns 1 for a complete reply
-    ''' from the addressed relay to the same function with a good CRC, and 0 otherwise.
+    ''' from the addressed relay to the same function with a good CRC, 80 when the relay refuses the
+    ''' request with an exception reply, and 0 otherwise.
     ''' </summary>
     Public Function SendSerialData(ByVal tx_data() As Byte) As Integer
         Dim reply_len As Integer = 0
@@ -892,8 +893,14 @@ Partial Module Global_Module
             Loop
             Timer1.Stop()
 
-            If reply_len > 0 AndAlso rx_count >= reply_len AndAlso rx_data(0) = tx_data(0) AndAlso rx_data(1) = tx_data(1) Then
-                If CRC16(rx_data, reply_len - 2) = Combine_byte(rx_data(reply_len - 1), rx_data(reply_len - 2)) Then result = 1
+            If reply_len > 0 AndAlso rx_count >= reply_len AndAlso rx_data(0) = tx_data(0) Then
+                If CRC16(rx_data, reply_len - 2) = Combine_byte(rx_data(reply_len - 1), rx_data(reply_len - 2)) Then
+                    If rx_data(1) = tx_data(1) Then
+                        result = 1
+                    ElseIf rx_data(1) = (tx_data(1) Or &H80) Then
+                        result = 80
+                    End If
+                End If
             End If
         Catch ex As Exception
             result = 0
