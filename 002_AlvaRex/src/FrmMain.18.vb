@@ -455,7 +455,7 @@ err_label:
         ' read_index takes only 0 and 15; the display below walks 30 record slots.
         For read_index = 0 To 15 Step 15
 
-            rtn = Read_record(read_index)
+            rtn = Read_EventRecord(read_index)
             If rtn = False Then
                 GoTo err_label
             End If
@@ -913,4 +913,115 @@ err_label:
         Exit Sub
 
     End Sub
+
+    ''' <summary>
+    ''' Writes one command to the relay's command register 0x0100 with function 6, as the X30 and
+    ''' X20 routines above do: 0x04xx resets the thermal state, 0x05xx the maximum and average
+    ''' values, 0x0Axx deletes the alarm record in the low byte (0 for all), and 0x01xx trips the
+    ''' relay. While another exchange runs, the command waits in its request flag for the status
+    ''' tab's timer when auto update is on. The model is checked first, and the status is read
+    ''' again afterwards unless the timer is about to do it.
+    ''' </summary>
+    Private Sub Relay_Command(ByVal check_model As Func(Of Integer), ByVal command As UInteger, ByVal auto_update As CheckBox, _
+                              ByVal read_status As Action, ByVal ok_text As String, ByRef request As Integer)
+        Dim rtn As Boolean = False
+        Dim relaytype As Integer = 0
+        Dim reply As Integer = 0
+        Dim cnt As Integer
+
+        If ReEntry <> 0 Then
+            If auto_update.Checked Then
+                request = 1
+            End If
+            Exit Sub
+        End If
+
+        If OpenSerialPort() Then
+            bypass_auto_update = 1
+            FailCount = 0
+            For cnt = 0 To 5
+                reply = check_model()
+                If reply = 1 Then
+                    rtn = True
+                    Exit For
+                ElseIf reply = 2 Then
+                    relaytype = 1
+                    Exit For
+                End If
+            Next cnt
+
+            If rtn Then
+                rtn = False
+                For cnt = 0 To 5
+                    reply = SendSerialData(New Byte() {CType(RelayAddress, Byte), 6, &H1, &H0, CType(command >> 8, Byte), CType(command And &HFF, Byte), 0, 0})
+                    ' A return of 80 is the relay refusing the command.
+                    If reply = 1 Or reply = 80 Then
+                        rtn = True
+                        Exit For
+                    End If
+                Next
+            End If
+        End If
+
+        bypass_auto_update = 0
+        request = 0
+        If rtn = False Then
+            If relaytype = 1 Then
+                Show_Status1("Error! Wrong target relay!", 1)
+            Else
+                Show_Status1("Write Error", 1)
+            End If
+        ElseIf reply = 80 Then
+            If (command >> 8) = &HA Then
+                Show_Status1("Delete Record Failed", 1)
+            Else
+                Show_Status1("Write Error", 1)
+            End If
+        Else
+            If Not auto_update.Checked Then
+                read_status()
+            End If
+            Show_Status1(ok_text, 0)
+        End If
+    End Sub
+
+    Private Sub RstMaxAvg_MK2200L()
+        Relay_Command(AddressOf check_model_1_Iraq_Dorlaria, &H500, ctrAutoUpdate_MK2200L, AddressOf ReadStatus_MK2200L, "Reset Maximum && Average OK", ResetMaxAvgRq)
+    End Sub
+
+    Private Sub RstThml_MK2200L()
+        Relay_Command(AddressOf check_model_1_Iraq_Dorlaria, &H400, ctrAutoUpdate_MK2200L, AddressOf ReadStatus_MK2200L, "Reset Thermal OK", ResetThmlRq)
+    End Sub
+
+    Private Sub RstThml_X30()
+        Relay_Command(AddressOf check_model_X30, &H400, ctrAutoUpdate_X30, AddressOf ReadStatus_X30, "Reset Thermal OK", ResetThmlRq)
+    End Sub
+
+    ''' <summary>
+    ''' The low byte carries the 1-based grid row, as in ClearSelected_X30.
+    ''' </summary>
+    Private Sub ClearSelected_MK2200L()
+        If GridEX_AlarmRecMK2200L.CurrentRow Is Nothing Then
+            ClearSelectedRq = 0
+            Exit Sub
+        End If
+        Relay_Command(AddressOf check_model_1_Iraq_Dorlaria, &HA00UI + CUInt(GridEX_AlarmRecMK2200L.CurrentRow.RowIndex + 1), ctrAutoUpdate_MK2200L, AddressOf ReadStatus_MK2200L, "Delete 1 Record OK", ClearSelectedRq)
+    End Sub
+
+    Private Sub DeleteAllRCRD_MK2200L()
+        Relay_Command(AddressOf check_model_1_Iraq_Dorlaria, &HA00, ctrAutoUpdate_MK2200L, AddressOf ReadStatus_MK2200L, "Clear All Command Sent", DeleteAllRcrdRq)
+    End Sub
+
+    Private Sub ControlTrip_MK2200L()
+        Relay_Command(AddressOf check_model_1_Iraq_Dorlaria, &H100, ctrAutoUpdate_MK2200L, AddressOf ReadStatus_MK2200L, "Remote Trip Command Sent", ControlTripRq)
+    End Sub
+
+    Private Sub ControlTrip_X30()
+        Relay_Command(AddressOf check_model_X30, &H100, ctrAutoUpdate_X30, AddressOf ReadStatus_X30, "Remote Trip Command Sent", ControlTripRq)
+    End Sub
+
+    Private Sub ControlTrip_X20()
+        Relay_Command(AddressOf check_model_X20, &H100, ctrAutoUpdate_X20, AddressOf ReadStatus_X20, "Remote Trip Command Sent", ControlTripRq)
+    End Sub
+
 End Class

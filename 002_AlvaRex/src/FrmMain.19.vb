@@ -70,7 +70,7 @@ Partial Public Class FrmMain
         Force_read_rcrd = 0
         'Read record.
         For start_address = 0 To 15 Step 15
-            in_loop = Read_record(start_address)
+            in_loop = Read_EventRecord(start_address)
             If in_loop = False Then
                 GoTo Read_Err_
             End If

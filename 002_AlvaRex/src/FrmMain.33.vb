@@ -581,7 +581,7 @@ WRITE_GET_OUR:
         'get the recold
         For i = 0 To 15 Step 15
 
-            retValue = Read_record_MerCsELR(i)
+            retValue = Read_EventRecord_MerCsELR(i)
 
             If retValue = False Then GoTo READ_GET_OUT
 
@@ -634,6 +634,31 @@ READ_STOP_OUT:
             ctrAutoUpdate_MK2200L.Checked = False
         End If
     End Sub
+    ''' <summary>
+    ''' The seven status registers from 0x0010, high byte first: relay status, outputs, leakage
+    ''' current, the Io and tlo setting codes and the DIP switch setting. The seventh is not read.
+    ''' </summary>
+    Private Sub Comm_to_Status_MerCsELR()
+        RlyStatus = Combine_byte(rx_data(CMD_START), rx_data(CMD_START + 1))
+        OutputStatus = Combine_byte(rx_data(CMD_START + 2), rx_data(CMD_START + 3))
+        LeakageCurr = Combine_byte(rx_data(CMD_START + 4), rx_data(CMD_START + 5))
+        I0 = Combine_byte(rx_data(CMD_START + 6), rx_data(CMD_START + 7))
+        tlo = Combine_byte(rx_data(CMD_START + 8), rx_data(CMD_START + 9))
+        DIPSW_Setting = Combine_byte(rx_data(CMD_START + 10), rx_data(CMD_START + 11))
+    End Sub
+
+    Private Sub ClearSelected_MerCsELR()
+        If GridEX_AlarmRecMerCsELR.CurrentRow Is Nothing Then
+            ClearSelectedRq = 0
+            Exit Sub
+        End If
+        Relay_Command(AddressOf check_model_MerCsELR, &HA00UI + CUInt(GridEX_AlarmRecMerCsELR.CurrentRow.RowIndex + 1), ctrAutoUpdate_MerCsELR, AddressOf ReadStatus_MerCs_ELR, "Delete 1 Record OK", ClearSelectedRq)
+    End Sub
+
+    Private Sub DeleteAllRCRD_MerCsELR()
+        Relay_Command(AddressOf check_model_MerCsELR, &HA00, ctrAutoUpdate_MerCsELR, AddressOf ReadStatus_MerCs_ELR, "Clear All Command Sent", DeleteAllRcrdRq)
+    End Sub
+
     Private Sub FrmMain_MouseClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseClick
 
     End Sub

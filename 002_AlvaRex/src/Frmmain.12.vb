@@ -177,7 +177,7 @@ Partial Public Class FrmMain
 
         ' Runs with 0 and 15 only, reading two blocks of records that start at those slots.
         For status_timer_index = 0 To 15 Step 15
-            read_ok = Read_record(status_timer_index)
+            read_ok = Read_EventRecord(status_timer_index)
             If Not read_ok Then GoTo L0
         Next status_timer_index
 
