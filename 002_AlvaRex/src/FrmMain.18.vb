@@ -645,7 +645,7 @@ esc_label:
 
     End Sub
 
-    Private Sub btnRstMaxAvg_X30_Click(sender As Object, e As EventArgs)
+    Private Sub btnRstMaxAvg_X30_Click(sender As Object, e As EventArgs) Handles btnRstMaxAvg_X30.Click
         RstMaxAvg_X30()
     End Sub
 
@@ -983,6 +983,15 @@ err_label:
             End If
             Show_Status1(ok_text, 0)
         End If
+    End Sub
+
+    Private Sub btnDeleteSelectedRCRD_MK2200L_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDeleteSelectedRCRD_MK2200L.Click
+        ClearSelected_MK2200L()
+        enabledAlarmButton_MK2200L()
+    End Sub
+
+    Private Sub btnDeleteAllRCRD_MK2200L_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDeleteAllRCRD_MK2200L.Click
+        DeleteAllRCRD_MK2200L()
     End Sub
 
     Private Sub RstMaxAvg_MK2200L()

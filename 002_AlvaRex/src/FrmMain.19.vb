@@ -922,4 +922,162 @@ err_Disp_:
 
 #End Region
 
+#Region "X10 status"
+
+    Private Sub BtnUpdateStatus_X10_Click(sender As Object, e As EventArgs) Handles BtnUpdateStatus_X10.Click
+        If ReEntry = 0 Then
+            ReadStatus_X10()
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Reads the X10 status block and its alarm records as ReadStatus_X30 does for the X30. Three
+    ''' failed reads in a row, or a relay of another model, turn auto update off.
+    ''' </summary>
+    Private Sub ReadStatus_X10()
+        Static fail_cnt As Integer = 0
+        Dim relaytype As Integer = 0
+        Dim rtn As Boolean = False
+        Dim cnt As Integer
+        Dim Model As Integer
+
+        If OpenSerialPort() = False Then GoTo esc_label
+        FailCount = 0
+        Show_Status1("Reading from Relay...", 0)
+
+        For cnt = 0 To 5
+            Model = check_model_X10()
+            If Model = 1 Then
+                rtn = True
+                Exit For
+            ElseIf Model = 2 Then
+                relaytype = 1
+                Exit For
+            End If
+        Next cnt
+        If rtn = False Then
+            If relaytype = 1 Then GoTo esc_label
+            GoTo err_label
+        End If
+
+        rtn = False
+        For cnt = 0 To 5
+            If SendSerialData(New Byte() {CType(RelayAddress, Byte), 3, &H0, &H10, &H0, &H1F, 0, 0}) = 1 Then
+                rtn = True
+                Comm_to_Status()
+                Check_status_Limits()
+                Exit For
+            End If
+        Next
+        If rtn = False Then GoTo err_label
+
+        For cnt = 0 To 15 Step 15
+            If Read_EventRecord(cnt) = False Then GoTo err_label
+        Next
+        Check_RCRD_Limits()
+        RCRD_to_Display_X10()
+
+        If forcestop = 1 Then
+            forcestop = 0
+            Show_Status1("Read OK", 0)
+            Exit Sub
+        End If
+        Status_to_Display_X10()
+        Show_Status1("Read OK", 0)
+        fail_cnt = 0
+        Exit Sub
+
+err_label:
+        If forcestop = 1 Then
+            forcestop = 0
+            Show_Status1("Read OK", 0)
+            Exit Sub
+        End If
+        Show_Status1("Read Error", 1)
+        fail_cnt = fail_cnt + 1
+        If fail_cnt > 2 Then
+            ctrAutoUpdate_X10.Checked = False
+        End If
+        Exit Sub
+
+esc_label:
+        If forcestop = 1 Then
+            forcestop = 0
+            Show_Status1("Read OK", 0)
+            Exit Sub
+        End If
+        If relaytype = 1 Then
+            Show_Status1("Error! Wrong target relay!", 1)
+        Else
+            Show_Status1("Read Error", 1)
+        End If
+        ctrAutoUpdate_X10.Checked = False
+    End Sub
+
+    Private Sub ctrAutoUpdate_X10_CheckedChanged(sender As Object, e As EventArgs) Handles ctrAutoUpdate_X10.CheckedChanged
+        If ctrAutoUpdate_X10.Checked = True Then
+            TimerX10.Interval = ctrAutoUpdateInterval_X10.Value * 1000
+            TimerX10.Enabled = True
+            BtnUpdateStatus_X10.Enabled = False
+            ReadStatus_X10()
+            AutoUpdate = 1
+        Else
+            TimerX10.Enabled = False
+            BtnUpdateStatus_X10.Enabled = True
+            AutoUpdate = 0
+        End If
+        to_Write_Window_settings("AutoUpdate")
+    End Sub
+
+    Private Sub TimerX10_Tick(sender As Object, e As EventArgs) Handles TimerX10.Tick
+        If ClearSelectedRq <> 0 Then ClearSelected_X10()
+        If DeleteAllRcrdRq <> 0 Then DeleteAllRCRD_X10()
+
+        If bypass_auto_update = 0 Then
+            If ReEntry = 0 Then Call ReadStatus_X10()
+        End If
+    End Sub
+
+    Private Sub btnDeleteSelectedRCRD_X10_Click(sender As Object, e As EventArgs) Handles btnDeleteSelectedRCRD_X10.Click
+        ClearSelected_X10()
+    End Sub
+
+    Private Sub ClearSelected_X10()
+        If GridEX_AlarmRecX10.CurrentRow Is Nothing Then
+            ClearSelectedRq = 0
+            Exit Sub
+        End If
+        Relay_Command(AddressOf check_model_X10, &HA00UI + CUInt(GridEX_AlarmRecX10.CurrentRow.RowIndex + 1), ctrAutoUpdate_X10, AddressOf ReadStatus_X10, "Delete 1 Record OK", ClearSelectedRq)
+    End Sub
+
+    Private Sub btnDeleteAllRCRD_X10_Click(sender As Object, e As EventArgs) Handles btnDeleteAllRCRD_X10.Click
+        DeleteAllRCRD_X10()
+    End Sub
+
+    Private Sub DeleteAllRCRD_X10()
+        Relay_Command(AddressOf check_model_X10, &HA00, ctrAutoUpdate_X10, AddressOf ReadStatus_X10, "Clear All Command Sent", DeleteAllRcrdRq)
+    End Sub
+
+    Private Sub ctrSynTime_X10_CheckedChanged(sender As Object, e As EventArgs) Handles ctrSynTime_X10.CheckedChanged
+        SynTime = IIf(ctrSynTime_X10.Checked, 1, 0)
+        Write_Window_settings()
+    End Sub
+
+    Private Sub ctrSynTime_MK2200L_CheckedChanged(sender As Object, e As EventArgs) Handles ctrSynTime_MK2200L.CheckedChanged
+        SynTime = IIf(ctrSynTime_MK2200L.Checked, 1, 0)
+        Write_Window_settings()
+    End Sub
+
+    Private Sub ctrDateFormat_X10_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ctrDateFormat_X10.SelectedIndexChanged
+        DateFormat = ctrDateFormat_X10.SelectedIndex
+        show_date_time(ctrReadDate_X10, ctrReadTime_X10)
+    End Sub
+
+    Private Sub ctrTimeFormat_X10_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ctrTimeFormat_X10.SelectedIndexChanged
+        TimeFormat = ctrTimeFormat_X10.SelectedIndex
+        show_date_time(ctrReadDate_X10, ctrReadTime_X10)
+    End Sub
+
+#End Region
+
 End Class

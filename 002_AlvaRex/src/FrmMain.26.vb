@@ -121,7 +121,7 @@ Partial Public Class FrmMain
         ToolTip1.SetToolTip(Me.btnSynAllRelay_X20, "Click to broadcast (write address 0) PC date and time to all relays")
     End Sub
 
-    Private Sub btnSynAllRelay_X20_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSynAllRelay_X20.Click
+    Private Sub btnSynAllRelay_X20_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSynAllRelay_X20.Click, btnSynAllRelay_X10.Click
         Dim Low_byte As Byte
         Dim High_byte As Byte
         Dim errorcount As Integer = 0

@@ -129,7 +129,7 @@ Partial Public Class FrmMain
     Private Sub UiTab1_SelectedTabChanged(ByVal sender As System.Object, ByVal e As Janus.Windows.UI.Tab.TabEventArgs) Handles UiTab1.SelectedTabChanged
 
     End Sub
-    Private Sub GridEX1_FormattingRow(ByVal sender As System.Object, ByVal e As Janus.Windows.GridEX.RowLoadEventArgs)
+    Private Sub GridEX1_FormattingRow(ByVal sender As System.Object, ByVal e As Janus.Windows.GridEX.RowLoadEventArgs) Handles GridEX1.FormattingRow
         If e.Row.RowType = RowType.Record Then
             e.Row.Cells.Item("Records").ToolTipText = e.Row.Cells.Item("Records").Value.ToString()
         End If
@@ -645,6 +645,14 @@ READ_STOP_OUT:
         I0 = Combine_byte(rx_data(CMD_START + 6), rx_data(CMD_START + 7))
         tlo = Combine_byte(rx_data(CMD_START + 8), rx_data(CMD_START + 9))
         DIPSW_Setting = Combine_byte(rx_data(CMD_START + 10), rx_data(CMD_START + 11))
+    End Sub
+
+    Private Sub btnDeleteSelectedRCRD_MerCsELR_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDeleteSelectedRCRD_MerCsELR.Click
+        ClearSelected_MerCsELR()
+    End Sub
+
+    Private Sub btnDeleteAllRCRD_MerCsELR_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDeleteAllRCRD_MerCsELR.Click
+        DeleteAllRCRD_MerCsELR()
     End Sub
 
     Private Sub ClearSelected_MerCsELR()
