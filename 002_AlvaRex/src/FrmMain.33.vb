@@ -144,6 +144,23 @@ Partial Public Class FrmMain
         showDetailFaultRecord()
 
     End Sub
+    ''' <summary>
+    ''' Trips the relay of the status tab shown, after a confirmation whose default is Cancel. While
+    ''' another exchange runs, ControlTrip_ leaves the trip in ControlTripRq for the tab's timer.
+    ''' </summary>
+    Private Sub tsbRemoteTrip_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbRemoteTrip.Click
+        If MsgBox("Trip the relay?", MsgBoxStyle.OkCancel + MsgBoxStyle.DefaultButton2, "Confirm Remote Trip") <> MsgBoxResult.Ok Then
+            Exit Sub
+        End If
+        If UiTab1.TabPages("MK2200L_Status").Selected = True Then
+            ControlTrip_MK2200L()
+        ElseIf UiTab1.TabPages("X30_Status").Selected = True Then
+            ControlTrip_X30()
+        ElseIf UiTab1.TabPages("X20_Status").Selected = True Then
+            ControlTrip_X20()
+        End If
+    End Sub
+
     Private Sub tsbResetRelayPwd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbResetRelayPwd.Click
 
         Dim target As Integer
