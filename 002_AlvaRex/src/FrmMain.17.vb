@@ -529,6 +529,81 @@ Partial Public Class FrmMain
 
     End Sub
 
+    'MK2200L Output
+    ''' <summary>
+    ''' The inverse of Set_to_Output_MK2200L: what it shows from IRFYesNo and the Op1 to Op4
+    ''' settings is read back into them, so Output_to_Relay_MK2200L and save_file send what the
+    ''' screen shows.
+    ''' </summary>
+    Private Sub Output_to_Set_MK2200L()
+        '//IRF
+        If ctrIRFNo.Checked Then
+            IRFYesNo = 0
+        Else
+            IRFYesNo = 1
+        End If
+
+        '//Relay1 - Func and CBFP are constants for relay 1, so only the reset and the elements are
+        ' read. It has no TCS or Dmd box, so &H100 and &H200 keep their value.
+        Op1Rst = ctrOp1Rst_MK2200L.SelectedIndex
+        Op1Link = Link_from_Output_MK2200L(Op1Link, ctrOp1ILow_MK2200L, ctrOp1IHigh_MK2200L, ctrOp1IxHigh_MK2200L, ctrOp1EFLow_MK2200L, _
+            ctrOp1EFHigh_MK2200L, ctrOp1Thml_MK2200L, ctrOp1Aux1_MK2200L, ctrOp1Aux2_MK2200L, Nothing, Nothing, ctrOp1Control_MK2200L)
+
+        '//Relay2 to Relay4
+        Output_to_Set_Op_MK2200L(Op2Func, Op2Rst, Op2Link, Op2CBFP_Dly, Op2CBFP_InclAux, _
+            ctrOp2Func_MK2200L, ctrOp2Rst_MK2200L, ctrOp2CBFP_Dly_MK2200L, ctrOp2CBFP_InclAux_MK2200L, _
+            ctrOp2ILow_MK2200L, ctrOp2IHigh_MK2200L, ctrOp2IxHigh_MK2200L, ctrOp2EFLow_MK2200L, ctrOp2EFHigh_MK2200L, ctrOp2Thml_MK2200L, _
+            ctrOp2Aux1_MK2200L, ctrOp2Aux2_MK2200L, ctrOp2TCS_MK2200L, ctrOp2Dmd_MK2200L, ctrOp2Control_MK2200L)
+        Output_to_Set_Op_MK2200L(Op3Func, Op3Rst, Op3Link, Op3CBFP_Dly, Op3CBFP_InclAux, _
+            ctrOp3Func_MK2200L, ctrOp3Rst_MK2200L, ctrOp3CBFP_Dly_MK2200L, ctrOp3CBFP_InclAux_MK2200L, _
+            ctrOp3ILow_MK2200L, ctrOp3IHigh_MK2200L, ctrOp3IxHigh_MK2200L, ctrOp3EFLow_MK2200L, ctrOp3EFHigh_MK2200L, ctrOp3Thml_MK2200L, _
+            ctrOp3Aux1_MK2200L, ctrOp3Aux2_MK2200L, ctrOp3TCS_MK2200L, ctrOp3Dmd_MK2200L, ctrOp3Control_MK2200L)
+        Output_to_Set_Op_MK2200L(Op4Func, Op4Rst, Op4Link, Op4CBFP_Dly, Op4CBFP_InclAux, _
+            ctrOp4Func_MK2200L, ctrOp4Rst_MK2200L, ctrOp4CBFP_Dly_MK2200L, ctrOp4CBFP_InclAux_MK2200L, _
+            ctrOp4ILow_MK2200L, ctrOp4IHigh_MK2200L, ctrOp4IxHigh_MK2200L, ctrOp4EFLow_MK2200L, ctrOp4EFHigh_MK2200L, ctrOp4Thml_MK2200L, _
+            ctrOp4Aux1_MK2200L, ctrOp4Aux2_MK2200L, ctrOp4TCS_MK2200L, ctrOp4Dmd_MK2200L, ctrOp4Control_MK2200L)
+    End Sub
+
+    ''' <summary>
+    ''' One of relays 2 to 4. Function and reset are the list indexes, the CBFP delay is stored in
+    ''' hundredths (2.5 becomes 250) and Include Aux as 1 or 0.
+    ''' </summary>
+    Private Sub Output_to_Set_Op_MK2200L(ByRef Func As UInteger, ByRef Rst As UInteger, ByRef Link As UInteger, _
+        ByRef CBFP_Dly As UInteger, ByRef CBFP_InclAux As UInteger, _
+        ByVal ctrFunc As ComboBox, ByVal ctrRst As ComboBox, ByVal ctrCBFP_Dly As NumericUpDown, ByVal ctrCBFP_InclAux As CheckBox, _
+        ByVal ParamArray Elements() As CheckBox)
+        Func = ctrFunc.SelectedIndex
+        Rst = ctrRst.SelectedIndex
+        Link = Link_from_Output_MK2200L(Link, Elements)
+        CBFP_Dly = ctrCBFP_Dly.Value * 100
+        If ctrCBFP_InclAux.Checked Then
+            CBFP_InclAux = 1
+        Else
+            CBFP_InclAux = 0
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Each box sets or clears its own bit of the link word, in the order Set_to_Output_MK2200L
+    ''' reads them: &amp;H1 ILow, &amp;H2 IHigh, &amp;H4 IxHigh, &amp;H8 EFLow, &amp;H10 EFHigh,
+    ''' &amp;H20 Thml, &amp;H40 Aux1, &amp;H80 Aux2, &amp;H100 TCS, &amp;H200 Dmd, &amp;H400 Control. A
+    ''' box given as Nothing leaves its bit as it was, and so do all bits above &amp;H400.
+    ''' </summary>
+    Private Function Link_from_Output_MK2200L(ByVal Link As UInteger, ByVal ParamArray Elements() As CheckBox) As UInteger
+        Dim Bit As UInteger = &H1UL
+        For Each Element As CheckBox In Elements
+            If Element Is Nothing Then
+                ' No box for this bit on this relay.
+            ElseIf Element.Checked Then
+                Link = Link Or Bit
+            Else
+                Link = Link And Not Bit
+            End If
+            Bit = Bit << 1
+        Next
+        Return Link
+    End Function
+
 #End Region
 
 End Class
