@@ -261,6 +261,54 @@ err_label:
 
     End Sub
 
+    ''' <summary>
+    ''' VarStep for a CT primary (whole amperes, 1 to 10000): the step is 1 below 100, 5 from 100
+    ''' to 1000 and 50 above 1000, so ratings such as 125, 750 and 1250 stay reachable. At exactly
+    ''' 100 or 1000 the step depends on direction, so the next step goes to the right grid, and
+    ''' when the change came from arrow stepping (no key typed), leaving 100 or 1000 lands on the
+    ''' grid of the side it moves to: 100 stepped down gives 99, not 95, and 1000 stepped up gives
+    ''' 1050. An unchanged value counts as downward.
+    ''' </summary>
+    Private Sub CTStep(ByVal old_value As Integer, ByRef new_value As Integer, ByRef step_size As Integer)
+
+        If key_pressed = 0 Then
+            If (old_value = 100 Or old_value = 1000) And new_value <> old_value Then
+                If new_value < old_value Then
+                    new_value = old_value - CTGrid(old_value - 1)
+                Else
+                    new_value = old_value + CTGrid(old_value)
+                End If
+            End If
+        Else
+            key_pressed = 0
+        End If
+
+        If new_value > old_value Then
+            step_size = CTGrid(new_value)
+        Else
+            step_size = CTGrid(new_value - 1)
+        End If
+
+    End Sub
+
+    ''' <summary>
+    ''' Puts a CT primary on the step grid CTStep uses at that value, rounding half up: a typed 1234
+    ''' becomes 1250 and 152 becomes 150.
+    ''' </summary>
+    Private Sub StepRound(ByRef value As Integer)
+        Dim step_size As Integer = CTGrid(value)
+        value = ((value + step_size \ 2) \ step_size) * step_size
+    End Sub
+
+    ''' <summary>
+    ''' The CT primary step at a value: 1 below 100, 5 below 1000, 50 from 1000 up.
+    ''' </summary>
+    Private Function CTGrid(ByVal value As Integer) As Integer
+        If value < 100 Then Return 1
+        If value < 1000 Then Return 5
+        Return 50
+    End Function
+
     Private Sub ctrDmdYes_MK2200L_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctrDmdYes_MK2200L.CheckedChanged
 
         If ctrDmdYes_MK2200L.Checked = True Then
