@@ -272,6 +272,80 @@ Partial Public Class FrmMain
         End If
     End Sub
 
+    ''' <summary>
+    ''' Saves SynTime under the name the configuration page's reader restores it from: SynTime_X60
+    ''' for MK2200L, SynTime_X30 or SynTime_X20. No reader restores an X10 value, so none is
+    ''' written for it.
+    ''' </summary>
+    Private Sub Write_Window_settings()
+        Dim model As String = Window_settings_model()
+
+        If model = "X60" Or model = "X30" Or model = "X20" Then
+            WriteToRegistry(RegistryHive.CurrentUser, RegistryPath, "SynTime_" & model, CInt(SynTime))
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' The auto update check boxes and interval boxes call this on every change. The designer
+    ''' already sets the interval boxes while it builds the window, so nothing is written before
+    ''' the window is shown: the saved values are not overwritten by the designer's.
+    ''' </summary>
+    Private Sub to_Write_Window_settings(ByVal name As String)
+        If Me.Visible Then
+            Write_Window_settings_AutoUpdate(name)
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' AUTO_UPDATE saves AutoUpdate (1 or 0, as the check box handlers and StopAutoUpdate leave
+    ''' it) as AutoUpdate_ and the model; INTERVAL saves the page's interval box in seconds as
+    ''' AutoUpdateInterval_ and the model. Read_Window_setting_*_Status restore both.
+    ''' </summary>
+    Private Sub Write_Window_settings_AutoUpdate(ByVal name As String)
+        Dim model As String = Window_settings_model()
+        Dim ctrInterval As NumericUpDown
+
+        Select Case model
+            Case "X60"
+                ctrInterval = ctrAutoUpdateInterval_MK2200L
+            Case "X30"
+                ctrInterval = ctrAutoUpdateInterval_X30
+            Case "X20"
+                ctrInterval = ctrAutoUpdateInterval_X20
+            Case "X10"
+                ctrInterval = ctrAutoUpdateInterval_X10
+            Case Else
+                ' MerCs ELR and the record pages have no saved auto update.
+                Exit Sub
+        End Select
+
+        If name = AUTO_UPDATE Then
+            WriteToRegistry(RegistryHive.CurrentUser, RegistryPath, "AutoUpdate_" & model, AutoUpdate)
+        ElseIf name = INTERVAL Then
+            WriteToRegistry(RegistryHive.CurrentUser, RegistryPath, "AutoUpdateInterval_" & model, CSng(ctrInterval.Value))
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' The model part of the value names, from the tab that is shown (its status or its
+    ''' configuration page): "X60" for MK2200L, whose readers use the X60 names, then "X30", "X20"
+    ''' or "X10". Any other tab gives "". A page the tab holds under no such key is never shown.
+    ''' </summary>
+    Private Function Window_settings_model() As String
+        Dim page As Janus.Windows.UI.Tab.UITabPage
+
+        For Each model As String In New String() {"MK2200L", "X30", "X20", "X10"}
+            For Each key As String In New String() {model & "_Status", model & "_Config"}
+                page = UiTab1.TabPages(key)
+                If page IsNot Nothing AndAlso page.Selected Then
+                    If model = "MK2200L" Then Return "X60"
+                    Return model
+                End If
+            Next
+        Next
+        Return ""
+    End Function
+
 #End Region
 
 
