@@ -575,6 +575,15 @@ Partial Public Class FrmMain
         End If
     End Sub
     ''' <summary>
+    ''' Write access to the relay is the administrator's (access_level 0). The user password
+    ''' (access_level 1) allows viewing of relay settings only, which is why Enable_buttons_X10
+    ''' gives the write buttons back only at level 0. The relay asks no password over the serial
+    ''' line (its password can be reset to 0000 from here without one), so no frame is sent.
+    ''' </summary>
+    Private Function gotWriteAccess() As Boolean
+        Return (access_level = 0)
+    End Function
+    ''' <summary>
     ''' The buttons come back only at access level 0. At any other level they stay disabled after a
     ''' write. This also enables btnReadFrmRelay, which the disable routine never turns off.
     ''' </summary>
