@@ -597,6 +597,13 @@ A000:
     End Sub
 
     ''' <summary>
+    ''' Shows the serial settings in the status bar, e.g. "COM1, 9600, None, 1, Relay Address: 1".
+    ''' </summary>
+    Sub Show_Comm_setting()
+        StatusLabel2.Text = CommPort & ", " & BRATE(BaudRate) & ", " & PRITY_SHOW(Parity) & ", " & SBIT(StopBit) & ", Relay Address: " & RelayAddress
+    End Sub
+
+    ''' <summary>
     ''' Shows the outcome of an exchange in the status bar; a failure (status_read_comm_fault) in red.
     ''' </summary>
     Public Sub Show_Status1(ByVal msg As String, Optional ByVal status As Integer = status_read_comm)
