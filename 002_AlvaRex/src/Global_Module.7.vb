@@ -571,4 +571,55 @@ Partial Module Global_Module
         End Try
     End Sub
 
+    ''' <summary>
+    ''' Returns the admin password that PswdChange saves, or "" when there is none: FrmMain_Load
+    ''' then asks for no password.
+    ''' </summary>
+    Public Function read_password() As String
+        Return read_password_value("Build")
+    End Function
+
+    ''' <summary>
+    ''' Loads User_Pswd_option and allow_remote_trip as PswdOption saves them, and returns the user
+    ''' password that FrmPswdChangeUser saves, or the text that turns user login off when
+    ''' User_Pswd_option is 0.
+    ''' </summary>
+    Public Function read_user_password() As String
+        User_Pswd_option = read_password_value("Policy", 0)
+        allow_remote_trip = read_password_value("Format", 0)
+        If User_Pswd_option = 0 Then
+            Return "User_Password_Is_Being_Disabled_:)"
+        End If
+        Return read_password_value("version")
+    End Function
+
+    ''' <summary>
+    ''' Reads one value of the key where the passwords and their options are kept. A password is
+    ''' kept as bytes, a character a byte, and comes back as text; a missing value gives DefaultValue.
+    ''' </summary>
+    Private Function read_password_value(ByVal ValueName As String, Optional ByVal DefaultValue As Object = "") As Object
+        Dim sk1 As RegistryKey = Nothing
+        Dim value As Object = DefaultValue
+        Dim text As String = ""
+
+        Try
+            sk1 = Registry.CurrentUser.OpenSubKey("SOFTWARE\Microsoft\.NETFramework\Security", False)
+            If Not (sk1 Is Nothing) Then
+                value = sk1.GetValue(ValueName, DefaultValue)
+                sk1.Close()
+            End If
+        Catch ex As Exception
+            value = DefaultValue
+        End Try
+
+        If TypeOf value Is Byte() Then
+            For Each b As Byte In value
+                text = text & Chr(b)
+            Next
+            Return text
+        End If
+        Return value
+    End Function
+
+
 End Module
