@@ -244,6 +244,13 @@ WRITE_GET_OUR:
     Private Sub tsbHelp_ButtonClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbHelp.ButtonClick
 
     End Sub
+    Private Sub tsmAbout_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmAbout.Click
+        AboutBox.ShowDialog()
+    End Sub
+    Private Sub tsbCommSetting_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbCommSetting.Click
+        Frm_comm_setting.ShowDialog()
+        Show_Comm_setting()
+    End Sub
     Private Sub FrmMain_HelpRequested(ByVal sender As System.Object, ByVal hlpevent As System.Windows.Forms.HelpEventArgs) Handles Me.HelpRequested
 
     End Sub
