@@ -532,5 +532,94 @@ Partial Module Global_Module
 
     End Function
 
+    ''' <summary>
+    ''' Reads the serial settings that Frm_comm_setting saves under HKCU RegistryPath. A value that
+    ''' is missing or out of range keeps its default: the first port found (or COM1), 9600 baud, no
+    ''' parity, one stop bit and relay address 1.
+    ''' </summary>
+    Public Sub Read_Comm_setting()
+        Dim ports() As String = System.IO.Ports.SerialPort.GetPortNames()
+        Dim sk1 As RegistryKey = Nothing
+        Dim value As Integer
+
+        If ports.Length > 0 Then
+            CommPort = ports(0)
+        Else
+            CommPort = "COM1"
+        End If
+        BaudRate = Array.IndexOf(BRATE, 9600)
+        Parity = 0
+        StopBit = 0
+        RelayAddress = 1
+
+        Try
+            sk1 = Registry.CurrentUser.OpenSubKey(RegistryPath, False)
+            If Not (sk1 Is Nothing) Then
+                CommPort = sk1.GetValue("CommPort", CommPort)
+                value = sk1.GetValue("BaudRate", BaudRate)
+                If value >= 0 And value < BRATE.Length Then BaudRate = value
+                value = sk1.GetValue("Parity", Parity)
+                If value >= 0 And value < PRITY.Length Then Parity = value
+                value = sk1.GetValue("StopBit", StopBit)
+                If value >= 0 And value < SBIT.Length Then StopBit = value
+                value = sk1.GetValue("RelayAddress", RelayAddress)
+                If value >= 1 And value <= 247 Then RelayAddress = value
+                sk1.Close()
+            End If
+        Catch ex As Exception
+            ' A value of another kind leaves the defaults for what is not read yet.
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Returns the admin password that PswdChange saves, or "" when there is none: FrmMain_Load
+    ''' then asks for no password.
+    ''' </summary>
+    Public Function read_password() As String
+        Return read_password_value("Build")
+    End Function
+
+    ''' <summary>
+    ''' Loads User_Pswd_option and allow_remote_trip as PswdOption saves them, and returns the user
+    ''' password that FrmPswdChangeUser saves, or the text that turns user login off when
+    ''' User_Pswd_option is 0.
+    ''' </summary>
+    Public Function read_user_password() As String
+        User_Pswd_option = read_password_value("Policy", 0)
+        allow_remote_trip = read_password_value("Format", 0)
+        If User_Pswd_option = 0 Then
+            Return "User_Password_Is_Being_Disabled_:)"
+        End If
+        Return read_password_value("version")
+    End Function
+
+    ''' <summary>
+    ''' Reads one value of the key where the passwords and their options are kept. A password is
+    ''' kept as bytes, a character a byte, and comes back as text; a missing value gives DefaultValue.
+    ''' </summary>
+    Private Function read_password_value(ByVal ValueName As String, Optional ByVal DefaultValue As Object = "") As Object
+        Dim sk1 As RegistryKey = Nothing
+        Dim value As Object = DefaultValue
+        Dim text As String = ""
+
+        Try
+            sk1 = Registry.CurrentUser.OpenSubKey("SOFTWARE\Microsoft\.NETFramework\Security", False)
+            If Not (sk1 Is Nothing) Then
+                value = sk1.GetValue(ValueName, DefaultValue)
+                sk1.Close()
+            End If
+        Catch ex As Exception
+            value = DefaultValue
+        End Try
+
+        If TypeOf value Is Byte() Then
+            For Each b As Byte In value
+                text = text & Chr(b)
+            Next
+            Return text
+        End If
+        Return value
+    End Function
+
 
 End Module
