@@ -40,8 +40,7 @@ namespace Dorlaria.Common.Util
                 // The ProgID lookup allows late binding without a compile-time interop reference.
                 // If the program is not installed, the lookup or creation fails and the
                 // constructor throws.
-                Type objExcelApp = Type.GetTypeFromProgID("Excel.Application");
-                objApp = Activator.CreateInstance(objExcelApp);
+                objApp = Microsoft.VisualBasic.Interaction.CreateObject("Excel.Application");
 
                 // Maps 1 to 26 onto the column letters used to build cell addresses like "A1".
                 mHTable = new Hashtable();

@@ -289,7 +289,7 @@ namespace Dorlaria.Common.Util
                         (index = shortcut.IndexOf(SHIFT + CTRL + ALT)) != -1 ||
                         (index = shortcut.IndexOf(SHIFT + ALT + CTRL)) != -1)
             {
-                string key = shortcut.Substring(index + CTRL.Length + ALT.Length);
+                string key = shortcut.Substring(index + CTRL.Length + ALT.Length + SHIFT.Length);
                 return Keys.Shift | Keys.Control | Keys.Alt | getkey(key);
             }
             else

@@ -305,7 +305,7 @@ OpenError:
         If SendSerialData(tx_mess) <> 1 Then Return 0
         Device_code = ""
         For i As Integer = 0 To 7
-            Device_code = Device_code & Chr(rx_data(CMD_START + i))
+            Device_code = Device_code & Chr(rx_data(3 + i))
         Next
         If Array.IndexOf(codes, Device_code) >= 0 Then Return 1
         Return 2

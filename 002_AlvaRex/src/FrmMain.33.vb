@@ -659,16 +659,16 @@ READ_STOP_OUT:
         End If
     End Sub
     ''' <summary>
-    ''' The seven status registers from 0x0010, high byte first: relay status, outputs, leakage
-    ''' current, the Io and tlo setting codes and the DIP switch setting. The seventh is not read.
+    ''' The seven status registers from 0x0010, high byte first: relay status, outputs, the Io and
+    ''' tlo setting codes, the leakage current and the DIP switch setting. The seventh is not read.
     ''' </summary>
     Private Sub Comm_to_Status_MerCsELR()
-        RlyStatus = Combine_byte(rx_data(CMD_START), rx_data(CMD_START + 1))
-        OutputStatus = Combine_byte(rx_data(CMD_START + 2), rx_data(CMD_START + 3))
-        LeakageCurr = Combine_byte(rx_data(CMD_START + 4), rx_data(CMD_START + 5))
-        I0 = Combine_byte(rx_data(CMD_START + 6), rx_data(CMD_START + 7))
-        tlo = Combine_byte(rx_data(CMD_START + 8), rx_data(CMD_START + 9))
-        DIPSW_Setting = Combine_byte(rx_data(CMD_START + 10), rx_data(CMD_START + 11))
+        RlyStatus = Combine_byte(rx_data(3), rx_data(4))
+        OutputStatus = Combine_byte(rx_data(5), rx_data(6))
+        I0 = Combine_byte(rx_data(7), rx_data(8))
+        tlo = Combine_byte(rx_data(9), rx_data(10))
+        LeakageCurr = Combine_byte(rx_data(11), rx_data(12))
+        DIPSW_Setting = Combine_byte(rx_data(13), rx_data(14))
     End Sub
 
     Private Sub btnDeleteSelectedRCRD_MerCsELR_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDeleteSelectedRCRD_MerCsELR.Click

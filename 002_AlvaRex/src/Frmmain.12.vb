@@ -660,9 +660,8 @@ L1:
     End Sub
 
     ''' <summary>
-    ''' Five records of 10 bytes from offset 3: the leakage magnitude in mA, one skipped byte, then
-    ''' year, month, day, hour, minute and the whole seconds, which the MerCs ELR views show without
-    ''' milliseconds.
+    ''' Five records of 10 bytes from offset 3: year (low byte), month, day, hour, minute, the whole
+    ''' seconds, which the MerCs ELR views show without milliseconds, and the leakage magnitude in mA.
     ''' </summary>
     Private Sub Comm_to_FaultRCRD_MerCsELR(ByVal rec_no As Integer)
         Dim i As Integer
@@ -670,26 +669,26 @@ L1:
         For rec_index As Integer = 0 To 4
             i = rec_index + rec_no
             b = 3 + rec_index * 10
-            RCRD_value(i) = Combine_byte(rx_data(b), rx_data(b + 1))
-            RCRD_Year(i) = rx_data(b + 3)
-            RCRD_Month(i) = rx_data(b + 4)
-            RCRD_Day(i) = rx_data(b + 5)
-            RCRD_Hour(i) = rx_data(b + 6)
-            RCRD_Minute(i) = rx_data(b + 7)
-            RCRD_mSecond(i) = Combine_byte(rx_data(b + 8), rx_data(b + 9))
+            RCRD_Year(i) = rx_data(b + 1)
+            RCRD_Month(i) = rx_data(b + 2)
+            RCRD_Day(i) = rx_data(b + 3)
+            RCRD_Hour(i) = rx_data(b + 4)
+            RCRD_Minute(i) = rx_data(b + 5)
+            RCRD_mSecond(i) = Combine_byte(rx_data(b + 6), rx_data(b + 7))
+            RCRD_value(i) = Combine_byte(rx_data(b + 8), rx_data(b + 9))
         Next
     End Sub
 
     ''' <summary>
     ''' The status block read from register 0x0010, one register per value, high byte first:
-    ''' relay status, LED status, inputs, outputs, active group, thermal state, line frequency, the
-    ''' IL1, IL2, IL3 and Io currents, their maximum and average values, then the alarm and trip
-    ''' status and the leakage current that the X10 view shows.
+    ''' relay status, LED status, inputs, outputs, active group, thermal state, the IL1, IL2, IL3
+    ''' and Io currents, their maximum and average values, the line frequency, then the leakage
+    ''' current and the alarm and trip status that the X10 view shows.
     ''' </summary>
     Private Sub Comm_to_Status()
         Dim v(21) As UInt32
         For k As Integer = 0 To 21
-            v(k) = Combine_byte(rx_data(CMD_START + 2 * k), rx_data(CMD_START + 2 * k + 1))
+            v(k) = Combine_byte(rx_data(3 + 2 * k), rx_data(4 + 2 * k))
         Next
         RlyStatus = v(0)
         RlyLEDStatus = v(1)
@@ -697,22 +696,22 @@ L1:
         OutputStatus = v(3)
         ActiveGroup = v(4)
         ThermalState = v(5)
-        Line_Freq = v(6)
-        IL1 = v(7)
-        IL2 = v(8)
-        IL3 = v(9)
-        I0 = v(10)
-        IL1_Max = v(11)
-        IL2_Max = v(12)
-        IL3_Max = v(13)
-        I0_Max = v(14)
-        IL1_Avg = v(15)
-        IL2_Avg = v(16)
-        IL3_Avg = v(17)
-        I0_Avg = v(18)
-        AlarmStatus = v(19)
-        TripStatus = v(20)
-        LeakageCurr = v(21)
+        IL1 = v(6)
+        IL2 = v(7)
+        IL3 = v(8)
+        I0 = v(9)
+        IL1_Max = v(10)
+        IL2_Max = v(11)
+        IL3_Max = v(12)
+        I0_Max = v(13)
+        IL1_Avg = v(14)
+        IL2_Avg = v(15)
+        IL3_Avg = v(16)
+        I0_Avg = v(17)
+        Line_Freq = v(18)
+        LeakageCurr = v(19)
+        AlarmStatus = v(20)
+        TripStatus = v(21)
     End Sub
 
     ''' <summary>

@@ -841,10 +841,11 @@ Partial Module Global_Module
     Public TwoDecimal As String = "0.00"
 
     ''' <summary>
-    ''' A reply starts with the relay address, the function code and, for a read, the byte count, so
-    ''' its data begins at this index of rx_data.
+    ''' A read reply starts with the relay address, the function code and the byte count, so its
+    ''' first register is rx_data(3) and rx_data(4); a one-byte setting sits in the low byte, at this
+    ''' index.
     ''' </summary>
-    Public Const CMD_START As Integer = 3
+    Public Const CMD_START As Integer = 4
     ''' <summary>
     ''' Milliseconds Timer1 waits for a complete reply.
     ''' </summary>

@@ -22,3 +22,5 @@
 '
 <Assembly: System.Reflection.AssemblyVersion("1.0.0.0")>
 <Assembly: System.Reflection.AssemblyFileVersion("1.0.0.0")>
+
+<Assembly: System.Runtime.CompilerServices.InternalsVisibleTo("AlvaRex.Tests")>
