@@ -418,6 +418,29 @@ LABEL_STOP:
 
         End If
     End Sub
+    ''' <summary>
+    ''' Deletes the selected record of the records grid on the tab shown, as that grid's Delete
+    ''' Selected button does.
+    ''' </summary>
+    Private Sub ClearSelectedToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ClearSelectedToolStripMenuItem.Click
+        Select Case UiTab1.SelectedTab.Key
+            Case "FaultRecords"
+                DeleteSelectedRCRD_FaultRecords()
+            Case "EventRecords"
+                DeleteSelectedRCRD_EventRecords()
+            Case "MK2200L_Status"
+                btnDeleteSelectedRCRD_MK2200L_Click(sender, e)
+            Case "X30_Status"
+                btnDeleteSelectedRCRD_X30_Click(sender, e)
+            Case "X20_Status"
+                btnDeleteSelectedRCRD_X20_Click(sender, e)
+            Case "X10_Status"
+                btnDeleteSelectedRCRD_X10_Click(sender, e)
+            Case "MerCs_ELR_Status"
+                btnDeleteSelectedRCRD_MerCsELR_Click(sender, e)
+        End Select
+    End Sub
+
     Private Sub GridEX_AlarmRecMK2200L_MouseUp(sender As Object, e As MouseEventArgs) Handles GridEX_AlarmRecMK2200L.MouseUp
         If e.Button = Windows.Forms.MouseButtons.Right Then
 

@@ -9,9 +9,10 @@ Imports System.IO
 Friend Class RelayLink
     Implements IDisposable
 
-    Public Const Port As String = "/tmp/ttyAlvaRexTest"
-    Public Const DevicePort As String = "/tmp/ttyAlvaRexTestDev"
-    Public ReadOnly DumpFile As String = Path.Combine(Path.GetTempPath(), "alvarex-test-relay.txt")
+    ' Named for this process, so that test runs side by side do not share a line.
+    Public Shared ReadOnly Port As String = "/tmp/ttyAlvaRexTest" & Process.GetCurrentProcess().Id
+    Public Shared ReadOnly DevicePort As String = Port & "Dev"
+    Public ReadOnly DumpFile As String = Port & ".relay.txt"
     Private ReadOnly socat As Process
     Private ReadOnly relay As Process
 
@@ -30,11 +31,13 @@ Friend Class RelayLink
                 "--port", DevicePort, "--dump", DumpFile})) With {.UseShellExecute = False})
             Threading.Thread.Sleep(700)
         End If
-        CommPort = Port
-        BaudRate = 2
-        Parity = 0
-        StopBit = 0
-        RelayAddress = 1
+        ' Saved as the serial settings dialog saves them, since each page the program opens reads them.
+        For Each setting In {New KeyValuePair(Of String, Object)("CommPort", Port), New KeyValuePair(Of String, Object)("BaudRate", 2),
+                             New KeyValuePair(Of String, Object)("Parity", 0), New KeyValuePair(Of String, Object)("StopBit", 0),
+                             New KeyValuePair(Of String, Object)("RelayAddress", 1)}
+            WriteToRegistry(Microsoft.Win32.RegistryHive.CurrentUser, RegistryPath, setting.Key, setting.Value)
+        Next
+        Read_Comm_setting()
     End Sub
 
     ''' <summary>The registers the program has written, as the stand-in dumped them.</summary>
@@ -72,6 +75,7 @@ Friend Class RelayLink
 
     Public Sub Dispose() Implements IDisposable.Dispose
         If SerialPort1.IsOpen Then SerialPort1.Close()
+        StartTests.DeleteValues(RegistryPath, "CommPort", "BaudRate", "Parity", "StopBit", "RelayAddress")
         For Each p As Process In {relay, socat}
             If p IsNot Nothing AndAlso Not p.HasExited Then p.Kill()
             If p IsNot Nothing Then p.WaitForExit()

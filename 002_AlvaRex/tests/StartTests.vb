@@ -154,26 +154,43 @@ Public Class StartTests
     End Sub
 
     ''' <summary>
-    ''' The frame goes out with its Modbus CRC (01 03 00 00 00 04 carries 44 09), and with nothing
-    ''' answering the exchange ends when Timer1 runs out.
+    ''' The frame goes out with its Modbus CRC (01 03 00 00 00 04 carries 44 09); with nothing
+    ''' answering the exchange ends when Timer1 runs out; a reply with a bad CRC is refused and the
+    ''' same reply with its CRC (39 9B) is taken, its data in rx_data.
     ''' </summary>
     <Fact>
-    Public Sub SendSerialData_adds_the_CRC_and_gives_up_when_nothing_answers()
+    Public Sub SendSerialData_adds_the_CRC_times_out_and_checks_the_reply()
         UiThread.Run(Sub()
                          Using link As New RelayLink(), f As FrmMain = StartProgram()
                              Assert.True(f.OpenSerialPort())
-                             Using device As New FileStream(RelayLink.DevicePort, FileMode.Open, FileAccess.ReadWrite)
+                             Using device As New FileStream(RelayLink.DevicePort, FileMode.Open, FileAccess.ReadWrite, FileShare.ReadWrite, 1)
                                  Dim clock = Stopwatch.StartNew()
                                  Assert.Equal(0, SendSerialData(New Byte() {1, 3, 0, 0, 0, 4, 0, 0}))
                                  Assert.InRange(clock.ElapsedMilliseconds, REPLY_TIMEOUT - 50, REPLY_TIMEOUT * 4)
-                                 Dim sent(7) As Byte
-                                 Dim count As Integer = 0
-                                 Do While count < 8
-                                     count += device.Read(sent, count, 8 - count)
-                                 Loop
-                                 Assert.Equal(New Byte() {1, 3, 0, 0, 0, 4, &H44, &H9}, sent)
+                                 Assert.Equal(New Byte() {1, 3, 0, 0, 0, 4, &H44, &H9}, Receive(device))
+
+                                 For Each reply In {New Byte() {1, 3, 2, 0, &H2A, &H39, &H9C}, New Byte() {1, 3, 2, 0, &H2A, &H39, &H9B}}
+                                     Dim answer = Threading.Tasks.Task.Run(Sub()
+                                                                              Receive(device)
+                                                                              device.Write(reply, 0, reply.Length)
+                                                                              device.Flush()
+                                                                          End Sub)
+                                     Dim result As Integer = SendSerialData(New Byte() {1, 3, 0, 0, 0, 1, 0, 0})
+                                     answer.Wait()
+                                     Assert.Equal(If(reply(6) = &H9B, 1, 0), result)
+                                 Next
+                                 Assert.Equal(&H2A, rx_data(CMD_START))
                              End Using
                          End Using
                      End Sub)
     End Sub
+
+    Private Shared Function Receive(ByVal device As FileStream) As Byte()
+        Dim frame(7) As Byte
+        Dim count As Integer = 0
+        Do While count < 8
+            count += device.Read(frame, count, 8 - count)
+        Loop
+        Return frame
+    End Function
 End Class

@@ -33,6 +33,7 @@ Friend Module UiThread
         Dim done As New ManualResetEventSlim()
         queue.Add(Sub()
                       Try
+                          answered.Clear()
                           If poll Is Nothing Then
                               poll = New Windows.Forms.Timer With {.Interval = 50}
                               AddHandler poll.Tick, AddressOf AnswerDialogs
