@@ -639,8 +639,8 @@ READ_GET_OUT:
         ComFail = ComFail + 1
         'check if connection lost then stop Auto Update
         If (ComFail > 2) Then    ' Communication lost, force autoupdate off
-            ctrAutoUpdate_MK2200L.Checked = False
-            Timer1.Enabled = False
+            ctrAutoUpdate_MerCsELR.Checked = False
+            Timer7.Enabled = False
             AutoUpdate = 0
         End If
         Exit Sub
@@ -655,7 +655,7 @@ READ_STOP_OUT:
             Else
                 Show_Status1("Read Error", 1)
             End If
-            ctrAutoUpdate_MK2200L.Checked = False
+            ctrAutoUpdate_MerCsELR.Checked = False
         End If
     End Sub
     ''' <summary>

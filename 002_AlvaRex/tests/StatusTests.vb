@@ -78,6 +78,20 @@ Public Class StatusTests
                End Sub)
     End Sub
 
+    ''' <summary>A relay of another model on the line turns the MerCs ELR page's Auto Update off.</summary>
+    <Fact>
+    Public Sub MerCs_ELR_auto_update_stops_on_a_relay_of_another_model()
+        OnPage("X30", "GrpMK2200L", "MK2200L_Status",
+               Sub(f, link)
+                   f.UiTab1.TabPages("MerCs_ELR_Status").TabVisible = True
+                   f.UiTab1.TabPages("MerCs_ELR_Status").Selected = True
+                   f.ctrAutoUpdate_MerCsELR.Checked = True
+                   Assert.Equal("Error! Wrong target relay!", f.StatusLabel1.Text)
+                   Assert.False(f.ctrAutoUpdate_MerCsELR.Checked)
+                   Assert.False(f.Timer7.Enabled)
+               End Sub)
+    End Sub
+
     ''' <summary>Auto Update reads at once and again at each interval, until it is unchecked.</summary>
     <Fact>
     Public Sub Auto_update_repeats_the_read_at_the_interval()
