@@ -34,6 +34,8 @@ Friend Module UiThread
         queue.Add(Sub()
                       Try
                           answered.Clear()
+                          ' A message box no test expects is answered OK, so that it cannot hold the thread.
+                          Answer(DialogResult.OK)
                           If poll Is Nothing Then
                               poll = New Windows.Forms.Timer With {.Interval = 50}
                               AddHandler poll.Tick, AddressOf AnswerDialogs
