@@ -146,6 +146,19 @@ Public Class StatusTests
                End Sub)
     End Sub
 
+    ''' <summary>The X10 date and time formats redraw the clock read from the relay at once.</summary>
+    <Fact>
+    Public Sub X10_date_and_time_formats_redraw_the_relay_clock()
+        OnPage("X10", "GrpX10", "X10_Config",
+               Sub(f, link)
+                   f.btnReadFrmRelay.PerformClick()
+                   Assert.Equal({"09/08/2024", "04:15:40 PM"}, {f.ctrReadDate_X10.Text, f.ctrReadTime_X10.Text})
+                   f.ctrDateFormat_X10.SelectedIndex = 1
+                   f.ctrTimeFormat_X10.SelectedIndex = 1
+                   Assert.Equal({"08/09/2024", "16:15:40"}, {f.ctrReadDate_X10.Text, f.ctrReadTime_X10.Text})
+               End Sub)
+    End Sub
+
     ''' <summary>Sync sends the PC's clock to every relay (address 0), and the relay keeps it.</summary>
     <Fact>
     Public Sub Sync_time_broadcasts_the_clock()
