@@ -89,6 +89,10 @@ namespace Janus.Windows.UI.Tab
         {
             if (!visible)
             {
+                // Mono hands the focus of a removed page to the next control, and a tab control
+                // it leaves without pages then fails on being entered: the tab control takes it.
+                if (page.ContainsFocus)
+                    Focus();
                 base.TabPages.Remove(page);
                 return;
             }
