@@ -39,9 +39,9 @@ Partial Public Class FrmMain
         ' key_pressed is raised to 1 before each write that can fire a change event and dropped to
         ' 0 when the group is done. Keep that bracket around any write added here.
         key_pressed = 1
-        ' Sensitivity is held in thousandths and written as text, so 30 shows as 0.03 and 1500 as
-        ' 1.5. The Double becomes a string with the current culture's decimal separator.
-        cboSensitivity_G2_P1_X10.Text = Sensitivity_G2_P1 / 1000
+        ' Sensitivity is held in thousandths and written as the list's text, so 30 shows as 0.03 and
+        ' 1500 as 1.50. The number is formatted with the current culture's decimal separator.
+        cboSensitivity_G2_P1_X10.Text = Format(Sensitivity_G2_P1 / 1000, TwoDecimal)
         key_pressed = 1
         ' The delay is also in thousandths (2500 shows as 2.5). It is written through Text rather
         ' than Value, which avoids the exception Value raises for a number outside
@@ -83,7 +83,7 @@ Partial Public Class FrmMain
             ctrInTripResetAuto_G2_P2_X10.Checked = True
         End If
         key_pressed = 1
-        cboSensitivity_G2_P2_X10.Text = Sensitivity_G2_P2 / 1000
+        cboSensitivity_G2_P2_X10.Text = Format(Sensitivity_G2_P2 / 1000, TwoDecimal)
         key_pressed = 1
         nudTimeDelay_G2_P2_X10.Text = TimeDelay_G2_P2 / 1000
         If Alarm_G2_P2 = 0 Then
@@ -168,7 +168,7 @@ Partial Public Class FrmMain
             ctrInTripResetAuto_G1_P1_X10.Checked = True
         End If
         key_pressed = 1
-        cboSensitivity_G1_P1_X10.Text = Sensitivity_G1_P1 / 1000
+        cboSensitivity_G1_P1_X10.Text = Format(Sensitivity_G1_P1 / 1000, TwoDecimal)
         key_pressed = 1
         nudTimeDelay_G1_P1_X10.Text = TimeDelay_G1_P1 / 1000
         If Alarm_G1_P1 = 0 Then
@@ -208,7 +208,7 @@ Partial Public Class FrmMain
             ctrInTripResetAuto_G1_P2_X10.Checked = True
         End If
         key_pressed = 1
-        cboSensitivity_G1_P2_X10.Text = Sensitivity_G1_P2 / 1000
+        cboSensitivity_G1_P2_X10.Text = Format(Sensitivity_G1_P2 / 1000, TwoDecimal)
         key_pressed = 1
         nudTimeDelay_G1_P2_X10.Text = TimeDelay_G1_P2 / 1000
         If Alarm_G1_P2 = 0 Then
