@@ -189,8 +189,8 @@ Write_Output_Error:
         dataArray(2) = 2
         dataArray(3) = 113
         dataArray(4) = 0
-        dataArray(5) = 4
-        dataArray(6) = 8
+        dataArray(5) = 2
+        dataArray(6) = 4
         dataArray(8) = Op1Rst
         Split_Int(Op1Link, byteHI, byteLO)
         dataArray(9) = byteHI
