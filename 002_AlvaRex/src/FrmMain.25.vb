@@ -218,8 +218,12 @@ WRITE_ERROR:
         lblTCSDelay1Inp1_X30.Visible = False
         ctrIp1TCSDly_X30.Visible = False
         lbl_Sec1_2Inp1_X30.Visible = False
+        ctrIp1BlkILow_X30.Visible = False
+        ctrIp1BlkIHigh_X30.Visible = False
+        ctrIp1BlkIxHigh_X30.Visible = False
         ctrIp1BlkEFLow_X30.Visible = False
         ctrIp1BlkEFHigh_X30.Visible = False
+        ctrIp1BlkThml_X30.Visible = False
     End Sub
     Private Sub ctrIp1AuxTimer_X30_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles ctrIp1AuxTimer_X30.KeyPress
         key_pressed = 1
