@@ -167,8 +167,9 @@ Partial Module Global_Module
     End Function
 
     ''' <summary>
-    ''' Reads the older model's layout: 53 values, checked the same way as load_file. Returns 1 when
-    ''' loaded, 0 on a bad checksum or read error (a message is shown), and 2 when cancelled.
+    ''' Reads the layout written by save_file_X10: 46 values, checked the same way as load_file.
+    ''' Returns 1 when loaded, 0 on a bad checksum or read error (a message is shown), and 2 when
+    ''' cancelled.
     ''' </summary>
     Function load_file_X10() As Integer
 
@@ -189,9 +190,9 @@ Partial Module Global_Module
                 fileReader = My.Computer.FileSystem.OpenTextFileReader(openfilefile.FileName)
                 fileReader.ReadLine()
                 fileReader.ReadLine()
-                ' The older layout carries 53 values before its checksum, so buffer1 needs at
-                ' least 53 slots here.
-                For i As Integer = 0 To 52
+                ' save_file_X10 writes 46 values before its checksum, so buffer1 needs at least 46
+                ' slots here.
+                For i As Integer = 0 To 45
                     buffer1(i) = CUInt(fileReader.ReadLine)
                 Next
                 checksum_recover = CUInt(fileReader.ReadLine)
@@ -199,7 +200,7 @@ Partial Module Global_Module
                 fileReader.Close()
                 'calculate checksum
                 checksum_calculate = 0
-                For i As Integer = 0 To 52
+                For i As Integer = 0 To 45
                     checksum_calculate = checksum_calculate + buffer1(i)
                 Next
 
