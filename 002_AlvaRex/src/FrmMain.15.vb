@@ -349,6 +349,7 @@ Partial Public Class FrmMain
             save_X10()
         End If
     End Sub
+
     Private Sub save_X10()
         ' The form values must be copied into the setting variables before the file is written,
         ' because the write uses those variables.
@@ -420,12 +421,21 @@ Partial Public Class FrmMain
         LCDBrightness = ctrLCDBrightness_X30.SelectedIndex
         RstScroll = ctrRstScroll_X30.SelectedIndex
 
+        ' The demand alarm that Set_to_Configuration_X30 shows, stored as the MK2200L stores it.
+        DmdYesNo = IIf(ctrDmdNo_X30.Checked, &H0, &H1)
+        IdmdThreshold = ctrIdmdThreshold_X30.Value * 100
+        tIdmdDly = ctrtIdmdDly_X30.Value * 100
+
         CLPULevel = ctrCLPULevel_X30.Value
         ' Delays are stored in hundredths. For example, 1.5 becomes 150.
         CLPUDelay = ctrCLPUDelay_X30.Value * 100
 
-        ' CLPUElement is updated in place. Only bit 0x8 (EFLow) and bit 0x10 (EFHigh) are set or
-        ' cleared, and all other bits keep their earlier value.
+        ' CLPUElement is updated in place, one bit for each element box Set_to_Configuration_X30
+        ' shows: 0x1 ILow, 0x2 IHigh, 0x4 IxHigh, 0x8 EFLow, 0x10 EFHigh, 0x20 thermal.
+        CLPUElement = IIf(ctrCLPU_ILow_X30.Checked, CLPUElement Or &H1, CLPUElement And Not &H1)
+        CLPUElement = IIf(ctrCLPU_IHigh_X30.Checked, CLPUElement Or &H2, CLPUElement And Not &H2)
+        CLPUElement = IIf(ctrCLPU_IxHigh_X30.Checked, CLPUElement Or &H4, CLPUElement And Not &H4)
+        CLPUElement = IIf(ctrCLPU_Thermal_X30.Checked, CLPUElement Or &H20, CLPUElement And Not &H20)
         If (ctrCLPU_IEFLow_X30.Checked = True) Then
             CLPUElement = CLPUElement Or (&H8)
         Else
