@@ -153,6 +153,39 @@ A000:
         Enable_buttons_X10()
     End Sub
 
+    ''' <summary>
+    ''' Writes one part of the X10 settings, the part of the button clicked, on the terms
+    ''' WriteSettingToRelay_X10 writes them all: confirmed, on an open port and with write access.
+    ''' </summary>
+    Private Sub btnWriteSet_X10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnWriteConfSet_X10.Click, btnWriteProGrp1Set_X10.Click, btnWriteProGrp2Set_X10.Click, btnWriteInputSet_X10.Click, btnWriteOutputSet_X10.Click
+        Dim SetName As String
+        Dim Write_to_Relay As Func(Of Object)
+
+        If sender Is btnWriteConfSet_X10 Then
+            SetName = "Configuration" : Write_to_Relay = AddressOf Configuration_to_Relay_X10
+        ElseIf sender Is btnWriteProGrp1Set_X10 Then
+            SetName = "Protection Group 1" : Write_to_Relay = AddressOf Protection_G1_to_Relay_X10
+        ElseIf sender Is btnWriteProGrp2Set_X10 Then
+            SetName = "Protection Group 2" : Write_to_Relay = AddressOf Protection_G2_to_Relay_X10
+        ElseIf sender Is btnWriteInputSet_X10 Then
+            SetName = "Input" : Write_to_Relay = AddressOf Input_to_Relay_X10
+        Else
+            SetName = "Output" : Write_to_Relay = AddressOf Output_to_Relay_X10
+        End If
+
+        If Confirm_write_setting(SetName) = Microsoft.VisualBasic.MsgBoxResult.Ok Then
+            If OpenSerialPort() Then
+                If gotWriteAccess() Then
+                    Disble_buttons_X10()
+                    Write_to_Relay()
+                    Enable_buttons_X10()
+                Else
+                    Show_Status1("Write Error", 1)
+                End If
+            End If
+        End If
+    End Sub
+
     Private Sub WriteSettingToRelay_X20L()
         FailCount = 0
 
