@@ -564,6 +564,17 @@ Disp_:
         key_pressed = 1
     End Sub
 
+    ''' <summary>
+    ''' Steps and rounds the CT primaries as ctrECTPri_X30_ValueChanged does. Each box keeps its value
+    ''' from before the change in its Tag, where that handler keeps it in a Static.
+    ''' </summary>
+    Private Sub ctrCTPri_MK2200L_ValueChanged(sender As Object, e As EventArgs) Handles ctrLCTPri_MK2200L.ValueChanged, ctrECTPri_MK2200L.ValueChanged
+        Dim box As NumericUpDown = sender
+        CTStep(CInt(box.Tag), box.Value, box.Increment)
+        StepRound(box.Value)
+        box.Tag = box.Value
+    End Sub
+
     Private Sub ctrSynTime_MK2200L_MouseHover(sender As Object, e As EventArgs) Handles ctrSynTime_MK2200L.MouseHover
         ToolTip1.SetToolTip(Me.ctrSynTime_MK2200L, "Click to enable PC date and time to be written to relay when" + Chr(13) + "Write Configuration Settings or Write All Settings is clicked")
     End Sub
@@ -1076,6 +1087,37 @@ esc_label:
     Private Sub ctrTimeFormat_X10_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ctrTimeFormat_X10.SelectedIndexChanged
         TimeFormat = ctrTimeFormat_X10.SelectedIndex
         show_date_time(ctrReadDate_X10, ctrReadTime_X10)
+    End Sub
+
+    Private Sub ctrChangeGrp_X10_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ctrSettingGrp_X10.SelectedIndexChanged, ctrChangeGrp_X10.SelectedIndexChanged
+        ' As on the other models, the setting group can be chosen only when "Menu" changes it.
+        ctrSettingGrp_X10.Enabled = (ctrChangeGrp_X10.SelectedItem = "Menu")
+        Label82.Enabled = ctrSettingGrp_X10.Enabled
+    End Sub
+
+    ''' <summary>
+    ''' Shows the fields of the input type chosen, as Set_to_Input_X10 shows those of the type read:
+    ''' the contacts that Trip Reset resets, the timer delay of AUX1.
+    ''' </summary>
+    Private Sub ctrIp1Type_X10_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ctrIp1Type_X10.SelectedIndexChanged
+        Dim trip_reset As Boolean = (ctrIp1Type_X10.SelectedIndex = 1)
+        ctrIp1Trip_X10.Visible = trip_reset
+        ctrIp1Alarm_X10.Visible = trip_reset
+        ctrIp1OutputContact_X10.Visible = trip_reset
+        lblTimerDelay_X10.Visible = (ctrIp1Type_X10.SelectedIndex = 6)
+        ctrIp1TimerDelay_X10.Visible = lblTimerDelay_X10.Visible
+    End Sub
+
+    ''' <summary>
+    ''' Steps the X10 delays as the input delays of the other models are stepped. Each box keeps its
+    ''' value from before the change in its Tag, where those handlers keep it in a Static.
+    ''' </summary>
+    Private Sub nudTimeDelay_X10_ValueChanged(sender As Object, e As EventArgs) Handles nudTimeDelay_G1_P1_X10.ValueChanged, nudTimeDelay_G1_P2_X10.ValueChanged, _
+            nudTimeDelay_G2_P1_X10.ValueChanged, nudTimeDelay_G2_P2_X10.ValueChanged, ctrIp1TCSDelay_X10.ValueChanged, ctrIp1TimerDelay_X10.ValueChanged
+        Dim box As NumericUpDown = sender
+        VarStep(CSng(box.Tag), box.Value, box.Increment)
+        box.DecimalPlaces = DecimalPoint(box.Value)
+        box.Tag = box.Value
     End Sub
 
 #End Region

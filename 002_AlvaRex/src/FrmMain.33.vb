@@ -126,6 +126,44 @@ Partial Public Class FrmMain
         End If
 
     End Sub
+
+    ''' <summary>
+    ''' Enables or disables, all at once, the fields that go with a Yes/No choice, as the group 2
+    ''' handlers above do one by one.
+    ''' </summary>
+    Private Sub Enable_fields(ByVal on_off As Boolean, ByVal ParamArray fields() As Control)
+        For Each field As Control In fields
+            field.Enabled = on_off
+        Next
+    End Sub
+
+    Private Sub ctrILowYes_G1_X30_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctrILowYes_G1_X30.CheckedChanged
+        Enable_fields(ctrILowYes_G1_X30.Checked, lblThreshold1_Grp1_X30, ctrILowThreshold_G1_X30, lbl_xlnGrp1_X30, lblDelayTypeGrp1_X30, ctrILowDlyType_G1_X30, _
+                      lblIDMTCurveGrp1_X30, ctrILowIDMTCurve_G1_X30, lbl_ktlGrp1_X30, ctrILowTms_G1_X30, lbl_tlGrp1_X30, ctrILowDly_G1_X30, lbl_secGrp1_X30)
+        ' With the stage on, the curve or the fixed delay follows the delay type.
+        ShowHideILow_G1_X30()
+    End Sub
+    Private Sub ctrILowDlyType_G1_X30_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctrILowDlyType_G1_X30.SelectedIndexChanged
+        ShowHideILow_G1_X30()
+    End Sub
+    Private Sub ctrILowDlyType_G2_X30_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctrILowDlyType_G2_X30.SelectedIndexChanged
+        ShowHideILow_G2_X30()
+    End Sub
+    Private Sub ctrIHighYes_G1_X30_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctrIHighYes_G1_X30.CheckedChanged
+        Enable_fields(ctrIHighYes_G1_X30.Checked, lblThreshold3Grp1_X30, ctrIHighThreshold_G1_X30, lbl_xln3Grp1_X30, lbl_tl3Grp1_X30, ctrIHighDly_G1_X30, lbl_sec3Grp1_X30)
+    End Sub
+    Private Sub ctrIxHighYes_G1_X30_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctrIxHighYes_G1_X30.CheckedChanged
+        Enable_fields(ctrIxHighYes_G1_X30.Checked, lblSampleGrp1_X30, ctrIxHighSample_G1_X30, lblThreshold4Grp1_X30, ctrIxHighThreshold_G1_X30, _
+                      lbl_xln4Grp1_X30, lbl_tl4Grp1_X30, ctrIxHighDly_G1_X30, lbl_sec4Grp1_X30)
+    End Sub
+    Private Sub ctrThmlYes_G1_X30_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctrThmlYes_G1_X30.CheckedChanged
+        Enable_fields(ctrThmlYes_G1_X30.Checked, lbl_ThetaGrp1_X30, lblThreshold5Grp1_X30, ctrThmlThreshold_G1_X30, lbl_xln5Grp1_X30, _
+                      lbl_TGrp1_X30, lbl_Theta1Grp1_X30, ctrThml_T_G1_X30, lblMinGrp1_X30, lbl_kGrp1_X30, ctrThml_k_G1_X30, lblTheta2Grp1_X30, _
+                      lblTrpGrp1_X30, ctrThml_Trip_G1_X30, lblPercentageGrp1_X30, lblTheta3Grp1_X30, lblAlarmGrp1_X30, ctrThml_Alrm_G1_X30, lblPercentage1Grp1_X30)
+    End Sub
+    Private Sub ctrDmdYes_X30_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctrDmdYes_X30.CheckedChanged
+        Enable_fields(ctrDmdYes_X30.Checked, lbl_ldemand_X30, ctrIdmdThreshold_X30, lbl_xln_X30, lbl_tldemand_X30, ctrtIdmdDly_X30, lbl_sec_X30)
+    End Sub
     Private Sub UiTab1_SelectedTabChanged(ByVal sender As System.Object, ByVal e As Janus.Windows.UI.Tab.TabEventArgs) Handles UiTab1.SelectedTabChanged
 
     End Sub
