@@ -350,6 +350,95 @@ Partial Public Class FrmMain
         End If
     End Sub
 
+    ''' <summary>
+    ''' Loads a setting file into the model on the selected tab, the way tsbSave_Click saves it. The
+    ''' values are held to their limits and shown as a read from the relay shows them; a refused or
+    ''' cancelled file leaves the tab as it was.
+    ''' </summary>
+    Private Sub tsbLoad_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbLoad.Click
+        If (UiTab1.TabPages.Item("MK2200L_Config").Selected) Then
+            If load_file() = 1 Then
+                check_setting_limits_MK2200L()
+                Set_to_Configuration_MK2200L()
+                Set_to_Protection_G1_MK2200L()
+                Set_to_Protection_G2_MK2200L()
+                Set_to_Input_MK2200L()
+                Set_to_Output_MK2200L()
+            End If
+        ElseIf (UiTab1.TabPages.Item("X30_Config").Selected) Then
+            If load_file() = 1 Then
+                check_setting_limits_X30()
+                Set_to_Configuration_X30()
+                Set_to_Protection_G1_X30()
+                Set_to_Protection_G2_X30()
+                Set_to_Input_X30()
+                Set_to_Output_X30()
+            End If
+        ElseIf (UiTab1.TabPages.Item("X20_Config").Selected) Then
+            If load_file() = 1 Then
+                check_setting_limits_X20()
+                Set_to_Configuration_X20()
+                Set_to_Protection_G1_X20()
+                Set_to_Protection_G2_X20()
+                Set_to_Input_X20()
+                Set_to_Output_X20()
+            End If
+        ElseIf (UiTab1.TabPages.Item("X10_Config").Selected) Then
+            If load_file_X10() = 1 Then
+                check_setting_limits_X10()
+                Set_to_Configuration_X10()
+                Set_to_Protection_G1_X10()
+                Set_to_Protection_G2_X10()
+                Set_to_Input_X10()
+                Set_to_Output_X10()
+            End If
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Exports to Excel what the selected tab shows: a configuration tab's settings, taken from its
+    ''' fields as tsbSave_Click takes them, or the grid of records on a records tab.
+    ''' </summary>
+    Private Sub tsbExportToExcel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbExportToExcel.Click
+        Try
+            If (UiTab1.TabPages.Item("MK2200L_Config").Selected) Then
+                Configuration_to_Set_MK2200L()
+                Protection_G1_to_Set_MK2200L()
+                Protection_G2_to_Set_MK2200L()
+                Input_to_Set_MK2200L()
+                Output_to_Set_MK2200L()
+                saveToExcel_MK2200L()
+            ElseIf (UiTab1.TabPages.Item("X30_Config").Selected) Then
+                Configuration_to_Set_X30()
+                Protection_G1_to_Set_X30()
+                Protection_G2_to_Set_X30()
+                Input_to_Set_X30()
+                Output_to_Set_X30()
+                saveToExcel_X30()
+            ElseIf (UiTab1.TabPages.Item("X20_Config").Selected) Then
+                Configuration_to_Set_X20()
+                Protection_G1_to_Set_X20()
+                Protection_G2_to_Set_X20()
+                Input_to_Set_X20()
+                Output_to_Set_X20()
+                saveToExcel_X20()
+            ElseIf (UiTab1.TabPages.Item("X10_Config").Selected) Then
+                Configuration_to_Set_X10()
+                Protection_G1_to_Set_X10()
+                Protection_G2_to_Set_X10()
+                Input_to_Set_X10()
+                Output_to_Set_X10()
+                saveToExcel_X10()
+            ElseIf (UiTab1.TabPages.Item("FaultRecords").Selected) Then
+                Call New ExcelExporter().ExportToExcel(GridEX1)
+            ElseIf (UiTab1.TabPages.Item("EventRecords").Selected) Then
+                Call New ExcelExporter().ExportToExcel(GridEX3)
+            End If
+        Catch ex As Exception
+            ' ExcelExporter says in its message what failed: no Excel, or no record to export.
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation)
+        End Try
+    End Sub
     Private Sub save_X10()
         ' The form values must be copied into the setting variables before the file is written,
         ' because the write uses those variables.

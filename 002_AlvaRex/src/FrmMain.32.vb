@@ -41,6 +41,21 @@ Partial Public Class FrmMain
     Private alarm_LED As Integer
 
     ''' <summary>
+    ''' Writes the records shown to a file. X10 records go through the X10 writers, told apart as
+    ''' the record readers tell them, by asking the relay's model; the X10 status tab shows only X10
+    ''' records. There is a fault writer for the X10 only.
+    ''' </summary>
+    Private Sub tsbExportRecords_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbExportRecords.Click, ExportRecordsToolStripMenuItem.Click
+        If UiTab1.TabPages("FaultRecords").Selected Then
+            If check_model_X10() = 1 Then writeToFile_FaultRecords_X10()
+        ElseIf UiTab1.TabPages("X10_Status").Selected OrElse (UiTab1.TabPages("EventRecords").Selected AndAlso check_model_X10() = 1) Then
+            writeToFile_EventRecords_X10()
+        Else
+            writeToFile_EventRecords()
+        End If
+    End Sub
+
+    ''' <summary>
     ''' Each used record slot goes to RTF when the chosen name ends in "rtf" and to plain text
     ''' otherwise. The result is then reported through Show_Status1.
     ''' </summary>
