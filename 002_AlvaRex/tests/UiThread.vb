@@ -77,6 +77,20 @@ Friend Module UiThread
                                     End Sub)
     End Sub
 
+    ''' <summary>
+    ''' Answers every file dialog from now on as a user would: Mono's SaveFileDialog and
+    ''' OpenFileDialog show a DialogForm; the file name goes in its name box and its Save or Open
+    ''' button is pressed.
+    ''' </summary>
+    Public Sub AnswerFile(ByVal fileName As String)
+        WhenShown("DialogForm", Sub(form)
+                                    Dim flags As BindingFlags = BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance
+                                    Dim dialog As Object = form.GetType().GetField("owner", flags).GetValue(form)
+                                    CType(GetType(FileDialog).GetField("fileNameComboBox", flags).GetValue(dialog), ComboBox).Text = fileName
+                                    CType(GetType(FileDialog).GetField("openSaveButton", flags).GetValue(dialog), Button).PerformClick()
+                                End Sub)
+    End Sub
+
     Private Sub AnswerDialogs(ByVal sender As Object, ByVal e As EventArgs)
         ' A modal dialog is hidden, not disposed, when it closes, and may be shown again.
         answered.RemoveWhere(Function(x) Not x.Visible)
