@@ -10,9 +10,7 @@ namespace Janus.Windows.Common
 {
     public enum VisualStyle
     {
-        Standard,
-        Office2003,
-        Office2007
+        Office2003
     }
 
     /// <summary>A colour scheme: it only holds the colours the designer gives it.</summary>
@@ -43,10 +41,6 @@ namespace Janus.Windows.Common
     public class VisualStyleManager : Component
     {
         private readonly Collection<JanusColorScheme> colorSchemes = new Collection<JanusColorScheme>();
-
-        public VisualStyleManager()
-        {
-        }
 
         public VisualStyleManager(IContainer container)
         {

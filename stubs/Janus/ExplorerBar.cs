@@ -12,14 +12,11 @@ namespace Janus.Windows.ExplorerBar
 {
     public enum TriState
     {
-        Default,
-        False,
-        True
+        False
     }
 
     public enum VisualStyle
     {
-        Standard,
         Office2007,
         Office2010,
         Windows7
@@ -27,21 +24,17 @@ namespace Janus.Windows.ExplorerBar
 
     public enum HeaderRoundCorners
     {
-        None,
         Both
     }
 
     public enum BackgroundThemeStyle
     {
-        None,
         HorizontalGradientFourColors
     }
 
-    public delegate void ItemEventHandler(object sender, ItemEventArgs e);
-
     public class ItemEventArgs : EventArgs
     {
-        public ItemEventArgs(ExplorerBarItem item)
+        internal ItemEventArgs(ExplorerBarItem item)
         {
             Item = item;
         }
@@ -80,8 +73,6 @@ namespace Janus.Windows.ExplorerBar
         private readonly VisualStyleAreas visualStyleAreas = new VisualStyleAreas();
         private Font headerFont;
         private bool initializing;
-        private int topMargin = 10;
-        private int groupSeparation = 15;
 
         public ExplorerBar()
         {
@@ -93,32 +84,18 @@ namespace Janus.Windows.ExplorerBar
             AutoScroll = true;
         }
 
-        public event ItemEventHandler ItemClick;
+        public event EventHandler<ItemEventArgs> ItemClick;
 
         public KeyedList<ExplorerBarGroup> Groups
         {
             get { return groups; }
         }
 
-        public int TopMargin
-        {
-            get { return topMargin; }
-            set
-            {
-                topMargin = value;
-                Relayout();
-            }
-        }
+        /// <summary>The space above the first group (set, like GroupSeparation, before EndInit lays the bar out).</summary>
+        public int TopMargin { get; set; }
 
-        public int GroupSeparation
-        {
-            get { return groupSeparation; }
-            set
-            {
-                groupSeparation = value;
-                Relayout();
-            }
-        }
+        /// <summary>The space under each visible group.</summary>
+        public int GroupSeparation { get; set; }
 
         public FormatStyle BackgroundFormatStyle
         {
@@ -182,31 +159,28 @@ namespace Janus.Windows.ExplorerBar
             if (!backgroundFormatStyle.BackColor.IsEmpty)
                 BackColor = backgroundFormatStyle.BackColor;
             int width = Math.Max(ClientSize.Width - 2 * SideMargin, 10);
-            int y = topMargin + AutoScrollPosition.Y;
+            int y = TopMargin + AutoScrollPosition.Y;
             if (headerFont == null)
                 headerFont = new Font(Font, FontStyle.Bold);
             foreach (ExplorerBarGroup group in groups)
             {
                 group.Header.Font = headerFont;
-                Place(group.Header, group.Visible, group.Text, groupsStateStyles.FormatStyle, ref y, width, Font.Height + 10);
+                Place(group.Header, group.Visible, groupsStateStyles.FormatStyle, ref y, width, Font.Height + 10);
                 foreach (ExplorerBarItem item in group.Items)
                 {
-                    Label label = item.Label;
-                    label.Image = item.Picture;
-                    toolTip.SetToolTip(label, item.ToolTipText);
-                    Place(label, group.Visible && group.Expanded, item.Text, itemsStateStyles.FormatStyle, ref y, width, Math.Max(Font.Height, 16) + 8);
+                    toolTip.SetToolTip(item.Label, item.ToolTipText);
+                    Place(item.Label, group.Visible && group.Expanded, itemsStateStyles.FormatStyle, ref y, width, Math.Max(Font.Height, 16) + 8);
                 }
                 if (group.Visible)
-                    y += groupSeparation;
+                    y += GroupSeparation;
             }
         }
 
-        private void Place(Label label, bool visible, string text, FormatStyle style, ref int y, int width, int height)
+        private void Place(Label label, bool visible, FormatStyle style, ref int y, int width, int height)
         {
             if (label.Parent != this)
                 Controls.Add(label);
             label.Visible = visible;
-            label.Text = text;
             if (!style.BackColor.IsEmpty)
                 label.BackColor = style.BackColor;
             if (!style.ForeColor.IsEmpty)
@@ -242,7 +216,6 @@ namespace Janus.Windows.ExplorerBar
     {
         private readonly KeyedList<ExplorerBarItem> items;
         private readonly Label header = new Label();
-        private string text = "";
         private bool visible = true;
         private bool expanded = true;
 
@@ -264,14 +237,11 @@ namespace Janus.Windows.ExplorerBar
             get { return items; }
         }
 
+        /// <summary>The header's text.</summary>
         public string Text
         {
-            get { return text; }
-            set
-            {
-                text = value;
-                Changed();
-            }
+            get { return header.Text; }
+            set { header.Text = value; }
         }
 
         public bool Visible
@@ -318,11 +288,8 @@ namespace Janus.Windows.ExplorerBar
     {
         private readonly ItemLabel label = new ItemLabel();
         private readonly StateStyles stateStyles = new StateStyles();
-        private string text = "";
         private string toolTipText = "";
         private Icon icon;
-        private Image image;
-        private Image iconPicture;
 
         public ExplorerBarItem()
         {
@@ -334,6 +301,8 @@ namespace Janus.Windows.ExplorerBar
         }
 
         public string Key { get; set; }
+
+        /// <summary>Held only.</summary>
         public Shortcut Shortcut { get; set; }
 
         public StateStyles StateStyles
@@ -341,45 +310,41 @@ namespace Janus.Windows.ExplorerBar
             get { return stateStyles; }
         }
 
+        /// <summary>The label's text.</summary>
         public string Text
         {
-            get { return text; }
-            set
-            {
-                text = value;
-                Changed();
-            }
+            get { return label.Text; }
+            set { label.Text = value; }
         }
 
+        /// <summary>Given to the bar's tooltip when it lays the item out.</summary>
         public string ToolTipText
         {
             get { return toolTipText; }
             set
             {
                 toolTipText = value;
-                Changed();
+                if (Group != null)
+                    Group.Changed();
             }
         }
 
+        /// <summary>Shown before the text, as the label's picture.</summary>
         public Icon Icon
         {
             get { return icon; }
             set
             {
                 icon = value;
-                iconPicture = value == null ? null : value.ToBitmap();
-                Changed();
+                label.Image = value == null ? null : value.ToBitmap();
             }
         }
 
+        /// <summary>Shown before the text, as the label's picture.</summary>
         public Image Image
         {
-            get { return image; }
-            set
-            {
-                image = value;
-                Changed();
-            }
+            get { return label.Image; }
+            set { label.Image = value; }
         }
 
         internal ExplorerBarGroup Group { get; set; }
@@ -387,18 +352,6 @@ namespace Janus.Windows.ExplorerBar
         internal Label Label
         {
             get { return label; }
-        }
-
-        /// <summary>The picture shown before the text: the Image, else the Icon.</summary>
-        internal Image Picture
-        {
-            get { return image ?? iconPicture; }
-        }
-
-        private void Changed()
-        {
-            if (Group != null)
-                Group.Changed();
         }
 
         /// <summary>A label that draws its image in a 16-pixel square at the left and its text after it.</summary>

@@ -1,11 +1,10 @@
 // Stands in for the Janus Windows Forms controls (not served by any registry): the GridEX grid,
 // built on System.Windows.Forms.DataGridView bound to a DataTable or DataView.
 //
-// LayoutString format (GridEXLayout.LayoutString, which the forms read from their .resx):
-//   the columns to show, separated by ';', each written "Key" or "Key=Caption", where Key is a
-//   column name of the bound DataTable. Listed columns are shown in that order with that caption;
-//   the table's other columns are hidden. An empty or missing string shows every column, captioned
-//   with the column's Caption. Example for the record grids: "Records=Records".
+// LayoutString format (GridEXLayout.LayoutString, which the forms read from their .resx): the
+//   column names of the bound DataTable to show, separated by ';'; the table's other columns are
+//   hidden. Each column is captioned with its DataColumn's Caption. The record grids' layout is
+//   "Records". A grid without a layout shows every column.
 using System;
 using System.Data;
 using System.Drawing;
@@ -14,18 +13,15 @@ using Janus.Windows.Common;
 
 namespace Janus.Windows.GridEX
 {
+    /// <summary>FrmMain.3.vb assigns VS2005 by its number, 2.</summary>
     public enum VisualStyle
     {
-        Standard,
-        Office2003,
-        VS2005,
-        Office2007,
-        Office2010
+        VS2005 = 2,
+        Office2007
     }
 
     public enum InheritableBoolean
     {
-        Default,
         False,
         True
     }
@@ -38,11 +34,9 @@ namespace Janus.Windows.GridEX
         AlwaysVisible
     }
 
-    public delegate void RowLoadEventHandler(object sender, RowLoadEventArgs e);
-
     public class RowLoadEventArgs : EventArgs
     {
-        public RowLoadEventArgs(GridEXRow row)
+        internal RowLoadEventArgs(GridEXRow row)
         {
             Row = row;
         }
@@ -67,9 +61,6 @@ namespace Janus.Windows.GridEX
         private readonly GridEXBuiltInTextList builtInTexts = new GridEXBuiltInTextList();
         private readonly FormatStyle selectedFormatStyle = new FormatStyle();
         private readonly FormatStyle rowFormatStyle = new FormatStyle();
-        private InheritableBoolean allowEdit;
-        private InheritableBoolean columnHeaders;
-        private bool columnAutoResize;
         private int position = -1;
 
         public GridEX()
@@ -84,7 +75,7 @@ namespace Janus.Windows.GridEX
         }
 
         /// <summary>Raised for each record row as it is painted.</summary>
-        public event RowLoadEventHandler FormattingRow;
+        public event EventHandler<RowLoadEventArgs> FormattingRow;
 
         public VisualStyle VisualStyle { get; set; }
         public bool GroupByBoxVisible { get; set; }
@@ -94,32 +85,20 @@ namespace Janus.Windows.GridEX
 
         public InheritableBoolean AllowEdit
         {
-            get { return allowEdit; }
-            set
-            {
-                allowEdit = value;
-                ReadOnly = value == InheritableBoolean.False;
-            }
+            get { return ReadOnly ? InheritableBoolean.False : InheritableBoolean.True; }
+            set { ReadOnly = value == InheritableBoolean.False; }
         }
 
         public InheritableBoolean ColumnHeaders
         {
-            get { return columnHeaders; }
-            set
-            {
-                columnHeaders = value;
-                ColumnHeadersVisible = value != InheritableBoolean.False;
-            }
+            get { return ColumnHeadersVisible ? InheritableBoolean.True : InheritableBoolean.False; }
+            set { ColumnHeadersVisible = value == InheritableBoolean.True; }
         }
 
         public bool ColumnAutoResize
         {
-            get { return columnAutoResize; }
-            set
-            {
-                columnAutoResize = value;
-                AutoSizeColumnsMode = value ? DataGridViewAutoSizeColumnsMode.Fill : DataGridViewAutoSizeColumnsMode.None;
-            }
+            get { return AutoSizeColumnsMode == DataGridViewAutoSizeColumnsMode.Fill; }
+            set { AutoSizeColumnsMode = value ? DataGridViewAutoSizeColumnsMode.Fill : DataGridViewAutoSizeColumnsMode.None; }
         }
 
         public FormatStyle RowFormatStyle
@@ -199,10 +178,10 @@ namespace Janus.Windows.GridEX
             }
         }
 
+        /// <summary>Shows a DataTable or DataView; the callers pass "" as dataMember, the source being the table itself.</summary>
         public void SetDataBinding(object dataSource, string dataMember)
         {
             position = 0;
-            DataMember = dataMember ?? "";
             DataSource = dataSource;
             rootTable.ApplyToGrid();
             Row = 0;

@@ -77,8 +77,8 @@ namespace Janus.Windows.GridEX.Export
         /// <summary>Writes a number as a Number cell and anything else as a String cell.</summary>
         private static void WriteCell(XmlWriter writer, object value)
         {
-            bool number = value is sbyte || value is byte || value is short || value is ushort || value is int
-                || value is uint || value is long || value is ulong || value is float || value is double || value is decimal;
+            TypeCode type = Convert.GetTypeCode(value);
+            bool number = type >= TypeCode.SByte && type <= TypeCode.Decimal;
             writer.WriteStartElement("", "Cell", SpreadsheetNamespace);
             writer.WriteStartElement("", "Data", SpreadsheetNamespace);
             writer.WriteAttributeString("ss", "Type", SpreadsheetNamespace, number ? "Number" : "String");

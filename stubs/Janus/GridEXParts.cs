@@ -13,10 +13,10 @@ namespace Janus.Windows.GridEX
     public enum RowType
     {
         Record,
-        GroupHeader,
         GroupFooter
     }
 
+    /// <summary>Text is the type every column has until it is set.</summary>
     public enum ColumnType
     {
         Text,
@@ -86,43 +86,31 @@ namespace Janus.Windows.GridEX
         /// <summary>The filter applied to the rows: the grid never filters, so it stays null.</summary>
         public object FilterApplied { get; set; }
 
-        /// <summary>Makes the columns of the bound table, as the layout string lists them (see GridEX.cs).</summary>
+        /// <summary>Makes the columns of the bound table that the layout string lists (see GridEX.cs), or all of them without a layout.</summary>
         internal void Load(DataView view, GridEXLayout layout)
         {
             columns.Clear();
             if (view == null)
                 return;
-            string layoutString = layout == null ? null : layout.LayoutString;
-            if (string.IsNullOrEmpty(layoutString))
+            string[] shown = layout == null ? null : layout.LayoutString.Split(';');
+            foreach (DataColumn column in view.Table.Columns)
             {
-                foreach (DataColumn column in view.Table.Columns)
+                if (shown == null || Array.IndexOf(shown, column.ColumnName) >= 0)
                     columns.Add(new GridEXColumn(grid, column.ColumnName, column.Caption));
-                return;
-            }
-            foreach (string entry in layoutString.Split(new[] { ';' }, StringSplitOptions.RemoveEmptyEntries))
-            {
-                string[] parts = entry.Split(new[] { '=' }, 2);
-                string key = parts[0].Trim();
-                if (view.Table.Columns.Contains(key))
-                    columns.Add(new GridEXColumn(grid, key, parts.Length > 1 ? parts[1].Trim() : key));
             }
         }
 
-        /// <summary>Shows the DataGridView columns in the table's order with its captions; hides the others.</summary>
+        /// <summary>Shows the table's columns in the DataGridView with their captions, unsorted; hides the others.</summary>
         internal void ApplyToGrid()
         {
             foreach (DataGridViewColumn gridColumn in grid.Columns)
             {
                 gridColumn.SortMode = DataGridViewColumnSortMode.NotSortable;
-                if (columns[gridColumn.DataPropertyName] == null)
+                GridEXColumn column = columns[gridColumn.DataPropertyName];
+                if (column == null)
                     gridColumn.Visible = false;
-            }
-            for (int i = 0; i < columns.Count; i++)
-            {
-                DataGridViewColumn gridColumn = grid.GridColumn(columns[i].Key);
-                if (gridColumn != null)
-                    gridColumn.DisplayIndex = i;
-                columns[i].ApplyToGrid();
+                else
+                    column.ApplyToGrid();
             }
         }
     }
@@ -140,7 +128,7 @@ namespace Janus.Windows.GridEX
             this.caption = caption;
         }
 
-        public string Key { get; private set; }
+        internal string Key { get; private set; }
         public ColumnType ColumnType { get; set; }
         public ButtonStyle ButtonStyle { get; set; }
         public CellButtonDisplayMode ButtonDisplayMode { get; set; }
@@ -261,7 +249,6 @@ namespace Janus.Windows.GridEX
     {
         private readonly GridEX grid;
         private readonly GridEXRow row;
-        private string toolTipText = "";
 
         internal GridEXCell(GridEX grid, GridEXRow row, GridEXColumn column)
         {
@@ -282,13 +269,16 @@ namespace Janus.Windows.GridEX
             get { return Convert.ToString(Value); }
         }
 
-        /// <summary>Shown on the DataGridView cell when the grid has made its rows.</summary>
+        /// <summary>The tip of the DataGridView cell showing this one (none until the grid has made its rows).</summary>
         public string ToolTipText
         {
-            get { return toolTipText; }
+            get
+            {
+                DataGridViewCell cell = grid.GridCell(row.RowIndex, Column.Key);
+                return cell == null ? "" : cell.ToolTipText;
+            }
             set
             {
-                toolTipText = value;
                 DataGridViewCell cell = grid.GridCell(row.RowIndex, Column.Key);
                 if (cell != null)
                     cell.ToolTipText = value;

@@ -12,7 +12,6 @@ namespace Janus.Windows.UI.Tab
 {
     public enum TabVisualStyle
     {
-        Standard,
         Office2003,
         Office2007,
         Office2010,
@@ -27,16 +26,9 @@ namespace Janus.Windows.UI.Tab
         LabelCenter
     }
 
-    public delegate void TabEventHandler(object sender, TabEventArgs e);
-
+    /// <summary>What SelectedTabChanged hands its handler, whose signature names it.</summary>
     public class TabEventArgs : EventArgs
     {
-        public TabEventArgs(UITabPage page)
-        {
-            Page = page;
-        }
-
-        public UITabPage Page { get; private set; }
     }
 
     public class UITab : TabControl, ISupportInitialize
@@ -53,7 +45,7 @@ namespace Janus.Windows.UI.Tab
             });
         }
 
-        public event TabEventHandler SelectedTabChanged;
+        public event EventHandler<TabEventArgs> SelectedTabChanged;
 
         public TabVisualStyle VisualStyle { get; set; }
         public TabDisplay TabDisplay { get; set; }
@@ -73,7 +65,6 @@ namespace Janus.Windows.UI.Tab
         public new UITabPage SelectedTab
         {
             get { return base.SelectedTab as UITabPage; }
-            set { base.SelectedTab = value; }
         }
 
         public void BeginInit()
@@ -113,7 +104,7 @@ namespace Janus.Windows.UI.Tab
         {
             base.OnSelectedIndexChanged(e);
             if (SelectedTabChanged != null)
-                SelectedTabChanged(this, new TabEventArgs(SelectedTab));
+                SelectedTabChanged(this, new TabEventArgs());
         }
     }
 
@@ -124,7 +115,6 @@ namespace Janus.Windows.UI.Tab
 
         public string Key { get; set; }
         public Icon Icon { get; set; }
-        public Image Image { get; set; }
 
         public StateStyles StateStyles
         {
@@ -152,7 +142,7 @@ namespace Janus.Windows.UI.Tab
             set
             {
                 if (value && Owner != null && tabVisible)
-                    Owner.SelectedTab = this;
+                    Owner.SelectTab(this);
             }
         }
     }
