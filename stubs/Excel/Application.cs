@@ -1,13 +1,12 @@
 // Stand-in for Excel.Application, the spreadsheet program that Dorlaria.Common.Util's ExcelExporter
 // drives through late-bound InvokeMember calls; Interaction.CreateObject finds it by its ProgId in a
-// dll beside the program. Only the members ExcelExporter reaches. It keeps the cells it is given and,
-// when the export ends (Visible or UserControl set), writes each changed workbook to a .csv file
-// and prints that file's path.
+// dll beside the program. Only the members ExcelExporter reaches. It keeps the cell values it is
+// given and, when the export ends (Visible or UserControl set), writes each workbook not yet written
+// to a .csv file and prints that file's path. A .csv file holds no formats, colours or widths.
 using System;
 using System.Collections.Generic;
 using System.Globalization;
 using System.IO;
-using System.Reflection;
 using System.Runtime.CompilerServices;
 using System.Runtime.InteropServices;
 using System.Text;
@@ -22,32 +21,32 @@ namespace Excel.StandIn
         // Showing the program or handing it to the user ends an export.
         public bool Visible
         {
-            set { Workbooks.WriteChanged(); }
+            set { Workbooks.WriteNew(); }
         }
 
         public bool UserControl
         {
-            set { Workbooks.WriteChanged(); }
+            set { Workbooks.WriteNew(); }
         }
     }
 
     public class Workbooks
     {
         private static int sBooksMade;
-        private readonly List<Workbook> mBooks = new List<Workbook>();
+        private readonly List<Workbook> mUnwritten = new List<Workbook>();
 
         public Workbook Add()
         {
             var book = new Workbook("Book" + System.Threading.Interlocked.Increment(ref sBooksMade));
-            mBooks.Add(book);
+            mUnwritten.Add(book);
             return book;
         }
 
-        internal void WriteChanged()
+        internal void WriteNew()
         {
-            foreach (Workbook book in mBooks)
-                if (book.Worksheets.Changed)
-                    Console.WriteLine(book.Write());
+            foreach (Workbook book in mUnwritten)
+                Console.WriteLine(book.Write());
+            mUnwritten.Clear();
         }
     }
 
@@ -57,59 +56,42 @@ namespace Excel.StandIn
 
         internal Workbook(string name) { mName = name; }
 
-        // A new workbook holds one sheet.
         public Sheets Worksheets { get; } = new Sheets();
 
-        // Writes the first sheet as CSV into the temp folder and returns the file's path.
+        // Writes the sheet as CSV into the temp folder and returns the file's path.
         internal string Write()
         {
             string path = Path.Combine(Path.GetTempPath(),
                 mName + "-" + System.Diagnostics.Process.GetCurrentProcess().Id + ".csv");
             File.WriteAllText(path, Worksheets[1].ToCsv(), Encoding.UTF8);
-            Worksheets.Changed = false;
             return path;
         }
     }
 
     public class Sheets
     {
-        private readonly Worksheet[] mSheets = { new Worksheet() };
+        private readonly Worksheet mSheet = new Worksheet();
 
-        internal bool Changed
-        {
-            get { return mSheets[0].Changed; }
-            set { mSheets[0].Changed = value; }
-        }
-
-        // Sheets are numbered from 1.
+        // A new workbook holds one sheet; sheets are numbered from 1.
         public Worksheet this[int index]
         {
-            get { return mSheets[index - 1]; }
+            get { return index == 1 ? mSheet : throw new ArgumentOutOfRangeException(nameof(index)); }
         }
-    }
-
-    internal class CellData
-    {
-        public object Value;
-        public string NumberFormat;
-        public int? Color;
     }
 
     public class Worksheet
     {
         internal const int MaxRow = 1048576;
-        internal readonly Dictionary<(int Row, int Col), CellData> Cells = new Dictionary<(int, int), CellData>();
-        internal readonly List<Range> Merged = new List<Range>();
-        internal bool Changed;
+        internal readonly Dictionary<(int Row, int Col), object> Values = new Dictionary<(int, int), object>();
 
-        // Range("B3") or Range("A2", "A6"); a second argument passed as Missing takes the default.
+        // Range("A2", "A6"), or Range("B3", Missing): late binding passes Missing as the default.
         [IndexerName("Range")]
         public Range this[object cell1, object cell2 = null]
         {
             get
             {
                 var first = Address(cell1);
-                var last = cell2 == null || cell2 is Missing ? first : Address(cell2);
+                var last = cell2 == null ? first : Address(cell2);
                 return new Range(this, first.Row, first.Col, last.Row, last.Col);
             }
         }
@@ -117,32 +99,20 @@ namespace Excel.StandIn
         // "AB12" gives row 12, column 28.
         private static (int Row, int Col) Address(object cell)
         {
-            string text = Convert.ToString(cell, CultureInfo.InvariantCulture).ToUpperInvariant();
+            string text = (string)cell;
             int i = 0, col = 0;
-            while (i < text.Length && text[i] >= 'A' && text[i] <= 'Z')
+            while (i < text.Length && char.IsLetter(text[i]))
                 col = col * 26 + (text[i++] - 'A' + 1);
-            int row;
-            if (col == 0 || !int.TryParse(text.Substring(i), NumberStyles.None, CultureInfo.InvariantCulture, out row) || row < 1)
-                throw new ArgumentException("Not a cell address: " + text);
-            return (row, col);
-        }
-
-        internal CellData At(int row, int col)
-        {
-            CellData cell;
-            if (!Cells.TryGetValue((row, col), out cell))
-                Cells[(row, col)] = cell = new CellData();
-            return cell;
+            return (int.Parse(text.Substring(i), NumberStyles.None, CultureInfo.InvariantCulture), col);
         }
 
         internal string ToCsv()
         {
             int rows = 0, cols = 0;
-            foreach (var kv in Cells)
+            foreach (var cell in Values.Keys)
             {
-                if (kv.Value.Value == null) continue;
-                rows = Math.Max(rows, kv.Key.Row);
-                cols = Math.Max(cols, kv.Key.Col);
+                rows = Math.Max(rows, cell.Row);
+                cols = Math.Max(cols, cell.Col);
             }
             var sb = new StringBuilder();
             for (int r = 1; r <= rows; r++)
@@ -150,22 +120,13 @@ namespace Excel.StandIn
                 for (int c = 1; c <= cols; c++)
                 {
                     if (c > 1) sb.Append(',');
-                    CellData cell;
-                    if (Cells.TryGetValue((r, c), out cell))
-                        sb.Append(Quote(Shown(cell)));
+                    object value;
+                    if (Values.TryGetValue((r, c), out value))
+                        sb.Append(Quote(Convert.ToString(value, CultureInfo.InvariantCulture)));
                 }
                 sb.Append("\r\n");
             }
             return sb.ToString();
-        }
-
-        // The text a cell shows: numbers and dates through their number format, text as it is.
-        private static string Shown(CellData cell)
-        {
-            var formattable = cell.Value as IFormattable;
-            if (formattable == null || cell.Value is string || cell.NumberFormat == null || cell.NumberFormat == "@")
-                return Convert.ToString(cell.Value, CultureInfo.InvariantCulture) ?? "";
-            return formattable.ToString(cell.NumberFormat, CultureInfo.InvariantCulture);
         }
 
         private static string Quote(string text)
@@ -183,42 +144,18 @@ namespace Excel.StandIn
         internal Range(Worksheet sheet, int row1, int col1, int row2, int col2)
         {
             mSheet = sheet;
-            mRow1 = Math.Min(row1, row2); mRow2 = Math.Max(row1, row2);
-            mCol1 = Math.Min(col1, col2); mCol2 = Math.Max(col1, col2);
+            mRow1 = row1; mCol1 = col1; mRow2 = row2; mCol2 = col2;
         }
 
-        private IEnumerable<CellData> Each()
-        {
-            for (int r = mRow1; r <= mRow2; r++)
-                for (int c = mCol1; c <= mCol2; c++)
-                    yield return mSheet.At(r, c);
-        }
-
-        private bool SameArea(Range other)
-        {
-            return other.mRow1 == mRow1 && other.mCol1 == mCol1 && other.mRow2 == mRow2 && other.mCol2 == mCol2;
-        }
-
-        // A text starting with an apostrophe is stored as text without it. A merged range keeps
-        // its value in its top-left cell.
+        // ExcelExporter gives a value to single cells and to merged ranges, and either keeps it in
+        // its top-left cell. A text starting with an apostrophe is stored as text without it.
         public object Value
         {
             set
             {
                 var text = value as string;
-                if (text != null && text.StartsWith("'"))
-                    value = text.Substring(1);
-                if (mSheet.Merged.Exists(SameArea))
-                    mSheet.At(mRow1, mCol1).Value = value;
-                else
-                    foreach (CellData cell in Each()) cell.Value = value;
-                mSheet.Changed = true;
+                mSheet.Values[(mRow1, mCol1)] = text != null && text.StartsWith("'") ? text.Substring(1) : value;
             }
-        }
-
-        public string NumberFormat
-        {
-            set { foreach (CellData cell in Each()) cell.NumberFormat = value; }
         }
 
         // Merging keeps only the top-left value.
@@ -226,19 +163,21 @@ namespace Excel.StandIn
         {
             set
             {
-                mSheet.Merged.RemoveAll(SameArea);
                 if (!value) return;
-                CellData topLeft = mSheet.At(mRow1, mCol1);
-                foreach (CellData cell in Each())
-                    if (cell != topLeft) cell.Value = null;
-                mSheet.Merged.Add(this);
-                mSheet.Changed = true;
+                for (int r = mRow1; r <= mRow2; r++)
+                    for (int c = mCol1; c <= mCol2; c++)
+                        if (r != mRow1 || c != mCol1) mSheet.Values.Remove((r, c));
             }
+        }
+
+        public string NumberFormat
+        {
+            set { }
         }
 
         public Interior Interior
         {
-            get { return new Interior(this); }
+            get { return new Interior(); }
         }
 
         public Range EntireColumn
@@ -246,26 +185,14 @@ namespace Excel.StandIn
             get { return new Range(mSheet, 1, mCol1, Worksheet.MaxRow, mCol2); }
         }
 
-        // A .csv file has no column widths, so there is nothing to fit.
         public void AutoFit() { }
-
-        internal void SetColor(int color)
-        {
-            foreach (CellData cell in Each()) cell.Color = color;
-            mSheet.Changed = true;
-        }
     }
 
     public class Interior
     {
-        private readonly Range mRange;
-
-        internal Interior(Range range) { mRange = range; }
-
-        // A BGR colour number, as ColorTranslator.ToWin32 gives.
         public int Color
         {
-            set { mRange.SetColor(value); }
+            set { }
         }
     }
 }

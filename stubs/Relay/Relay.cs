@@ -4,10 +4,11 @@
 // (read holding registers) reads the memory, 16 (write multiple registers) and 6 (write single
 // register) change it. Registers are 16-bit, big-endian on the line; the CRC is Modbus CRC-16,
 // low byte first. A frame with a bad CRC or another address gets no answer; one sent to
-// address 0 (broadcast) is carried out without an answer. The relay computes nothing: what the
-// program shows comes from the registers the data file gives.
+// address 0 (broadcast) is carried out without an answer; its own address is 1, the program's
+// default. The relay computes nothing: what the program shows comes from the registers the data
+// file gives.
 //
-// Usage: mono Relay.exe DATAFILE [--port /tmp/ttyRelayDev] [--address 1] [--dump FILE] [--verbose]
+// Usage: mono Relay.exe DATAFILE [--port /tmp/ttyRelayDev] [--dump FILE] [--verbose]
 //   --dump FILE  after each write, FILE lists every register the program has written, with its
 //                value, in the data file's format.
 //   --verbose    logs each request and reply as hex to stderr.
@@ -28,13 +29,13 @@ using System.Linq;
 static class Relay
 {
     const int GapMilliseconds = 50;   // a pause this long inside a frame starts a new one
+    const int Address = 1;
 
     // Memory key: a register address (0..0xFFFF), or for record area j the word's offset in that
     // area plus 0x10000 * (j + 1). A key never set reads 0.
     static readonly Dictionary<int, ushort> Memory = new Dictionary<int, ushort>();
     static readonly SortedSet<int> Written = new SortedSet<int>();
     static readonly List<int[]> Areas = new List<int[]>();   // {base, registers per record}
-    static int address = 1;
     static string dumpPath;
     static bool verbose;
 
@@ -48,18 +49,17 @@ static class Relay
                 switch (args[i])
                 {
                     case "--port": port = args[++i]; break;
-                    case "--address": address = Number(args[++i]); break;
                     case "--dump": dumpPath = args[++i]; break;
                     case "--verbose": verbose = true; break;
                     default: dataFile = args[i]; break;
                 }
             }
             if (dataFile == null)
-                throw new ArgumentException("usage: Relay.exe DATAFILE [--port PATH] [--address N] [--dump FILE] [--verbose]");
+                throw new ArgumentException("usage: Relay.exe DATAFILE [--port PATH] [--dump FILE] [--verbose]");
             Load(dataFile);
             using (var line = new FileStream(port, FileMode.Open, FileAccess.ReadWrite, FileShare.ReadWrite, 1))
             {
-                Console.Error.WriteLine("relay: address {0} on {1}, {2} registers from {3}", address, port, Memory.Count, dataFile);
+                Console.Error.WriteLine("relay: address {0} on {1}, {2} registers from {3}", Address, port, Memory.Count, dataFile);
                 Serve(line);
             }
             return 0;
@@ -132,7 +132,7 @@ static class Relay
     {
         int to = frame[0], function = frame[1];
         int start = frame[2] << 8 | frame[3], count = frame[4] << 8 | frame[5];
-        if (to != address && !(to == 0 && function != 3))
+        if (to != Address && !(to == 0 && function != 3))
             return null;
         var reply = new List<byte>(frame.Take(6));
         if (function == 3)
