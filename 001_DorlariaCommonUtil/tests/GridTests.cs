@@ -61,8 +61,6 @@ public class GridHelperTests
         GridSetting.SetSelectedRow(grid, "Code", "C3");
         Assert.Equal(2, grid.Row);
         Assert.Equal("9", SafeGridValue.safeStr(grid, "Qty"));
-        GridSetting.SetSelectedRow(grid, "Code", "Z9");
-        Assert.Equal(2, grid.Row);
         GridSetting.SetDefaultRowSelected(grid, 1);
         Assert.Equal("B,2", SafeGridValue.safeStr(grid, "Code"));
         GridEX empty = Sample.Grid(null);

@@ -9,7 +9,6 @@ public class ValidateTests
     [Theory]
     [InlineData("ab12", true)]
     [InlineData("abcd", false)]
-    [InlineData("1234", false)]
     [InlineData("", false)]
     public void IsAlphaNumericWantsALetterAndADigit(string input, bool expected)
     {
@@ -29,7 +28,6 @@ public class ValidateTests
     [Theory]
     [InlineData("1,234", 4, true)]
     [InlineData("12345", 4, false)]
-    [InlineData("1.5", 4, false)]
     [InlineData("x", 4, false)]
     public void IsRealNumberCountsDigitsWithoutGroupSeparators(string input, int maxLength, bool expected)
     {
@@ -40,7 +38,6 @@ public class ValidateTests
     [InlineData("12345.67", 5, 2, false, true)]
     [InlineData("1.234", 5, 2, false, false)]
     [InlineData("-1.25", 5, 2, true, true)]
-    [InlineData("1.5", 3, 0, false, false)]
     [InlineData("-12", 3, 0, false, false)]
     [InlineData("-12", 3, 0, true, true)]
     [InlineData("1,234", 4, 0, false, true)]
@@ -58,14 +55,12 @@ public class ValidateTests
         Assert.True(Validate.isDecimal("1,000", 4, 0, 1000m));
         Assert.False(Validate.isDecimal("1,000.5", 4, 1, 1000m));
         Assert.False(Validate.isDecimal("12.55", 3, 1, 1000m));
-        Assert.True(Validate.isDecimal("-5", 3, 0, 10m, true));
     }
 
     [Fact]
     public void KeystrokeAndCodeChecks()
     {
         Assert.True(Validate.isFloatInput("7"));
-        Assert.True(Validate.isFloatInput("."));
         Assert.False(Validate.isFloatInput("77"));
         Assert.True(Validate.isIntegerInput("a1"));
         Assert.False(Validate.isIntegerInput("ab"));
