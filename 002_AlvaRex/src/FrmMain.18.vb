@@ -1058,10 +1058,6 @@ err_label:
     ''' The low byte carries the 1-based grid row, as in ClearSelected_X30.
     ''' </summary>
     Private Sub ClearSelected_MK2200L()
-        If GridEX_AlarmRecMK2200L.CurrentRow Is Nothing Then
-            ClearSelectedRq = 0
-            Exit Sub
-        End If
         Relay_Command(AddressOf check_model_1_Iraq_Dorlaria, &HA00UI + CUInt(GridEX_AlarmRecMK2200L.CurrentRow.RowIndex + 1), ctrAutoUpdate_MK2200L, AddressOf ReadStatus_MK2200L, "Delete 1 Record OK", ClearSelectedRq)
     End Sub
 

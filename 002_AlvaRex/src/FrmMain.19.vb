@@ -1054,10 +1054,6 @@ esc_label:
     End Sub
 
     Private Sub ClearSelected_X10()
-        If GridEX_AlarmRecX10.CurrentRow Is Nothing Then
-            ClearSelectedRq = 0
-            Exit Sub
-        End If
         Relay_Command(AddressOf check_model_X10, &HA00UI + CUInt(GridEX_AlarmRecX10.CurrentRow.RowIndex + 1), ctrAutoUpdate_X10, AddressOf ReadStatus_X10, "Delete 1 Record OK", ClearSelectedRq)
     End Sub
 

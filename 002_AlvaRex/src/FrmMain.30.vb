@@ -623,7 +623,7 @@ A000:
         Return False
     End Function
 
-    Private Sub StatusLabel2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles StatusLabel2.Click
+    Private Sub StatusLabel2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles StatusLabel2.Click, tsbCommSetting.Click
         ' The dialog is modal, so the status label is refreshed only after it closes.
         Frm_comm_setting.ShowDialog()
         Show_Comm_setting()

@@ -302,10 +302,6 @@ WRITE_GET_OUR:
     Private Sub tsmAbout_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmAbout.Click
         AboutBox.ShowDialog()
     End Sub
-    Private Sub tsbCommSetting_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbCommSetting.Click
-        Frm_comm_setting.ShowDialog()
-        Show_Comm_setting()
-    End Sub
     Private Sub FrmMain_HelpRequested(ByVal sender As System.Object, ByVal hlpevent As System.Windows.Forms.HelpEventArgs) Handles Me.HelpRequested
 
     End Sub
@@ -718,10 +714,6 @@ READ_STOP_OUT:
     End Sub
 
     Private Sub ClearSelected_MerCsELR()
-        If GridEX_AlarmRecMerCsELR.CurrentRow Is Nothing Then
-            ClearSelectedRq = 0
-            Exit Sub
-        End If
         Relay_Command(AddressOf check_model_MerCsELR, &HA00UI + CUInt(GridEX_AlarmRecMerCsELR.CurrentRow.RowIndex + 1), ctrAutoUpdate_MerCsELR, AddressOf ReadStatus_MerCs_ELR, "Delete 1 Record OK", ClearSelectedRq)
     End Sub
 

@@ -535,13 +535,12 @@ Partial Module Global_Module
 
     ''' <summary>
     ''' Reads the serial settings that Frm_comm_setting saves under HKCU RegistryPath. A value that
-    ''' is missing or out of range keeps its default: the first port found (or COM1), 9600 baud, no
-    ''' parity, one stop bit and relay address 1.
+    ''' is missing keeps its default: the first port found (or COM1), 9600 baud, no parity, one stop
+    ''' bit and relay address 1.
     ''' </summary>
     Public Sub Read_Comm_setting()
         Dim ports() As String = System.IO.Ports.SerialPort.GetPortNames()
-        Dim sk1 As RegistryKey = Nothing
-        Dim value As Integer
+        Dim sk1 As RegistryKey
 
         If ports.Length > 0 Then
             CommPort = ports(0)
@@ -553,23 +552,15 @@ Partial Module Global_Module
         StopBit = 0
         RelayAddress = 1
 
-        Try
-            sk1 = Registry.CurrentUser.OpenSubKey(RegistryPath, False)
-            If Not (sk1 Is Nothing) Then
-                CommPort = sk1.GetValue("CommPort", CommPort)
-                value = sk1.GetValue("BaudRate", BaudRate)
-                If value >= 0 And value < BRATE.Length Then BaudRate = value
-                value = sk1.GetValue("Parity", Parity)
-                If value >= 0 And value < PRITY.Length Then Parity = value
-                value = sk1.GetValue("StopBit", StopBit)
-                If value >= 0 And value < SBIT.Length Then StopBit = value
-                value = sk1.GetValue("RelayAddress", RelayAddress)
-                If value >= 1 And value <= 247 Then RelayAddress = value
-                sk1.Close()
-            End If
-        Catch ex As Exception
-            ' A value of another kind leaves the defaults for what is not read yet.
-        End Try
+        sk1 = Registry.CurrentUser.OpenSubKey(RegistryPath, False)
+        If Not (sk1 Is Nothing) Then
+            CommPort = sk1.GetValue("CommPort", CommPort)
+            BaudRate = sk1.GetValue("BaudRate", BaudRate)
+            Parity = sk1.GetValue("Parity", Parity)
+            StopBit = sk1.GetValue("StopBit", StopBit)
+            RelayAddress = sk1.GetValue("RelayAddress", RelayAddress)
+            sk1.Close()
+        End If
     End Sub
 
     ''' <summary>

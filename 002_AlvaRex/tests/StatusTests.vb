@@ -131,9 +131,9 @@ Public Class StatusTests
                End Sub)
     End Sub
 
-    ''' <summary>The X10 and MerCs ELR deletes reach the relay through their own buttons.</summary>
+    ''' <summary>The X10 deletes reach the relay through their own buttons.</summary>
     <Fact>
-    Public Sub X10_and_MerCs_ELR_delete_buttons_write_their_commands()
+    Public Sub X10_delete_buttons_write_their_commands()
         OnPage("X10", "GrpX10", "X10_Status",
                Sub(f, link)
                    f.BtnUpdateStatus_X10.PerformClick()
