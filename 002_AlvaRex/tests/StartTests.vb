@@ -101,6 +101,35 @@ Public Class StartTests
                      End Sub)
     End Sub
 
+    ''' <summary>
+    ''' Pages shown after the form has scaled hold their bottom buttons: a status page, and a
+    ''' settings page chosen in its own tabs.
+    ''' </summary>
+    <Fact>
+    Public Sub Pages_shown_after_the_form_scaled_hold_their_bottom_buttons()
+        UiThread.Run(Sub()
+                         Using link As New RelayLink("X30"), f As FrmMain = StartProgram()
+                             ClickItem(f, "GrpMK2200L", "MK2200L_Status")
+                             AssertInPages(f.btnDeleteAllRCRD_MK2200L)
+                             ClickItem(f, "GrpX30", "X30_Config")
+                             CType(f.btnWriteProGrp1Set_X30.Parent.Parent, UITabPage).Selected = True
+                             Pump(100)
+                             AssertInPages(f.btnWriteProGrp1Set_X30)
+                         End Using
+                     End Sub)
+    End Sub
+
+    Private Shared Sub AssertInPages(ByVal c As Control)
+        Dim page As Control = c.Parent
+        Do Until page Is Nothing
+            If TypeOf page Is UITabPage Then
+                Dim bounds = page.RectangleToClient(c.RectangleToScreen(c.ClientRectangle))
+                Assert.True(page.ClientRectangle.Contains(bounds), c.Name & " at " & bounds.ToString() & " in " & page.ClientRectangle.ToString())
+            End If
+            page = page.Parent
+        Loop
+    End Sub
+
     Private Shared Sub SetPassword(ByVal dialog As Form, ByVal password As String)
         Answer(DialogResult.OK)
         dialog.Show()

@@ -187,6 +187,20 @@ Public Class StatusTests
                End Sub)
     End Sub
 
+    ''' <summary>After a message box on a page, another page can be chosen (Mono failed there).</summary>
+    <Fact>
+    Public Sub Another_page_can_be_chosen_after_a_message_box()
+        OnPage("MK2200L", "GrpMK2200L", "MK2200L_Status",
+               Sub(f, link)
+                   f.BtnUpdateStatus_MK2200L.Focus()
+                   f.BtnUpdateStatus_MK2200L.PerformClick()
+                   Answer(DialogResult.Cancel)
+                   f.tsbRemoteTrip.PerformClick()
+                   StartTests.ClickItem(f, "GrpX30", "X30_Status")
+                   Assert.True(f.UiTab1.TabPages("X30_Status").Selected)
+               End Sub)
+    End Sub
+
     ''' <summary>The relay password reset goes to the expected relay only.</summary>
     <Fact>
     Public Sub Reset_relay_password_refuses_a_relay_of_another_model()

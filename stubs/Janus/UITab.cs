@@ -2,6 +2,8 @@
 // control, built on System.Windows.Forms.TabControl, and its UITabPage pages, built on TabPage.
 // UITab.TabPages holds every page in order; the TabControl's own pages are the ones whose
 // TabVisible is true, so a hidden page shows no tab and comes back in its place when shown again.
+// A page's controls take the scale that the tab control took from its design size, and less where
+// they reach beyond the page, as the form's scaling does not reach them under Mono.
 using System;
 using System.ComponentModel;
 using System.Drawing;
@@ -35,6 +37,7 @@ namespace Janus.Windows.UI.Tab
     {
         private readonly KeyedList<UITabPage> tabPages;
         private readonly StateStyles tabsStateStyles = new StateStyles();
+        private Size designSize;
 
         public UITab()
         {
@@ -73,6 +76,52 @@ namespace Janus.Windows.UI.Tab
 
         public void EndInit()
         {
+            designSize = Size;
+        }
+
+        /// <summary>The tab control scales its pages itself, shown or hidden, from its own size.</summary>
+        protected override bool ScaleChildren
+        {
+            get { return false; }
+        }
+
+        protected override void OnHandleCreated(EventArgs e)
+        {
+            base.OnHandleCreated(e);
+            foreach (UITabPage page in base.TabPages)
+                ScalePage(page);
+        }
+
+        /// <summary>
+        /// Scales a page's controls by the tab control's size over its design size, or by the
+        /// page's size over the reach of its controls where that is less, from the scale they took.
+        /// </summary>
+        internal void ScalePage(UITabPage page)
+        {
+            if (!IsHandleCreated || page.Width == 0 || page.Height == 0)
+                return;
+            if (page.Reach.IsEmpty)
+                page.Reach = Reach(page);
+            SizeF scale = new SizeF(Math.Min((float)Width / designSize.Width, (float)page.Width / page.Reach.Width),
+                                    Math.Min((float)Height / designSize.Height, (float)page.Height / page.Reach.Height));
+            if (scale == page.Scaled)
+                return;
+            SizeF by = new SizeF(scale.Width / page.Scaled.Width, scale.Height / page.Scaled.Height);
+            page.Scaled = scale;
+            foreach (Control control in page.Controls)
+                control.Scale(by);
+        }
+
+        /// <summary>How far a control's controls reach, through those docked to fill it.</summary>
+        private static Size Reach(Control control)
+        {
+            Size reach = new Size(1, 1);
+            foreach (Control child in control.Controls)
+            {
+                Size end = child.Dock == DockStyle.Fill ? (Size)child.Location + Reach(child) : new Size(child.Right, child.Bottom);
+                reach = new Size(Math.Max(reach.Width, end.Width), Math.Max(reach.Height, end.Height));
+            }
+            return reach;
         }
 
         /// <summary>Shows or hides a page's tab; a shown tab goes after the visible pages that come before it.</summary>
@@ -80,10 +129,13 @@ namespace Janus.Windows.UI.Tab
         {
             if (!visible)
             {
-                // Mono hands the focus of a removed page to the next control, and a tab control
-                // it leaves without pages then fails on being entered: the tab control takes it.
-                if (page.ContainsFocus)
-                    Focus();
+                // Mono moves its container's active control off a removed page that holds it, and
+                // a tab control it leaves without pages then fails on being entered: the tab
+                // control becomes the active control first. After a dialog the active control can
+                // be on the page without holding the focus.
+                ContainerControl container = GetContainerControl() as ContainerControl;
+                if (container != null && page.Contains(container.ActiveControl))
+                    container.ActiveControl = this;
                 base.TabPages.Remove(page);
                 return;
             }
@@ -98,6 +150,7 @@ namespace Janus.Windows.UI.Tab
                     index++;
             }
             base.TabPages.Insert(index, page);
+            ScalePage(page);
         }
 
         protected override void OnSelectedIndexChanged(EventArgs e)
@@ -122,6 +175,17 @@ namespace Janus.Windows.UI.Tab
         }
 
         internal UITab Owner { get; set; }
+
+        /// <summary>The scale the page's controls have taken from their design, and how far they reached there.</summary>
+        internal SizeF Scaled { get; set; } = new SizeF(1, 1);
+        internal Size Reach { get; set; }
+
+        protected override void OnSizeChanged(EventArgs e)
+        {
+            base.OnSizeChanged(e);
+            if (Owner != null && Parent == Owner)
+                Owner.ScalePage(this);
+        }
 
         /// <summary>False takes the page's tab off the tab control; true puts it back in its place.</summary>
         public bool TabVisible
