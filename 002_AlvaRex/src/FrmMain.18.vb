@@ -1077,4 +1077,8 @@ err_label:
         Relay_Command(AddressOf check_model_X20, &H100, ctrAutoUpdate_X20, AddressOf ReadStatus_X20, "Remote Trip Command Sent", ControlTripRq)
     End Sub
 
+    Private Sub ControlTrip_X10()
+        Relay_Command(AddressOf check_model_X10, &H100, ctrAutoUpdate_X10, AddressOf ReadStatus_X10, "Remote Trip Command Sent", ControlTripRq)
+    End Sub
+
 End Class

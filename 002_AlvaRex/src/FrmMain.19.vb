@@ -1043,6 +1043,7 @@ esc_label:
     Private Sub TimerX10_Tick(sender As Object, e As EventArgs) Handles TimerX10.Tick
         If ClearSelectedRq <> 0 Then ClearSelected_X10()
         If DeleteAllRcrdRq <> 0 Then DeleteAllRCRD_X10()
+        If ControlTripRq <> 0 Then ControlTrip_X10()
 
         If bypass_auto_update = 0 Then
             If ReEntry = 0 Then Call ReadStatus_X10()

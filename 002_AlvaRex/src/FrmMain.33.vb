@@ -196,6 +196,8 @@ Partial Public Class FrmMain
             ControlTrip_X30()
         ElseIf UiTab1.TabPages("X20_Status").Selected = True Then
             ControlTrip_X20()
+        ElseIf UiTab1.TabPages("X10_Status").Selected = True Then
+            ControlTrip_X10()
         End If
     End Sub
 

@@ -42,7 +42,8 @@ Public Class Frm_comm_setting
         BaudRate = ctrBaudRate.SelectedIndex
         Parity = ctrParity.SelectedIndex
         StopBit = ctrStopBit.SelectedIndex
-        RelayAddress = ctrRelayAddress.Value
+        ' Mono's number box can leave a typed address out of Value; the text it shows is what was typed.
+        RelayAddress = Math.Max(ctrRelayAddress.Minimum, Math.Min(ctrRelayAddress.Maximum, CDec(Val(ctrRelayAddress.Text))))
 
         WriteToRegistry(Microsoft.Win32.RegistryHive.CurrentUser, RegistryPath, "CommPort", CommPort)
         WriteToRegistry(Microsoft.Win32.RegistryHive.CurrentUser, RegistryPath, "BaudRate", CInt(BaudRate))

@@ -18,11 +18,12 @@ Public Class PswdOption
 
     ''' <summary>
     ''' Setting Checked here raises the CheckedChanged handlers below when the value changes, so
-    ''' opening the dialog can itself write to the registry.
+    ''' opening the dialog can itself write to the registry. ctrAllowTrip is set first, since
+    ''' CtrEnableUser's handler saves it as well.
     ''' </summary>
     Private Sub PswdOption_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        CtrEnableUser.Checked = (User_Pswd_option <> 0)
         ctrAllowTrip.Checked = (allow_remote_trip <> 0)
+        CtrEnableUser.Checked = (User_Pswd_option <> 0)
 
         If CtrEnableUser.Checked Then
             BtnSetUser.Enabled = True

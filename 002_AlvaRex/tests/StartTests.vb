@@ -78,6 +78,14 @@ Public Class StartTests
                              Dim options As New PswdOption()
                              options.Show()
                              options.CtrEnableUser.Checked = True
+                             options.ctrAllowTrip.Checked = True
+                             options.Close()
+                             ' Reopened after the program reads them back, the dialog keeps both boxes as saved.
+                             read_user_password()
+                             options = New PswdOption()
+                             options.Show()
+                             Assert.True(options.CtrEnableUser.Checked)
+                             Assert.True(options.ctrAllowTrip.Checked)
                              options.Close()
                              SetPassword(New FrmPswdChangeUser(), "clerk")
 
@@ -157,23 +165,27 @@ Public Class StartTests
         UiThread.Run(Sub()
                          Try
                              Using f As FrmMain = StartProgram()
-                                 WhenShown("Frm_comm_setting", Sub(d)
-                                                                   Dim dialog = CType(d, Frm_comm_setting)
-                                                                   dialog.ctrPort.Text = "/tmp/ttyRelay"
-                                                                   dialog.ctrBaudRate.SelectedIndex = 3
-                                                                   dialog.ctrParity.SelectedIndex = 1
-                                                                   dialog.ctrRelayAddress.Value = 7
-                                                                   dialog.ctrBtnOK.PerformClick()
-                                                               End Sub)
                                  ClickItem(f, "GrpX30", "X30_Config")
-                                 f.tsbCommSetting.PerformClick()
-                                 CommPort = ""
-                                 RelayAddress = 0
-                                 Read_Comm_setting()
-                                 Assert.Equal("/tmp/ttyRelay", CommPort)
-                                 Assert.Equal(19200, BRATE(BaudRate))
-                                 Assert.Equal("Even", PRITY_SHOW(Parity))
-                                 Assert.Equal(7UI, RelayAddress)
+                                 ' Each address is typed in the box, as a user does.
+                                 For Each typed In {"7", "3"}
+                                     WhenShown("Frm_comm_setting", Sub(d)
+                                                                       Dim dialog = CType(d, Frm_comm_setting)
+                                                                       dialog.ctrPort.Text = "/tmp/ttyRelay"
+                                                                       dialog.ctrBaudRate.SelectedIndex = 3
+                                                                       dialog.ctrParity.SelectedIndex = 1
+                                                                       dialog.ctrRelayAddress.Text = typed
+                                                                       dialog.ctrBtnOK.PerformClick()
+                                                                   End Sub)
+                                     f.tsbCommSetting.PerformClick()
+                                     Pump(100)
+                                     CommPort = ""
+                                     RelayAddress = 0
+                                     Read_Comm_setting()
+                                     Assert.Equal("/tmp/ttyRelay", CommPort)
+                                     Assert.Equal(19200, BRATE(BaudRate))
+                                     Assert.Equal("Even", PRITY_SHOW(Parity))
+                                     Assert.Equal(CUInt(typed), RelayAddress)
+                                 Next
                                  Assert.Contains("/tmp/ttyRelay", f.StatusLabel2.Text)
                              End Using
                          Finally

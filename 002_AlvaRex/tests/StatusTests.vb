@@ -173,9 +173,11 @@ Public Class StatusTests
     End Sub
 
     ''' <summary>Remote trip asks first; Cancel writes nothing, OK trips the relay of the tab shown.</summary>
-    <Fact>
-    Public Sub Remote_trip_asks_then_trips()
-        OnPage("X20", "GrpX20", "X20_Status",
+    <Theory>
+    <InlineData("X20")>
+    <InlineData("X10")>
+    Public Sub Remote_trip_asks_then_trips(ByVal model As String)
+        OnPage(model, "Grp" & model, model & "_Status",
                Sub(f, link)
                    Answer(DialogResult.Cancel)
                    f.tsbRemoteTrip.PerformClick()
