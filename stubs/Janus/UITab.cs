@@ -85,13 +85,6 @@ namespace Janus.Windows.UI.Tab
             get { return false; }
         }
 
-        protected override void OnHandleCreated(EventArgs e)
-        {
-            base.OnHandleCreated(e);
-            foreach (UITabPage page in base.TabPages)
-                ScalePage(page);
-        }
-
         /// <summary>
         /// Scales a page's controls by the tab control's size over its design size, or by the
         /// page's size over the reach of its controls where that is less, from the scale they took.
