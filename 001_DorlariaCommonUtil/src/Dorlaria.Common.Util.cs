@@ -156,11 +156,10 @@ namespace Dorlaria.Common.Util
 
         public static string convertLocaleDouble(string input) {
 
-            // The order matters. Every "," becomes the group separator before every "." becomes
-            // the decimal separator, and swapping the two lines changes the result when those
+            // Every "," becomes the group separator and every "." becomes the decimal separator
+            // in a single pass, so a replaced character is never replaced again when those
             // separators are themselves "," or ".".
-            input = input.Replace(",", System.Globalization.NumberFormatInfo.CurrentInfo.NumberGroupSeparator);
-            return input.Replace(".", System.Globalization.NumberFormatInfo.CurrentInfo.NumberDecimalSeparator);
+            return Regex.Replace(input, "[,.]", m => m.Value == "," ? System.Globalization.NumberFormatInfo.CurrentInfo.NumberGroupSeparator : System.Globalization.NumberFormatInfo.CurrentInfo.NumberDecimalSeparator);
             
         }
 

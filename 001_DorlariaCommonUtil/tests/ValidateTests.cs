@@ -72,11 +72,13 @@ public class ValidateTests
         Assert.False(Validate.isEmailFormat("jo.doe@example"));
     }
 
-    [Fact]
-    public void ConvertLocaleDoubleWritesTheCultureSeparators()
+    [Theory]
+    [InlineData("fr-FR")]
+    [InlineData("de-DE")]
+    public void ConvertLocaleDoubleWritesTheCultureSeparators(string culture)
     {
         CultureInfo saved = CultureInfo.CurrentCulture;
-        CultureInfo.CurrentCulture = new CultureInfo("fr-FR");
+        CultureInfo.CurrentCulture = new CultureInfo(culture);
         try
         {
             string group = NumberFormatInfo.CurrentInfo.NumberGroupSeparator;
