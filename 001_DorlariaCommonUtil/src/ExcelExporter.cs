@@ -177,10 +177,10 @@ namespace Dorlaria.Common.Util
                         column.Caption = "Mtrl Substitute(1 = YES, 0 = NO)";
                     }
 
-                    // Header columns are counted only when they are visible and have a caption.
-                    // The data loop below applies the same filter plus an Image-type check, and
-                    // that filter keeps each header aligned with its data column.
-                    if (!(column.Visible && column.Caption.Length > 0))
+                    // Header columns are counted only when they are visible, have a caption and are
+                    // not image columns. The data loop below applies the same filter, and that
+                    // filter keeps each header aligned with its data column.
+                    if (!(column.Visible && column.Caption.Length > 0 && column.ColumnType != ColumnType.Image))
                         continue;
                     else
                     {
@@ -211,14 +211,14 @@ namespace Dorlaria.Common.Util
                                     // text, so it shows as 1 or 0 rather than a number or a lookup
                                     // text. Any value other than "1", including an empty one, is
                                     // written as "0".
-                                    if (cell.Value.ToString() == "1")
+                                    if (Convert.ToString(cell.Value) == "1")
                                         Cell(iRow, iCol, "'1", objSheet);
                                     else
                                         Cell(iRow, iCol, "'0", objSheet);
                                 }
                                 else if (cell.Column.Caption.ToString() == "Mtrl Substitute(1 = YES, 0 = NO)")
                                 {
-                                    if (cell.Value.ToString() == "1")
+                                    if (Convert.ToString(cell.Value) == "1")
                                         Cell(iRow, iCol, "'1", objSheet);
                                     else
                                         Cell(iRow, iCol, "'0", objSheet);

@@ -76,8 +76,7 @@ public class ExcelExporterTests
         grid.MultiSelect = true;
         grid.Rows[0].Selected = grid.Rows[1].Selected = true;
         string[] lines = Export(e => e.ExportToExcel(grid.SelectedItems));
-        // The header row, unlike the data rows, keeps the image column.
-        Assert.Equal(new[] { "Code,Qty,\"Contract(1 = YES, 0 = NO)\",Pic", "A1,5,1,", "\"B,2\",7,0," }, lines);
+        Assert.Equal(new[] { "Code,Qty,\"Contract(1 = YES, 0 = NO)\"", "A1,5,1", "\"B,2\",7,0" }, lines);
         grid.ClearSelection();
         Assert.Throws<Exception>(() => new ExcelExporter().ExportToExcel(grid.SelectedItems));
     }
