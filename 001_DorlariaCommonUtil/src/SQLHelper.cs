@@ -75,10 +75,12 @@ namespace Dorlaria.Common.Util
         private const string MSSQL_DATE_FORMAT = "CONVERT(DATETIME, '{0}', 120)";
 
         /// <summary>
-        /// The mask expects the long pattern; a short or time-only value passed here gets a mask
-        /// longer than the text.
+        /// The mask expects the long pattern; a short value passed here gets a mask longer than
+        /// the text. Time-only values use ORACLE_TIME_FORMAT.
         /// </summary>
         private const string ORACLE_DATE_FORMAT = "TO_DATE('{0}', 'YYYY-MM-DD HH24:MI:SS')";
+
+        private const string ORACLE_TIME_FORMAT = "TO_DATE('{0}', 'HH24:MI:SS')";
 
         private const string DBSQL_CULTURE_NAME = "en-US";
 
@@ -169,9 +171,9 @@ namespace Dorlaria.Common.Util
 				throw new NullReferenceException("parameter fieldName is null or empty in\r\n" +
 					"buildLikeStmt(string fieldName, string stringItems)");
 
-			// An input of only spaces passes this check but yields "()", which is not a valid
-			// condition.
-			if(string.IsNullOrEmpty(stringItems))
+			// An input of only spaces is rejected here too, since it would yield "()", which is
+			// not a valid condition.
+			if(string.IsNullOrEmpty(stringItems) || stringItems.Trim(EMPTY_SPACE).Length == 0)
 				throw new NullReferenceException("parameter stringItems is null or empty in\r\n" +
 					"buildLikeStmt(string fieldName, string stringItems)");
 
@@ -455,11 +457,12 @@ namespace Dorlaria.Common.Util
                         // CONVERT form.
                         if (dbType == MyDBType.Oracle)
                         {
-                            return string.Format(ORACLE_DATE_FORMAT, dtValue.ToString(customFormat));
+                            return string.Format(customFormat == BASS_TIME_FORMAT ? ORACLE_TIME_FORMAT : ORACLE_DATE_FORMAT
+                                , dtValue.ToString(customFormat, CultureInfo.InvariantCulture));
                         }
                         else
                         {
-                            return string.Format(MSSQL_DATE_FORMAT, dtValue.ToString(customFormat));
+                            return string.Format(MSSQL_DATE_FORMAT, dtValue.ToString(customFormat, CultureInfo.InvariantCulture));
                         }
                     }
 				default :

@@ -1,5 +1,6 @@
 using System;
 using System.Collections.Generic;
+using System.Globalization;
 using Dorlaria.Common.Util;
 using Xunit;
 
@@ -17,6 +18,7 @@ public class SQLHelperTests
             SQLHelper.buildLikeStmt("NAME", new List<string> { " ab ", "x y" }));
         Assert.Throws<NullReferenceException>(() => SQLHelper.buildLikeStmt("", "ab"));
         Assert.Throws<NullReferenceException>(() => SQLHelper.buildLikeStmt("NAME", ""));
+        Assert.Throws<NullReferenceException>(() => SQLHelper.buildLikeStmt("NAME", "  "));
         Assert.Throws<NullReferenceException>(() => SQLHelper.buildLikeStmt("NAME", new List<string>()));
     }
 
@@ -43,6 +45,8 @@ public class SQLHelperTests
         Assert.Equal(MyDBType.Oracle, SQLHelper.DBType);
         Assert.Equal("D = TO_DATE('2023-04-05', 'YYYY-MM-DD HH24:MI:SS')",
             SQLHelper.buildCriteriaDateTime("D", SqlOperation.Equal, When, DateTimeFormat.ShortDateTime));
+        Assert.Equal("D = TO_DATE('06:07:08', 'HH24:MI:SS')",
+            SQLHelper.buildCriteriaDateTime("D", SqlOperation.Equal, When, DateTimeFormat.Time));
         Assert.Equal("D = CONVERT(DATETIME, '06:07:08', 120)",
             SQLHelper.buildCriteriaDateTime("D", SqlOperation.Equal, When, DateTimeFormat.Time, MyDBType.Other));
         Assert.Throws<NullReferenceException>(() => SQLHelper.buildCriteriaDateTime("", SqlOperation.Equal, When));
@@ -80,5 +84,20 @@ public class SQLHelperTests
         Assert.Equal("TO_DATE('2023-04-05 06:07:08', 'YYYY-MM-DD HH24:MI:SS')", SQLHelper.toSQLValue(When));
         Assert.Equal("CONVERT(DATETIME, '2023-04-05 06:07:08', 120)", SQLHelper.toSQLValue(When, MyDBType.Other));
         Assert.Equal("CONVERT(DATETIME, '2023-04', 120)", SQLHelper.toSQLValue(When, "yyyy-MM", MyDBType.SQLServer));
+    }
+
+    [Fact]
+    public void DatesAreWrittenTheSameInEveryCulture()
+    {
+        CultureInfo saved = CultureInfo.CurrentCulture;
+        CultureInfo.CurrentCulture = new CultureInfo("th-TH");
+        try
+        {
+            Assert.Equal("TO_DATE('2023-04-05 06:07:08', 'YYYY-MM-DD HH24:MI:SS')", SQLHelper.toSQLValue(When));
+        }
+        finally
+        {
+            CultureInfo.CurrentCulture = saved;
+        }
     }
 }
