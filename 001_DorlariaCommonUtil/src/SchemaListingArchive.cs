@@ -5,7 +5,7 @@ using System.IO;
 using System.Xml;
 using System.Xml.Linq;
 using System.Xml.XPath;
-using System.Threading;
+using System.Globalization;
 
 namespace Dorlaria.Common.Util
 {
@@ -258,16 +258,11 @@ namespace Dorlaria.Common.Util
                 if (columnNode.Attributes.GetNamedItem(COLUMN_LENGTH) != null)
                 {
                     string lenString = mXmlHelp.getAttr(columnNode, COLUMN_LENGTH);
-                    // When the culture's decimal separator is ".", commas are replaced so that
-                    // "12,5" parses as 12.5. Under other cultures the text is parsed as it is.
-                    string curStyle = Thread.CurrentThread.CurrentCulture.NumberFormat.NumberDecimalSeparator;
-                    string lenNumberString = "";
-                    if (curStyle == STYLE_US_DEC_SEP)
-                        lenNumberString = lenString.Replace(STYLE_NO_DEC_SEP[0], STYLE_US_DEC_SEP[0]);
-                    else
-                        lenNumberString = lenString;
+                    // Commas are replaced so that "12,5" parses as 12.5, and the text is parsed
+                    // with the invariant culture whatever the current culture is.
+                    string lenNumberString = lenString.Replace(STYLE_NO_DEC_SEP[0], STYLE_US_DEC_SEP[0]);
 
-                    if (!float.TryParse(lenNumberString, out col.mLength))
+                    if (!float.TryParse(lenNumberString, NumberStyles.Float, CultureInfo.InvariantCulture, out col.mLength))
                         col.mLength = 1;
                 }
 

@@ -1,4 +1,5 @@
 using System;
+using System.Globalization;
 using System.IO;
 using System.Runtime.Serialization.Formatters.Binary;
 using System.Xml;
@@ -72,6 +73,19 @@ public class SchemaListingArchiveTests
         Assert.Equal("QTY", qty.mName);
         Assert.Equal(SchemaListingArchive.Column.ColumnType.Number, qty.mType);
         Assert.Equal(12.5f, qty.mLength);
+        CultureInfo saved = CultureInfo.CurrentCulture;
+        CultureInfo.CurrentCulture = new CultureInfo("de-DE");
+        try
+        {
+            File.WriteAllText(archive.ArchiveDirectory + "SchemaListingArchive.xml", Listing.Replace("12,5", "12.5"));
+            var german = new SchemaListingArchive { ArchiveDirectory = archive.ArchiveDirectory };
+            german.init();
+            Assert.Equal(12.5f, german.getColumn("Orders", "Quantity").mLength);
+        }
+        finally
+        {
+            CultureInfo.CurrentCulture = saved;
+        }
         Assert.True(qty.mWildCard);
         Assert.Same(archive.getModule("Orders"), qty.mParent);
         SchemaListingArchive.Column due = archive.getColumn("Orders", "Due date");
