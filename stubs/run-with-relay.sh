@@ -4,13 +4,13 @@
 # the stand-in when the program exits. The program's port is /tmp/ttyRelay, relay address 1.
 # Usage: stubs/run-with-relay.sh [MODEL or sample file]   (default MK2200L; models are the
 #        names in stubs/Relay/samples: MK2200L X30 X20 X10 MerCsELR)
-# Environment: ALVAREX_EXE (the program, default 002_AlvaRex/src/bin/Debug/net48/AlvaRex.exe),
+# Environment: ALVAREX_EXE (the program, default AlvaRex/src/bin/Debug/net48/AlvaRex.exe),
 #              RELAY_ARGS (e.g. "--verbose --dump /tmp/relaymem.txt").
 set -e
 cd "$(dirname "$0")/.."
 sample=${1:-MK2200L}
 [ -f "$sample" ] || sample=stubs/Relay/samples/$sample.txt
-exe=${ALVAREX_EXE:-002_AlvaRex/src/bin/Debug/net48/AlvaRex.exe}
+exe=${ALVAREX_EXE:-AlvaRex/src/bin/Debug/net48/AlvaRex.exe}
 relay=stubs/Relay/bin/Debug/net48/Relay.exe
 [ -f stubs/ptyshim.so ] || gcc -shared -fPIC -o stubs/ptyshim.so stubs/ptyshim.c -ldl
 [ -f "$relay" ] || dotnet build stubs/Relay/Relay.csproj -v q -nologo
