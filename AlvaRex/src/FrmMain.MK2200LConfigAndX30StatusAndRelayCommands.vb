@@ -587,7 +587,7 @@ esc_label:
                     ' never lands on an exact .5 tie: 42375 gives 41.8755, which rounds to 42 s
                     ' with 375 ms left, and 42000 gives 41.5005, which rounds to 42 s with 0 ms.
                     record_as_second = CType((RCRD_mSecond(cnt) - 499.5) / 1000, Integer)
-                    date_listvew = New Date(CType(RCRD_Year(cnt) + 2000, Integer), CType(RCRD_Month(cnt), Integer), CType(RCRD_Day(cnt), Integer), CType(RCRD_Hour(cnt), Integer), CType(RCRD_Minute(cnt), Integer), CType(record_as_second, Integer), CType(RCRD_mSecond(cnt) - record_as_second * 1000, Integer))
+                    date_listvew = New Date(RCRD_Year(cnt) + 2000, RCRD_Month(cnt), RCRD_Day(cnt), RCRD_Hour(cnt), RCRD_Minute(cnt), record_as_second, RCRD_mSecond(cnt) - record_as_second * 1000)
                     mystr &= date_listvew.ToString("dd/MM/yy HH:mm:ss.fff") & ", "
                     mystr &= RECORD_CODE(RCRD_code(cnt))
 

@@ -547,7 +547,7 @@ SendOK0:
             ' The range test guards the assignment below. A missing value arrives as 0, so it is
             ' applied only if 0 lies within the control's range. With Minimum 1 and Maximum 60, a
             ' stored 0 or 90 leaves the designer value and a stored 30 is applied.
-            bvalue = AutoUpdateInterval < CDec(ctrAutoUpdateInterval_MK2200L.Minimum) Or AutoUpdateInterval > CDec(ctrAutoUpdateInterval_MK2200L.Maximum)
+            bvalue = AutoUpdateInterval < ctrAutoUpdateInterval_MK2200L.Minimum Or AutoUpdateInterval > ctrAutoUpdateInterval_MK2200L.Maximum
             If bvalue = True Then
                 'Out of range: keep default value
             Else

@@ -13,7 +13,7 @@ namespace Dorlaria.Common.Util
             // An empty string returns false. The lookaheads require at least one digit and at
             // least one ASCII letter, and \w also lets underscores through.
             if (expression.Length == 0) return false;
-            else return Regex.IsMatch(expression.ToString(), @"^\w*(?=\w*\d)(?=\w*[a-zA-Z])\w*$");
+            else return Regex.IsMatch(expression, @"^\w*(?=\w*\d)(?=\w*[a-zA-Z])\w*$");
 
         }
 
@@ -34,7 +34,7 @@ namespace Dorlaria.Common.Util
         public static bool isDigit(string expression) {
 
             if (expression.Length == 0) return false;
-            else return !Regex.IsMatch(expression.ToString(), @"[^0-9]");
+            else return !Regex.IsMatch(expression, @"[^0-9]");
 
 
         }
@@ -44,7 +44,7 @@ namespace Dorlaria.Common.Util
 
             if (!isNumeric(expression)) return false;
 
-            string expTemp = expression.Replace(System.Globalization.NumberFormatInfo.CurrentInfo.NumberGroupSeparator.ToString(), "");
+            string expTemp = expression.Replace(System.Globalization.NumberFormatInfo.CurrentInfo.NumberGroupSeparator, "");
             // maxLength limits the digit count once group separators are removed. With "," as the
             // separator, "1,234" is checked as "1234".
             return Regex.IsMatch(expTemp, @"^\d{0," + maxLength+ "}$");
@@ -73,8 +73,8 @@ namespace Dorlaria.Common.Util
             status = isNumeric(expression);
             if (!status) return false;
 
-            expTemp = expression.Replace(System.Globalization.NumberFormatInfo.CurrentInfo.NumberGroupSeparator.ToString(), "");
-            expTemp = expTemp.Replace(System.Globalization.NumberFormatInfo.CurrentInfo.NumberDecimalSeparator.ToString(), ".");
+            expTemp = expression.Replace(System.Globalization.NumberFormatInfo.CurrentInfo.NumberGroupSeparator, "");
+            expTemp = expTemp.Replace(System.Globalization.NumberFormatInfo.CurrentInfo.NumberDecimalSeparator, ".");
             //check precision
             status = (decimalPoint != 0 || !negative);
             if (!status) return Regex.IsMatch(expTemp, @"^[-]?\d{0," + maxLength + "}$");
@@ -124,7 +124,7 @@ namespace Dorlaria.Common.Util
         {
             // Only a single character matches, either a digit or the culture's decimal separator.
             // This suits checking one keystroke at a time.
-            string pattern = @"^[\d\" + System.Globalization.NumberFormatInfo.CurrentInfo.NumberDecimalSeparator.ToString() + "]$";
+            string pattern = @"^[\d\" + System.Globalization.NumberFormatInfo.CurrentInfo.NumberDecimalSeparator + "]$";
 
             return Regex.IsMatch(expression.ToString(), pattern);
 

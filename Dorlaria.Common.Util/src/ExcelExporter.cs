@@ -168,11 +168,11 @@ namespace Dorlaria.Common.Util
                     // renamed captions. Because of that, running the export twice gives the same
                     // result, since the second run finds captions that no longer match the old
                     // names.
-                    if (column.Caption.ToString() == "Contract")
+                    if (column.Caption == "Contract")
                     {
                         column.Caption = "Contract(1 = YES, 0 = NO)";
                     }
-                    else if (column.Caption.ToString() == "Mtrl Substitute")
+                    else if (column.Caption == "Mtrl Substitute")
                     {
                         column.Caption = "Mtrl Substitute(1 = YES, 0 = NO)";
                     }
@@ -205,7 +205,7 @@ namespace Dorlaria.Common.Util
                         {
                             if (cell.Column.ValueList != null)
                             {
-                                if (cell.Column.Caption.ToString() == "Contract(1 = YES, 0 = NO)")
+                                if (cell.Column.Caption == "Contract(1 = YES, 0 = NO)")
                                 {
                                     // The leading apostrophe tells the sheet to store the flag as
                                     // text, so it shows as 1 or 0 rather than a number or a lookup
@@ -216,7 +216,7 @@ namespace Dorlaria.Common.Util
                                     else
                                         Cell(iRow, iCol, "'0", objSheet);
                                 }
-                                else if (cell.Column.Caption.ToString() == "Mtrl Substitute(1 = YES, 0 = NO)")
+                                else if (cell.Column.Caption == "Mtrl Substitute(1 = YES, 0 = NO)")
                                 {
                                     if (Convert.ToString(cell.Value) == "1")
                                         Cell(iRow, iCol, "'1", objSheet);
@@ -818,7 +818,7 @@ namespace Dorlaria.Common.Util
             int iAlpha = 0;
 
             // Converts a 1-based column number into sheet letters using the 26-entry letter table.
-            // The division is integer division, so the Ceiling call has no effect. For example,
+            // The division is integer division. For example,
             // column 28 gives (27)/26 = 1, so the first letter is "A" and the second is 28 - 26 =
             // 2, which is "B", giving "AB". Column 52 gives 51/26 = 1 and 52 - 26 = 26, which is
             // "AZ". The table only holds keys 1 to 26, so the highest column that resolves is 702
@@ -826,7 +826,7 @@ namespace Dorlaria.Common.Util
             // throws.
             if (iCol > 26)
             {
-                int iBeta = (int)System.Math.Ceiling(System.Convert.ToDecimal((iCol - 1) / 26));
+                int iBeta = (iCol - 1) / 26;
                 iAlpha = iCol - iBeta * 26;
                 RangeName = RangeName + mHTable[iBeta].ToString();
                 RangeName = RangeName + mHTable[iAlpha].ToString();
@@ -917,7 +917,7 @@ namespace Dorlaria.Common.Util
 
             if (iCol > 26)
             {
-                int iBeta = (int)System.Math.Ceiling(System.Convert.ToDecimal((iCol - 1) / 26));
+                int iBeta = (iCol - 1) / 26;
                 iAlpha = iCol - iBeta * 26;
                 RangeName = RangeName + mHTable[iBeta].ToString();
                 RangeName = RangeName + mHTable[iAlpha].ToString();
@@ -989,7 +989,7 @@ namespace Dorlaria.Common.Util
 
             if (iCol > 26)
             {
-                int iBeta = (int)System.Math.Ceiling(System.Convert.ToDecimal((iCol - 1) / 26));
+                int iBeta = (iCol - 1) / 26;
                 iAlpha = iCol - iBeta * 26;
                 RangeName = RangeName + mHTable[iBeta].ToString();
                 RangeName = RangeName + mHTable[iAlpha].ToString();

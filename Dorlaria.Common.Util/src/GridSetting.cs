@@ -9,7 +9,7 @@ namespace Dorlaria.Common.Util
 			// Group footer rows are shown with normal window colours so a selected footer does not
 			// look like a data row.
 			if (grid.GetRow()==null) return;
-			if (((GridEXRow)grid.GetRow()).RowType == RowType.GroupFooter)
+			if (grid.GetRow().RowType == RowType.GroupFooter)
 			{
 				grid.SelectedFormatStyle.BackColor = System.Drawing.SystemColors.Window;
 				grid.SelectedFormatStyle.ForeColor = System.Drawing.Color.Black;
@@ -24,7 +24,7 @@ namespace Dorlaria.Common.Util
 
 		public static void SetSelectedRow(GridEX grid, string colname, string colvalues)
 		{
-			GridEXColumn col = (GridEXColumn)grid.RootTable.Columns[colname];
+			GridEXColumn col = grid.RootTable.Columns[colname];
 			// Searches from the first row for an exact match on colvalues; if none is found the
 			// current row is left as it was.
 			grid.Find(col, ConditionOperator.Equal, colvalues,-1,1);
