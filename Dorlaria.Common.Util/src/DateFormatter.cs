@@ -37,17 +37,15 @@ namespace Dorlaria.Common.Util
 		public static string nowDateTime()
 		{
 			DateTime date = DateTime.Now;
-			string s = String.Format("{0:D4}-{1:D2}-{2:D2} {3:D2}:{4:D2}:{5:D2}",
+			return String.Format("{0:D4}-{1:D2}-{2:D2} {3:D2}:{4:D2}:{5:D2}",
 				date.Year, date.Month, date.Day, date.Hour, date.Minute, date.Second);
-			return s;
 		}
 
 		public static string nowDate()
 		{
 			DateTime date = DateTime.Now;
-			string s = String.Format("{0:D4}-{1:D2}-{2:D2}",
+			return String.Format("{0:D4}-{1:D2}-{2:D2}",
 				date.Year, date.Month, date.Day);
-			return s;
 		}
 
 		/// <summary>
@@ -56,9 +54,8 @@ namespace Dorlaria.Common.Util
 		public static string nowDateTimeDense()
 		{
 			DateTime date = DateTime.Now;
-			string s = String.Format("{0:D4}{1:D2}{2:D2} {3:D2}{4:D2}{5:D2}",
+			return String.Format("{0:D4}{1:D2}{2:D2} {3:D2}{4:D2}{5:D2}",
 				date.Year, date.Month, date.Day, date.Hour, date.Minute, date.Second);
-			return s;
 		}
 
 		/// <summary>
@@ -78,9 +75,8 @@ namespace Dorlaria.Common.Util
 			string[] timeSplit = Regex.Split(dateTimeSplit[1], TIME_VAL_DELIM);
 			if (dateSplit.Length == 3 && timeSplit.Length == 3)
 			{
-				DateTime dateTime = new DateTime(Convert.ToInt32(dateSplit[0]), Convert.ToInt32(dateSplit[1]) , Convert.ToInt32(dateSplit[2]),
-					Convert.ToInt32(timeSplit[0]), Convert.ToInt32(timeSplit[1]) , Convert.ToInt32(timeSplit[2]));                                
-				return dateTime;
+				return new DateTime(Convert.ToInt32(dateSplit[0]), Convert.ToInt32(dateSplit[1]) , Convert.ToInt32(dateSplit[2]),
+					Convert.ToInt32(timeSplit[0]), Convert.ToInt32(timeSplit[1]) , Convert.ToInt32(timeSplit[2]));
 			}
 			else
 				throw new Exception("Failed to parse " + s + " properly in dateFromString. Should be on format YYYY-MM-DD HH:MM:SS");
@@ -88,15 +84,13 @@ namespace Dorlaria.Common.Util
 
 		public static string makeDateTime(DateTime date)
 		{
-			string s = String.Format("{0:D4}-{1:D2}-{2:D2} {3:D2}:{4:D2}:{5:D2}",
+			return String.Format("{0:D4}-{1:D2}-{2:D2} {3:D2}:{4:D2}:{5:D2}",
 				date.Year, date.Month, date.Day, date.Hour, date.Minute, date.Second);
-			return s;         
 		}
 
 		public static string makeDate(DateTime date)
 		{
-			string s = String.Format("{0:D4}-{1:D2}-{2:D2}", date.Year, date.Month, date.Day);
-			return s;         
+			return String.Format("{0:D4}-{1:D2}-{2:D2}", date.Year, date.Month, date.Day);
 		}
 
 		public static bool isValidDateString(string dateString)

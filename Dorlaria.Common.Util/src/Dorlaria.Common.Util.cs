@@ -20,14 +20,12 @@ namespace Dorlaria.Common.Util
         public static bool isNumeric(object expression)
         {
 
-            bool status;
             double retNum;
 
             // NumberStyles.Any also accepts currency symbols, parentheses, exponents and
             // surrounding spaces, so callers narrow the result with their own regex checks
             // afterwards.
-            status = double.TryParse(expression.ToString(), System.Globalization.NumberStyles.Any, System.Globalization.NumberFormatInfo.CurrentInfo, out retNum);
-            return (status);
+            return double.TryParse(expression.ToString(), System.Globalization.NumberStyles.Any, System.Globalization.NumberFormatInfo.CurrentInfo, out retNum);
 
         }
 

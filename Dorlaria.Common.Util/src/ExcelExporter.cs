@@ -107,11 +107,9 @@ namespace Dorlaria.Common.Util
         /// </summary>
         public void ExportToExcelFileOnly(DataTable dTable, string target)
         {
-            bool bResult = System.IO.Directory.Exists(Path.GetDirectoryName(target));
-            if (!(bResult)) { throw new System.Exception(string.Format("Directory {0} not found!", Path.GetDirectoryName(target))); }
+            if (!System.IO.Directory.Exists(Path.GetDirectoryName(target))) { throw new System.Exception(string.Format("Directory {0} not found!", Path.GetDirectoryName(target))); }
 
-            bResult = System.IO.File.Exists(target);
-            if (bResult) { File.Delete(target); }
+            if (System.IO.File.Exists(target)) { File.Delete(target); }
 
             convertToExcelFile(dTable, Path.GetDirectoryName(target), Path.GetFileName(target));
         }
@@ -150,11 +148,10 @@ namespace Dorlaria.Common.Util
 
                 int iRow = 1;
                 int iCol = 1;
-                int iCount = grdEXCollection.Count;
 
                 // An empty selection is refused before any cell is written. The workbook has
                 // already been added to the open instance at this point.
-                if (iCount <= 0)
+                if (grdEXCollection.Count <= 0)
                     throw new System.Exception("No record is selected!");
 
 
@@ -191,7 +188,6 @@ namespace Dorlaria.Common.Util
                 #endregion
 
                 #region write data
-                iRow = 2;
                 iRow = 2;
                 foreach (GridEXSelectedItem row in grdEXCollection)
                 {
@@ -343,9 +339,7 @@ namespace Dorlaria.Common.Util
                 int iCol = 1;
                 // RowCount covers the grid's rows. An empty grid is refused before any cell is
                 // written.
-                int iCount = grdEx.RowCount;
-
-                if (iCount <= 0)
+                if (grdEx.RowCount <= 0)
                     throw new System.Exception("No record is selected!");
 
                 #region Write headers
@@ -361,7 +355,6 @@ namespace Dorlaria.Common.Util
                 }
                 #endregion
 
-                iRow = 2;
                 iRow = 2;
 
                 GridEXRow[] rows = grdEx.GetRows();
@@ -455,9 +448,7 @@ namespace Dorlaria.Common.Util
 
                 int iRow = 1;
                 int iCol = 1;
-                int iCount = grdEx.RowCount;
-
-                if (iCount <= 0)
+                if (grdEx.RowCount <= 0)
                     throw new System.Exception("No record is selected!");
 
                 #region Write headers
@@ -473,7 +464,6 @@ namespace Dorlaria.Common.Util
                 }
                 #endregion
 
-                iRow = 2;
                 iRow = 2;
                 // Four fixed blocks of five rows each, A2:A6, A7:A11, A12:A16 and A17:A21, are
                 // merged and numbered 4 down to 1. This happens before the data rows, which also
@@ -580,9 +570,7 @@ namespace Dorlaria.Common.Util
 
                 int iRow = 1;
                 int iCol = 1;
-                int iCount = grdEx.RowCount;
-
-                if (iCount <= 0)
+                if (grdEx.RowCount <= 0)
                     throw new System.Exception("No record is selected!");
 
                 #region Write headers
@@ -598,7 +586,6 @@ namespace Dorlaria.Common.Util
                 }
                 #endregion
 
-                iRow = 2;
                 iRow = 2;
                 GridEXRow[] rows = grdEx.GetRows();
                 for (int j = 0; j < rows.Length; ++j)
@@ -755,15 +742,13 @@ namespace Dorlaria.Common.Util
                 oIndex = new object[1];
                 oIndex[0] = 1;
                 objSheet = objSheets.GetType().InvokeMember("Item", BindingFlags.GetProperty, null, objSheets, oIndex, ci);
-                int iRow = 1;
+                int iRow = 2;
                 int iCol = 1;
 
-                iRow = 2;
                 foreach (DataRow row in dTable.Rows)
                 {
                     iCol = 1;
-                    int iCount = dTable.Columns.Count;
-                    for (int i = 0; i < iCount; i++)
+                    for (int i = 0; i < dTable.Columns.Count; i++)
                     {
                         if (colorList == null)
                             Cell(iRow, iCol, row[iCol - 1].ToString(), objSheet);

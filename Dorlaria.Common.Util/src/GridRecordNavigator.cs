@@ -33,12 +33,11 @@ namespace Dorlaria.Common.Util
                 txtList[GridEXBuiltInText.RecordCountFormatText] = totalrecNavigatorText + 0 + spacestr.PadRight(6) + recNavigatorText;
                 return grid;
             }
-            DataView gridView = new DataView();
             int totalRecs = 0;
             // Exact type comparison: a DataView takes the first branch. Every other source,
             // including a DataView subclass, is cast to DataTable and throws InvalidCastException
             // if it is not one.
-            if (grid.DataSource.GetType() == gridView.GetType())
+            if (grid.DataSource.GetType() == typeof(DataView))
             {
                 DataView gView = (DataView)grid.DataSource;
                 totalRecs = gView.Count;

@@ -174,8 +174,7 @@ namespace Dorlaria.Common.Util
                 {
                     try
                     {
-                        Keys keys = Keys.None;
-                        menuCmd.ShortcutKeys = keys;
+                        menuCmd.ShortcutKeys = Keys.None;
                     }
                     catch
                     {

@@ -347,8 +347,7 @@ namespace Dorlaria.Common.Util
         /// </summary>
         public Column getColumn(string moduleName, string columnDescr)
         {
-            Module mod = getModule(moduleName);
-            return mod.getColumn(columnDescr);
+            return getModule(moduleName).getColumn(columnDescr);
         }
     }
 }

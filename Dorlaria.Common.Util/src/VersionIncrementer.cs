@@ -66,8 +66,7 @@ namespace Dorlaria.Common.Util
                     // The empty match at the end of the input has no character to copy.
                     if (match.Index < input.Length)
                     {
-                        string cs = input[match.Index].ToString();
-                        mNewVersion.Push(cs);
+                        mNewVersion.Push(input[match.Index].ToString());
                     }
                 }
                 else
@@ -105,8 +104,7 @@ namespace Dorlaria.Common.Util
             int num = 0;
             // A group too large for int is copied unchanged, and the increment moves to the group
             // on its left.
-            bool result = int.TryParse(val, out num);
-            if (!result)
+            if (!int.TryParse(val, out num))
             {
                 mNewVersion.Push(val); // string part
             }
