@@ -102,7 +102,7 @@ Partial Public Class FrmMain
             End If
         End If
 
-        Show_Status1("Read OK", 0)
+        Show_Status1("Read OK", status_read_comm)
         BtnUpdateRecord_EventRecords.Enabled = True
         Cursor = Cursors.Default
         busy_reading = False
@@ -111,7 +111,7 @@ Partial Public Class FrmMain
 ' Both exits restore the update button, the cursor and busy_reading, so any new exit path must do
 ' the same.
 comm_error:
-        Show_Status1("Read Error", 1)
+        Show_Status1("Read Error", status_read_comm_fault)
         BtnUpdateRecord_EventRecords.Enabled = True
         Cursor = Cursors.Default
         busy_reading = False

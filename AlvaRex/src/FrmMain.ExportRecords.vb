@@ -184,9 +184,9 @@ Partial Public Class FrmMain
             FilterIndex = 2 ' = cancel
         End If
         If FilterIndex = 1 Then
-            Show_Status1("Export OK", 0)
+            Show_Status1("Export OK", status_read_comm)
         ElseIf FilterIndex = 0 Then
-            Show_Status1("Export Error", 1)
+            Show_Status1("Export Error", status_read_comm_fault)
         End If
     End Sub
 
@@ -329,9 +329,9 @@ Partial Public Class FrmMain
             FilterIndex = 2 ' = cancel
         End If
         If FilterIndex = 1 Then
-            Show_Status1("Export OK", 0)
+            Show_Status1("Export OK", status_read_comm)
         ElseIf FilterIndex = 0 Then
-            Show_Status1("Export Error", 1)
+            Show_Status1("Export Error", status_read_comm_fault)
         End If
     End Sub
 

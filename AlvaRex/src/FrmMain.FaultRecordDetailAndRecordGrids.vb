@@ -80,16 +80,16 @@ Partial Public Class FrmMain
         ' The status is re-read before bypass_auto_update is cleared, so the display reflects the
         ' reset.
         ReadStatus_X20()
-        Show_Status1("Reset Thermal OK", 0)
+        Show_Status1("Reset Thermal OK", status_read_comm)
         bypass_auto_update = 0
         ResetThmlRq = 0
         Exit Sub
 
 LABEL_STOP:
         If trial_cnt = 1 Then
-            Show_Status1("Error! Wrong target relay!", 1)
+            Show_Status1("Error! Wrong target relay!", status_read_comm_fault)
         Else
-            Show_Status1("Write Error", 1)
+            Show_Status1("Write Error", status_read_comm_fault)
         End If
         bypass_auto_update = 0
         ResetThmlRq = 0
@@ -616,9 +616,9 @@ LABEL_STOP:
 
 
         If results = 1 Then
-            Call Show_Status1("Export OK", 0)
+            Call Show_Status1("Export OK", status_read_comm)
         ElseIf results = 0 Then
-            Call Show_Status1("Export Error", 1)
+            Call Show_Status1("Export Error", status_read_comm_fault)
         End If
 
     End Sub

@@ -258,7 +258,7 @@ Partial Public Class FrmMain
 
         If ComStop = False Then GoTo Read_Config_Error
 
-        Show_Status1("Reading from Relay...", 0)
+        Show_Status1("Reading from Relay...", status_read_comm)
 
         'Module Setting
         ComStop = False
@@ -423,7 +423,7 @@ Partial Public Class FrmMain
         Set_to_Output_X20()
 
 
-        Show_Status1("Read OK", 0)
+        Show_Status1("Read OK", status_read_comm)
         Me.Cursor = Cursors.Default
         Enable_buttons_X20()
         Exit Sub
@@ -432,9 +432,9 @@ Read_Config_Error:
         'Failed to read the data
         If iRetryID = 1 Then
             ' iRetryID is 1 only when the model check returned 2.
-            Show_Status1("Error! Wrong target relay!", 1)
+            Show_Status1("Error! Wrong target relay!", status_read_comm_fault)
         Else
-            Show_Status1("Read Error", 1)
+            Show_Status1("Read Error", status_read_comm_fault)
         End If
         Me.Cursor = Cursors.Default
         Enable_buttons_X20()

@@ -75,10 +75,10 @@ Partial Public Class FrmMain
         Next cnt
         Me.Cursor = Cursors.Default
         If rtn = False Then GoTo err_label
-        Show_Status1("Synchronize date && time command sent", 0)
+        Show_Status1("Synchronize date && time command sent", status_read_comm)
         Exit Sub
 err_label:
-        Show_Status1("Write Error", 1)
+        Show_Status1("Write Error", status_read_comm_fault)
 
 
     End Sub
@@ -367,9 +367,9 @@ err_label:
 
         If rtn = False Then
             If relaytype = 1 Then
-                Show_Status1("Error! Wrong target relay!", 1)
+                Show_Status1("Error! Wrong target relay!", status_read_comm_fault)
             Else
-                Show_Status1("Read Error", 1)
+                Show_Status1("Read Error", status_read_comm_fault)
             End If
         End If
 
@@ -435,7 +435,7 @@ err_label:
 
         If OpenSerialPort() = False Then GoTo esc_label
         FailCount = 0
-        Show_Status1("Reading from Relay...", 0)
+        Show_Status1("Reading from Relay...", status_read_comm)
 
         rtn = False
         ' Up to six tries. A reply of 2 means a different relay type and stops retrying at once.
@@ -517,13 +517,13 @@ err_label:
         ' exit path.
         If forcestop = 1 Then
             forcestop = 0
-            Show_Status1("Read OK", 0)
+            Show_Status1("Read OK", status_read_comm)
             Exit Sub
         End If
 
         Status_to_Display_X30()
 
-        Show_Status1("Read OK", 0)
+        Show_Status1("Read OK", status_read_comm)
 
         fail_cnt = 0
         Exit Sub
@@ -531,10 +531,10 @@ err_label:
 err_label:
         If forcestop = 1 Then
             forcestop = 0
-            Show_Status1("Read OK", 0)
+            Show_Status1("Read OK", status_read_comm)
             Exit Sub
         End If
-        Show_Status1("Read Error", 1)
+        Show_Status1("Read Error", status_read_comm_fault)
         fail_cnt = fail_cnt + 1
         If fail_cnt > 2 Then
             ctrAutoUpdate_X30.Checked = False
@@ -545,14 +545,14 @@ esc_label:
 
         If forcestop = 1 Then
             forcestop = 0
-            Show_Status1("Read OK", 0)
+            Show_Status1("Read OK", status_read_comm)
             Exit Sub
         End If
 
         If relaytype = 1 Then
-            Show_Status1("Error! Wrong target relay!", 1)
+            Show_Status1("Error! Wrong target relay!", status_read_comm_fault)
         Else
-            Show_Status1("Read Error", 1)
+            Show_Status1("Read Error", status_read_comm_fault)
         End If
 
         ' A wrong relay type turns auto-update off on the first failure, not after three.
@@ -763,7 +763,7 @@ esc_label:
 
         ReadStatus_X30()
 
-        Show_Status1("Reset Maximum && Average OK", 0)
+        Show_Status1("Reset Maximum && Average OK", status_read_comm)
 
         bypass_auto_update = 0
         ResetMaxAvgRq = 0
@@ -771,9 +771,9 @@ esc_label:
 
 err_label:
         If relaytype = 1 Then
-            Show_Status1("Error! Wrong target relay!", 1)
+            Show_Status1("Error! Wrong target relay!", status_read_comm_fault)
         Else
-            Show_Status1("Write Error", 1)
+            Show_Status1("Write Error", status_read_comm_fault)
         End If
 
         bypass_auto_update = 0
@@ -851,7 +851,7 @@ err_label:
         ClearSelectedRq = 0
         bypass_auto_update = 0
         If Model = 80 Then
-            Show_Status1("Delete Record Failed", 1)
+            Show_Status1("Delete Record Failed", status_read_comm_fault)
             Exit Sub
         Else
 
@@ -860,15 +860,15 @@ err_label:
             If Not ctrAutoUpdate_X30.Checked Then
                 ReadStatus_X30()
             End If
-            Show_Status1("Delete 1 Record OK", 0)
+            Show_Status1("Delete 1 Record OK", status_read_comm)
             Exit Sub
         End If
 
 err_label:
         If relaytype = 1 Then
-            Show_Status1("Error! Wrong target relay!", 1)
+            Show_Status1("Error! Wrong target relay!", status_read_comm_fault)
         Else
-            Show_Status1("Write Error", 1)
+            Show_Status1("Write Error", status_read_comm_fault)
         End If
 
         bypass_auto_update = 0
@@ -943,7 +943,7 @@ err_label:
         End If
 
         ReadStatus_X30()
-        Show_Status1("Clear All Command Sent", 0)
+        Show_Status1("Clear All Command Sent", status_read_comm)
 
         bypass_auto_update = 0
         DeleteAllRcrdRq = 0
@@ -951,9 +951,9 @@ err_label:
 
 err_label:
         If relaytype = 1 Then
-            Show_Status1("Error! Wrong target relay!", 1)
+            Show_Status1("Error! Wrong target relay!", status_read_comm_fault)
         Else
-            Show_Status1("Write Error", 1)
+            Show_Status1("Write Error", status_read_comm_fault)
         End If
 
         bypass_auto_update = 0
@@ -1015,21 +1015,21 @@ err_label:
         request = 0
         If rtn = False Then
             If relaytype = 1 Then
-                Show_Status1("Error! Wrong target relay!", 1)
+                Show_Status1("Error! Wrong target relay!", status_read_comm_fault)
             Else
-                Show_Status1("Write Error", 1)
+                Show_Status1("Write Error", status_read_comm_fault)
             End If
         ElseIf reply = 80 Then
             If (command >> 8) = &HA Then
-                Show_Status1("Delete Record Failed", 1)
+                Show_Status1("Delete Record Failed", status_read_comm_fault)
             Else
-                Show_Status1("Write Error", 1)
+                Show_Status1("Write Error", status_read_comm_fault)
             End If
         Else
             If Not auto_update.Checked Then
                 read_status()
             End If
-            Show_Status1(ok_text, 0)
+            Show_Status1(ok_text, status_read_comm)
         End If
     End Sub
 

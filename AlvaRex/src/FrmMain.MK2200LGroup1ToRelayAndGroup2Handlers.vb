@@ -62,7 +62,7 @@ Partial Public Class FrmMain
         ' ahead.
         If writetimeout = True Then
 
-            Show_Status1("Writing to Relay...", 0)
+            Show_Status1("Writing to Relay...", status_read_comm)
 
             ' Modbus function 16 (0x10, write multiple registers) frame: address, function, start
             ' register 0x0300, 6 registers, then 0x0C = 12 data bytes (6 x 2). 7 header bytes + 12
@@ -352,7 +352,7 @@ Partial Public Class FrmMain
                             ' single path that returns True.
                             If Err_Write = True Then
 
-                                Show_Status1("Write OK", 0)
+                                Show_Status1("Write OK", status_read_comm)
                                 Me.Cursor = Cursors.Default
                                 Return True
                             End If
@@ -365,9 +365,9 @@ Partial Public Class FrmMain
         ' devicetype is 1 only when the model check returned 2. Any other failed model check, or
         ' any failed frame, ends as "Write Error". The cursor is restored on this path as well.
         If devicetype = 1 Then
-            Show_Status1("Error! Wrong target relay!", 1)
+            Show_Status1("Error! Wrong target relay!", status_read_comm_fault)
         Else
-            Show_Status1("Write Error", 1)
+            Show_Status1("Write Error", status_read_comm_fault)
         End If
 
         Me.Cursor = Cursors.Default

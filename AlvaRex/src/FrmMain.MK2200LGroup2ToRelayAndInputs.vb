@@ -41,7 +41,7 @@ Partial Public Class FrmMain
 
         If Not Complete Then GoTo Err
 
-        Show_Status1("Writing to Relay...", 0)
+        Show_Status1("Writing to Relay...", status_read_comm)
 
         'Send Thml 
         '-------------------
@@ -261,7 +261,7 @@ Partial Public Class FrmMain
 
         If Not Complete Then GoTo Err
 
-        Show_Status1("Write OK", 0)
+        Show_Status1("Write OK", status_read_comm)
 
         Me.Cursor = Cursors.Default
         Return (True)
@@ -269,9 +269,9 @@ Partial Public Class FrmMain
 ' on success.
 Err:
         If wrong = 1 Then
-            Show_Status1("Error! Wrong target relay!", 1)
+            Show_Status1("Error! Wrong target relay!", status_read_comm_fault)
         Else
-            Show_Status1("Write Error", 1)
+            Show_Status1("Write Error", status_read_comm_fault)
         End If
         Me.Cursor = Cursors.Default
         Return (False)
@@ -561,7 +561,7 @@ Err:
 
         If Not Complete Then GoTo Err
 
-        Show_Status1("Writing to Relay...", 0)
+        Show_Status1("Writing to Relay...", status_read_comm)
 
         'Send 
         '-------------------
@@ -619,15 +619,15 @@ Err:
         If Not Complete Then GoTo Err
 
 
-        Show_Status1("Write OK", 0)
+        Show_Status1("Write OK", status_read_comm)
 
         Me.Cursor = Cursors.Default
         Return (True)
 Err:
         If wrong = 1 Then
-            Show_Status1("Error! Wrong target relay!", 1)
+            Show_Status1("Error! Wrong target relay!", status_read_comm_fault)
         Else
-            Show_Status1("Write Error", 1)
+            Show_Status1("Write Error", status_read_comm_fault)
         End If
         Me.Cursor = Cursors.Default
         Return (False)

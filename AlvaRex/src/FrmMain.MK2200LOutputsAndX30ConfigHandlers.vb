@@ -326,7 +326,7 @@ Partial Public Class FrmMain
             GoTo WriteError
         End If
 
-        Call Show_Status1("Writing to Relay...", 0)
+        Call Show_Status1("Writing to Relay...", status_read_comm)
         ' Byte 6 is twice byte 5 in every frame here, and the data between the seven header bytes
         ' and the two trailing bytes is exactly byte 6 long. Here that is 7 + 8 + 2 = 17 bytes,
         ' indices 0 to 16; the five-value frames below are 7 + 10 + 2 = 19, indices 0 to 18.
@@ -470,14 +470,14 @@ Partial Public Class FrmMain
             GoTo WriteError
         End If
 
-        Call Show_Status1("Write OK", 0)
+        Call Show_Status1("Write OK", status_read_comm)
         Me.Cursor = Cursors.Default
         Return True
 WriteError:
         If count = 1 Then
-            Call Show_Status1("Error! Wrong target relay!", 1)
+            Call Show_Status1("Error! Wrong target relay!", status_read_comm_fault)
         Else
-            Call Show_Status1("Write Error", 1)
+            Call Show_Status1("Write Error", status_read_comm_fault)
         End If
         Me.Cursor = Cursors.Default
         Return False
@@ -581,11 +581,11 @@ WriteError:
             GoTo WriteError
         End If
 
-        Call Show_Status1("Synchronize date && time command sent", 0)
+        Call Show_Status1("Synchronize date && time command sent", status_read_comm)
         Exit Sub
 
 WriteError:
-        Call Show_Status1("Write Error", 1)
+        Call Show_Status1("Write Error", status_read_comm_fault)
     End Sub
 
     Private Sub btnSynAllRelay_X30_MouseHover(sender As System.Object, e As System.EventArgs) Handles btnSynAllRelay_X30.MouseHover

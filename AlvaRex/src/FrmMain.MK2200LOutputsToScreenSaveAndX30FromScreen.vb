@@ -453,9 +453,9 @@ Partial Public Class FrmMain
 
         ' Only 1 and 0 produce a status message. Any other return value shows nothing.
         If (Status_Save = 1) Then
-            Show_Status1("File Saving OK", 0)
+            Show_Status1("File Saving OK", status_read_comm)
         ElseIf (Status_Save = 0) Then
-            Show_Status1("File Saving Error", 1)
+            Show_Status1("File Saving Error", status_read_comm_fault)
         End If
     End Sub
     Private Sub save_MK2200L()
@@ -470,9 +470,9 @@ Partial Public Class FrmMain
         Status_Save = save_file() ' proses menyimpanan data dari variabel ke File setting
 
         If (Status_Save = 1) Then
-            Show_Status1("File Saving OK", 0)
+            Show_Status1("File Saving OK", status_read_comm)
         ElseIf (Status_Save = 0) Then
-            Show_Status1("File Saving Error", 1)
+            Show_Status1("File Saving Error", status_read_comm_fault)
         End If
     End Sub
     Private Sub save_X30()
@@ -485,9 +485,9 @@ Partial Public Class FrmMain
         Status_Save = save_file() ' proses menyimpanan data dari variabel ke File setting
 
         If (Status_Save = 1) Then
-            Show_Status1("File Saving OK", 0)
+            Show_Status1("File Saving OK", status_read_comm)
         ElseIf (Status_Save = 0) Then
-            Show_Status1("File Saving Error", 1)
+            Show_Status1("File Saving Error", status_read_comm_fault)
         End If
     End Sub
     Private Sub Configuration_to_Set_X30()

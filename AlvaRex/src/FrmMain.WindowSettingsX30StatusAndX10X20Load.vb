@@ -626,7 +626,7 @@ Partial Public Class FrmMain
         End If
 
 
-        Show_Status1("Reading from Relay...", 0)
+        Show_Status1("Reading from Relay...", status_read_comm)
 
 
         'STEP 0: Read all of the following setting from the relay
@@ -778,7 +778,7 @@ Partial Public Class FrmMain
         Set_to_Input_X10()
         Set_to_Output_X10()
 
-        Show_Status1("Read OK", 0)
+        Show_Status1("Read OK", status_read_comm)
 
 ' PROC_ERR is also reached after a full success. In that case retcode is True, so only the cursor
 ' and button reset below run.
@@ -787,9 +787,9 @@ PROC_ERR:
         If retcode = False Then
             ' Fail_Type is 1 only when the model check returned 2.
             If (Fail_Type = 1) Then
-                Show_Status1("Error! Wrong target relay!", 1)
+                Show_Status1("Error! Wrong target relay!", status_read_comm_fault)
             Else
-                Show_Status1("Read Error", 1)
+                Show_Status1("Read Error", status_read_comm_fault)
             End If
         End If
 

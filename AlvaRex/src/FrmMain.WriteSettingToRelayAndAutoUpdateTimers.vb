@@ -143,7 +143,7 @@ A000:
                     If Input_to_Relay_X10() = False Then GoTo A000
                     If Output_to_Relay_X10() = False Then GoTo A000
                 Else
-                    Show_Status1("Write Error", 1)
+                    Show_Status1("Write Error", status_read_comm_fault)
                 End If
             End If
         End If
@@ -180,7 +180,7 @@ A000:
                     Write_to_Relay()
                     Enable_buttons_X10()
                 Else
-                    Show_Status1("Write Error", 1)
+                    Show_Status1("Write Error", status_read_comm_fault)
                 End If
             End If
         End If
@@ -253,7 +253,7 @@ A010:
 
         If write_ok = False Then GoTo A000
 
-        Show_Status1("Writing to Relay...", 0)
+        Show_Status1("Writing to Relay...", status_read_comm)
 
         Dim tx_data1(16) As Byte
 
@@ -400,15 +400,15 @@ A010:
         Next
         If write_ok = False Then GoTo A000
 
-        Show_Status1("Write OK", 0)
+        Show_Status1("Write OK", status_read_comm)
         Me.Cursor = Cursors.Default
         Return True
 
 A000:
         If datavarify = 1 Then
-            Show_Status1("Error! Wrong target relay!", 1)
+            Show_Status1("Error! Wrong target relay!", status_read_comm_fault)
         Else
-            Show_Status1("Write Error", 1)
+            Show_Status1("Write Error", status_read_comm_fault)
         End If
 
         Me.Cursor = Cursors.Default
@@ -477,7 +477,7 @@ A010:
             GoTo A000
         End If
 
-        Show_Status1("Writing to Relay...", 0)
+        Show_Status1("Writing to Relay...", status_read_comm)
 
         Dim tx_data1(16) As Byte
 
@@ -515,15 +515,15 @@ A010:
         Next
 
         If write_ok = False Then GoTo A000
-        Show_Status1("Write OK", 0)
+        Show_Status1("Write OK", status_read_comm)
         Cursor = Cursors.Default
         Return True
 
 A000:
         If datavarify = 1 Then
-            Show_Status1("Error! Wrong target relay!", 1)
+            Show_Status1("Error! Wrong target relay!", status_read_comm_fault)
         Else
-            Show_Status1("Write Error", 1)
+            Show_Status1("Write Error", status_read_comm_fault)
         End If
 
         Cursor = Cursors.Default
@@ -562,7 +562,7 @@ A010:
             GoTo A000
         End If
 
-        Show_Status1("Writing to Relay...", 0)
+        Show_Status1("Writing to Relay...", status_read_comm)
 
         Dim tx_data1(28) As Byte
 
@@ -609,15 +609,15 @@ A010:
         Next
 
         If write_ok = False Then GoTo A000
-        Show_Status1("Write OK", 0)
+        Show_Status1("Write OK", status_read_comm)
         Cursor = Cursors.Default
         Return True
 
 A000:
         If datavarify = 1 Then
-            Show_Status1("Error! Wrong target relay!", 1)
+            Show_Status1("Error! Wrong target relay!", status_read_comm_fault)
         Else
-            Show_Status1("Write Error", 1)
+            Show_Status1("Write Error", status_read_comm_fault)
         End If
         Cursor = Cursors.Default
         Return False

@@ -128,7 +128,7 @@ Partial Public Class FrmMain
         ' If the port cannot be opened, the handler exits before the wait cursor is set, so there
         ' is nothing to restore.
         If OpenSerialPort() = False Then
-            Show_Status1("Write Error", 1)
+            Show_Status1("Write Error", status_read_comm_fault)
             Exit Sub
         End If
         Cursor = Cursors.WaitCursor
@@ -179,10 +179,10 @@ Partial Public Class FrmMain
         Next
         Cursor = Cursors.Default
         If clkset = False Then
-            Show_Status1("Write Error", 1)
+            Show_Status1("Write Error", status_read_comm_fault)
             Exit Sub
         End If
-        Show_Status1("Synchronize date && time command sent", 0)
+        Show_Status1("Synchronize date && time command sent", status_read_comm)
     End Sub
 
     Private Sub ctrDateFormat_X20_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ctrDateFormat_X20.SelectedIndexChanged
@@ -260,7 +260,7 @@ Partial Public Class FrmMain
             End If
         Next
         If writeflag = True Then
-            Show_Status1("Writing to Relay...", 0)
+            Show_Status1("Writing to Relay...", status_read_comm)
             Dim writedata(12) As Byte
             'Write frequency mode
             writedata(0) = RelayAddress 'Device address 
@@ -348,7 +348,7 @@ Partial Public Class FrmMain
                     End If
 
                     If writeflag = True Then
-                        Show_Status1("Write OK", 0)
+                        Show_Status1("Write OK", status_read_comm)
                         Cursor = Cursors.Default
                         Return True
                     End If
@@ -356,9 +356,9 @@ Partial Public Class FrmMain
             End If
         End If
         If (target_relay = 1) Then
-            Show_Status1("Error! Wrong target relay!", 1)
+            Show_Status1("Error! Wrong target relay!", status_read_comm_fault)
         Else
-            Show_Status1("Write Error", 1)
+            Show_Status1("Write Error", status_read_comm_fault)
         End If
         Cursor = Cursors.Default
         Return False
@@ -396,7 +396,7 @@ Partial Public Class FrmMain
         ' succeeded. After a failure the later frames are skipped, but frames already written stay
         ' in the relay.
         If writeflag = True Then
-            Show_Status1("Writing to Relay...", 0)
+            Show_Status1("Writing to Relay...", status_read_comm)
             ' First frame: 6 registers from 0x0200 in 12 bytes. Line CT primary is at 0x0200 and
             ' earth CT primary at 0x0202. Frequency is the low byte of 0x0204 and the time window
             ' the low byte of 0x0205. Registers 0x0201 and 0x0203 are sent as zero.
@@ -527,7 +527,7 @@ Partial Public Class FrmMain
                             Next
                         End If
                         If writeflag = True Then
-                            Show_Status1("Write OK", 0)
+                            Show_Status1("Write OK", status_read_comm)
                             Cursor = Cursors.Default
                             Return True
                         End If
@@ -538,9 +538,9 @@ Partial Public Class FrmMain
         ' target_relay is 1 only when the model check returned 2, so the message tells a wrong
         ' relay apart from a link failure.
         If (target_relay = 1) Then
-            Show_Status1("Error! Wrong target relay!", 1)
+            Show_Status1("Error! Wrong target relay!", status_read_comm_fault)
         Else
-            Show_Status1("Write Error", 1)
+            Show_Status1("Write Error", status_read_comm_fault)
         End If
         Cursor = Cursors.Default
         Return False

@@ -82,7 +82,7 @@ Partial Public Class FrmMain
             GoTo Write_Output_Error
         End If
         Dim dataArray(12) As Byte
-        Show_Status1("Writing to Relay...", 0)
+        Show_Status1("Writing to Relay...", status_read_comm)
         dataArray(0) = RelayAddress
         dataArray(1) = 16
         dataArray(2) = 2
@@ -134,14 +134,14 @@ Partial Public Class FrmMain
         If dum = False Then
             GoTo Write_Output_Error
         End If
-        Show_Status1("Write OK", 0)
+        Show_Status1("Write OK", status_read_comm)
         Me.Cursor = Cursors.Default
         Return True
 Write_Output_Error:
         If Fail_Flag = 1 Then
-            Show_Status1("Error! Wrong target relay!", 1)
+            Show_Status1("Error! Wrong target relay!", status_read_comm_fault)
         Else
-            Show_Status1("Write Error", 1)
+            Show_Status1("Write Error", status_read_comm_fault)
         End If
         Me.Cursor = Cursors.Default
         Return False
@@ -183,7 +183,7 @@ Write_Output_Error:
             GoTo Write_Output_Error
         End If
         Dim dataArray(12) As Byte
-        Show_Status1("Writing to Relay...", 0)
+        Show_Status1("Writing to Relay...", status_read_comm)
         dataArray(0) = RelayAddress
         dataArray(1) = 16
         dataArray(2) = 2
@@ -318,14 +318,14 @@ Write_Output_Error:
             GoTo Write_Output_Error
         End If
         '*******************************************************************
-        Show_Status1("Write OK", 0)
+        Show_Status1("Write OK", status_read_comm)
         Me.Cursor = Cursors.Default
         Return True
 Write_Output_Error:
         If Fail_Flag = 1 Then
-            Show_Status1("Error! Wrong target relay!", 1)
+            Show_Status1("Error! Wrong target relay!", status_read_comm_fault)
         Else
-            Show_Status1("Write Error", 1)
+            Show_Status1("Write Error", status_read_comm_fault)
         End If
         Me.Cursor = Cursors.Default
         Return False
@@ -475,16 +475,16 @@ Write_Output_Error:
         End If
         ' The device answered with 80, so nothing is re-read and the grid keeps its old rows.
         If check1 = 80 Then
-            Show_Status1("Clear Error", 1)
+            Show_Status1("Clear Error", status_read_comm_fault)
             Exit Sub
         End If
 
         ReadRecord_FaultRecords()
-        Show_Status1("Clear OK", 0)
+        Show_Status1("Clear OK", status_read_comm)
         Exit Sub
 
 Err1:
-        Show_Status1("Clear Error", 1)
+        Show_Status1("Clear Error", status_read_comm_fault)
     End Sub
 
     Private Sub btnDeleteAllRCRD_FaultRecords_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDeleteAllRCRD_FaultRecords.Click
@@ -527,11 +527,11 @@ Err1:
             GoTo Err1
         End If
         ReadRecord_FaultRecords()
-        Show_Status1("Clear OK", 0)
+        Show_Status1("Clear OK", status_read_comm)
         Exit Sub
 
 Err1:
-        Show_Status1("Clear Error", 1)
+        Show_Status1("Clear Error", status_read_comm_fault)
     End Sub
 
     Private Sub BtnUpdateRecord_FaultRecords_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnUpdateRecord_FaultRecords.Click
@@ -571,14 +571,14 @@ Err1:
             RCRD_to_Display_FaultRecords()
         End If
 
-        Show_Status1("Read OK", 0)
+        Show_Status1("Read OK", status_read_comm)
         BtnUpdateRecord_FaultRecords.Enabled = True
         Me.Cursor = Cursors.Default
         busy_reading = False
         Exit Sub
 
 Read_EventRec_Error:
-        Show_Status1("Read Error", 1)
+        Show_Status1("Read Error", status_read_comm_fault)
         BtnUpdateRecord_FaultRecords.Enabled = True
         Me.Cursor = Cursors.Default
         busy_reading = False
@@ -807,16 +807,16 @@ Read_EventRec_Error:
             GoTo Err1
         End If
         If check1 = 80 Then
-            Show_Status1("Clear Error", 1)
+            Show_Status1("Clear Error", status_read_comm_fault)
             Exit Sub
         End If
 
         ReadRecord_EventRecords()
-        Show_Status1("Clear OK", 0)
+        Show_Status1("Clear OK", status_read_comm)
         Exit Sub
 
 Err1:
-        Show_Status1("Clear Error", 1)
+        Show_Status1("Clear Error", status_read_comm_fault)
     End Sub
 
     Private Sub btnDeleteAllRCRD_EventRecords_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDeleteAllRCRD_EventRecords.Click
@@ -854,11 +854,11 @@ Err1:
             GoTo Err1
         End If
         ReadRecord_EventRecords()
-        Show_Status1("Clear OK", 0)
+        Show_Status1("Clear OK", status_read_comm)
         Exit Sub
 
 Err1:
-        Show_Status1("Clear Error", 1)
+        Show_Status1("Clear Error", status_read_comm_fault)
     End Sub
 
     Private Sub BtnUpdateRecord_EventRecords_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnUpdateRecord_EventRecords.Click

@@ -60,7 +60,7 @@ Partial Public Class FrmMain
             GoTo ErrorHandler
         End If
 
-        Show_Status1("Writing to Relay...", 0)
+        Show_Status1("Writing to Relay...", status_read_comm)
 
         ' The frame is 23 bytes: 7 header bytes, 14 data bytes and 2 CRC bytes. A new Byte array
         ' starts all zero, so any index not assigned below is sent as zero.
@@ -149,16 +149,16 @@ Partial Public Class FrmMain
             GoTo ErrorHandler
         End If
 
-        Show_Status1("Write OK", 0)
+        Show_Status1("Write OK", status_read_comm)
         Me.Cursor = Cursors.Default
 
         Return True
 
 ErrorHandler:
         If onRelay = 1 Then
-            Show_Status1("Error! Wrong target relay!", 1)
+            Show_Status1("Error! Wrong target relay!", status_read_comm_fault)
         Else
-            Show_Status1("Write Error", 1)
+            Show_Status1("Write Error", status_read_comm_fault)
         End If
         ' The cursor is restored on both exit paths, so any new exit must do the same.
         Me.Cursor = Cursors.Default
@@ -199,7 +199,7 @@ ErrorHandler:
             GoTo ErrorHandler
         End If
 
-        Show_Status1("Writing to Relay...", 0)
+        Show_Status1("Writing to Relay...", status_read_comm)
 
         ' The frame is 21 bytes: 7 header bytes, 12 data bytes for 6 registers, and 2 CRC bytes.
         Dim bytes(20) As Byte
@@ -274,16 +274,16 @@ ErrorHandler:
             GoTo ErrorHandler
         End If
 
-        Show_Status1("Write OK", 0)
+        Show_Status1("Write OK", status_read_comm)
         Me.Cursor = Cursors.Default
 
         Return True
 
 ErrorHandler:
         If onRelay = 1 Then
-            Show_Status1("Error! Wrong target relay!", 1)
+            Show_Status1("Error! Wrong target relay!", status_read_comm_fault)
         Else
-            Show_Status1("Write Error", 1)
+            Show_Status1("Write Error", status_read_comm_fault)
         End If
         Me.Cursor = Cursors.Default
         Return False
@@ -447,7 +447,7 @@ ErrorHandler:
             GoTo ErrorHandler
         End If
 
-        Show_Status1("Writing to Relay...", 0)
+        Show_Status1("Writing to Relay...", status_read_comm)
 
         Dim bytes(22) As Byte
         bytes(0) = RelayAddress
@@ -519,16 +519,16 @@ ErrorHandler:
             GoTo ErrorHandler
         End If
 
-        Show_Status1("Write OK", 0)
+        Show_Status1("Write OK", status_read_comm)
         Me.Cursor = Cursors.Default
 
         Return True
 
 ErrorHandler:
         If onRelay = 1 Then
-            Show_Status1("Error! Wrong target relay!", 1)
+            Show_Status1("Error! Wrong target relay!", status_read_comm_fault)
         Else
-            Show_Status1("Write Error", 1)
+            Show_Status1("Write Error", status_read_comm_fault)
         End If
         Me.Cursor = Cursors.Default
         Return False
@@ -567,7 +567,7 @@ ErrorHandler:
             GoTo ErrorHandler
         End If
 
-        Show_Status1("Writing to Relay...", 0)
+        Show_Status1("Writing to Relay...", status_read_comm)
 
         Dim bytes(20) As Byte
         bytes(0) = RelayAddress
@@ -635,16 +635,16 @@ ErrorHandler:
             GoTo ErrorHandler
         End If
 
-        Show_Status1("Write OK", 0)
+        Show_Status1("Write OK", status_read_comm)
         Me.Cursor = Cursors.Default
 
         Return True
 
 ErrorHandler:
         If onRelay = 1 Then
-            Show_Status1("Error! Wrong target relay!", 1)
+            Show_Status1("Error! Wrong target relay!", status_read_comm_fault)
         Else
-            Show_Status1("Write Error", 1)
+            Show_Status1("Write Error", status_read_comm_fault)
         End If
         Me.Cursor = Cursors.Default
         Return False

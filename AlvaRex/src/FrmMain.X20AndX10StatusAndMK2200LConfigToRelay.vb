@@ -23,7 +23,7 @@ Partial Public Class FrmMain
             GoTo Disp_
         End If
         FailCount = 0
-        Show_Status1("Reading from Relay...", 0)
+        Show_Status1("Reading from Relay...", status_read_comm)
         in_loop = False
         ' Up to six tries. A result of 1 means the relay model matches. A result of 2 means a
         ' different relay answered, and it stops the retries at once, because retrying cannot fix
@@ -79,11 +79,11 @@ Partial Public Class FrmMain
         RCRD_to_Display_X20()
         If forcestop = 1 Then
             forcestop = 0
-            Show_Status1("Read OK", 0)
+            Show_Status1("Read OK", status_read_comm)
             Exit Sub
         End If
         Status_to_Display_X20()
-        Show_Status1("Read OK", 0)
+        Show_Status1("Read OK", status_read_comm)
         Read_Status_Failed = 0
         Exit Sub
 Read_Err_:
@@ -91,10 +91,10 @@ Read_Err_:
         ' failure.
         If forcestop = 1 Then
             forcestop = 0
-            Show_Status1("Read OK", 0)
+            Show_Status1("Read OK", status_read_comm)
             Exit Sub
         End If
-        Show_Status1("Read Error", 1)
+        Show_Status1("Read Error", status_read_comm_fault)
         Read_Status_Failed += 1
         ' Auto-update is switched off on the third failure in a row.
         If Read_Status_Failed > 2 Then
@@ -104,12 +104,12 @@ Read_Err_:
 Disp_:
         If forcestop = 1 Then
             forcestop = 0
-            Show_Status1("Read OK", 0)
+            Show_Status1("Read OK", status_read_comm)
         Else
             If ReturnStatus = 1 Then
-                Show_Status1("Error! Wrong target relay!", 1)
+                Show_Status1("Error! Wrong target relay!", status_read_comm_fault)
             Else
-                Show_Status1("Read Error", 1)
+                Show_Status1("Read Error", status_read_comm_fault)
             End If
             ' A port that will not open, or the wrong relay, switches auto-update off at once,
             ' without the three-failure allowance a read error gets.
@@ -365,16 +365,16 @@ Disp_:
         'read status to update grid view
         Call ReadStatus_X20()
 
-        Show_Status1("Reset Maximum && Average OK", 0)
+        Show_Status1("Reset Maximum && Average OK", status_read_comm)
         bypass_auto_update = 0
         ResetMaxAvgRq = 0
         Exit Sub
 Disp_:
         If ReturnStatus = 1 Then
-            Show_Status1("Error! Wrong target relay!", 1)
+            Show_Status1("Error! Wrong target relay!", status_read_comm_fault)
         Else
 
-            Show_Status1("Write Error", 1)
+            Show_Status1("Write Error", status_read_comm_fault)
         End If
 
         bypass_auto_update = 0
@@ -448,7 +448,7 @@ Disp_:
         ClearSelectedRq = 0
         bypass_auto_update = 0
         If i = 80 Then
-            Show_Status1("Delete Record Failed", 1)
+            Show_Status1("Delete Record Failed", status_read_comm_fault)
             Exit Sub
         End If
 
@@ -458,14 +458,14 @@ Disp_:
             ReadStatus_X20()
         End If
 
-        Show_Status1("Delete 1 Record OK", 0)
+        Show_Status1("Delete 1 Record OK", status_read_comm)
         Exit Sub
 Disp_:
         If ReturnStatus = 1 Then
-            Show_Status1("Error! Wrong target relay!", 1)
+            Show_Status1("Error! Wrong target relay!", status_read_comm_fault)
         Else
 
-            Show_Status1("Write Error", 1)
+            Show_Status1("Write Error", status_read_comm_fault)
         End If
 
         bypass_auto_update = 0
@@ -534,16 +534,16 @@ Disp_:
         'read status to update grid view
         Call ReadStatus_X20()
 
-        Show_Status1("Clear All Command Sent", 0)
+        Show_Status1("Clear All Command Sent", status_read_comm)
         bypass_auto_update = 0
         DeleteAllRcrdRq = 0
         Exit Sub
 Disp_:
         If ReturnStatus = 1 Then
-            Show_Status1("Error! Wrong target relay!", 1)
+            Show_Status1("Error! Wrong target relay!", status_read_comm_fault)
         Else
 
-            Show_Status1("Write Error", 1)
+            Show_Status1("Write Error", status_read_comm_fault)
         End If
         bypass_auto_update = 0
         DeleteAllRcrdRq = 0
@@ -684,7 +684,7 @@ Disp_:
 
         '####################################################################
         'Note 2.12: Configuration Write -> 0x20
-        Show_Status1("Writing to Relay...", 0)
+        Show_Status1("Writing to Relay...", status_read_comm)
 
         'Send config.
         ReDim temp_arr(20)
@@ -882,7 +882,7 @@ Disp_:
 
         End If
 
-        Show_Status1("Write OK", 0)
+        Show_Status1("Write OK", status_read_comm)
 
 
         Me.Cursor = Cursors.Default
@@ -890,10 +890,10 @@ Disp_:
 err_Disp_:
 
         If ReturnStatus = 1 Then
-            Show_Status1("Error! Wrong target relay!", 1)
+            Show_Status1("Error! Wrong target relay!", status_read_comm_fault)
         Else
 
-            Show_Status1("Write Error", 1)
+            Show_Status1("Write Error", status_read_comm_fault)
         End If
 
         Me.Cursor = Cursors.Default
@@ -954,7 +954,7 @@ err_Disp_:
 
         If OpenSerialPort() = False Then GoTo esc_label
         FailCount = 0
-        Show_Status1("Reading from Relay...", 0)
+        Show_Status1("Reading from Relay...", status_read_comm)
 
         For cnt = 0 To 5
             Model = check_model_X10()
@@ -990,21 +990,21 @@ err_Disp_:
 
         If forcestop = 1 Then
             forcestop = 0
-            Show_Status1("Read OK", 0)
+            Show_Status1("Read OK", status_read_comm)
             Exit Sub
         End If
         Status_to_Display_X10()
-        Show_Status1("Read OK", 0)
+        Show_Status1("Read OK", status_read_comm)
         fail_cnt = 0
         Exit Sub
 
 err_label:
         If forcestop = 1 Then
             forcestop = 0
-            Show_Status1("Read OK", 0)
+            Show_Status1("Read OK", status_read_comm)
             Exit Sub
         End If
-        Show_Status1("Read Error", 1)
+        Show_Status1("Read Error", status_read_comm_fault)
         fail_cnt = fail_cnt + 1
         If fail_cnt > 2 Then
             ctrAutoUpdate_X10.Checked = False
@@ -1014,13 +1014,13 @@ err_label:
 esc_label:
         If forcestop = 1 Then
             forcestop = 0
-            Show_Status1("Read OK", 0)
+            Show_Status1("Read OK", status_read_comm)
             Exit Sub
         End If
         If relaytype = 1 Then
-            Show_Status1("Error! Wrong target relay!", 1)
+            Show_Status1("Error! Wrong target relay!", status_read_comm_fault)
         Else
-            Show_Status1("Read Error", 1)
+            Show_Status1("Read Error", status_read_comm_fault)
         End If
         ctrAutoUpdate_X10.Checked = False
     End Sub

@@ -39,7 +39,7 @@ Partial Public Class FrmMain
         If flag = False Then
             GoTo label
         End If
-        Show_Status1("Reading from Relay...", 0)
+        Show_Status1("Reading from Relay...", status_read_comm)
         ' flag is cleared before each block so one block's success cannot carry over to the next.
         flag = False
 
@@ -210,7 +210,7 @@ Partial Public Class FrmMain
         Set_to_Protection_G2_X20()
         Set_to_Input_X20()
         Set_to_Output_X20()
-        Show_Status1("Read OK", 0)
+        Show_Status1("Read OK", status_read_comm)
         Me.Cursor = Cursors.Default
         Enable_buttons_X20()
         Return
@@ -218,9 +218,9 @@ Partial Public Class FrmMain
 ' whichever step failed.
 label:
         If target = 1 Then
-            Show_Status1("Error! Wrong target relay!", 1)
+            Show_Status1("Error! Wrong target relay!", status_read_comm_fault)
         Else
-            Show_Status1("Read Error", 1)
+            Show_Status1("Read Error", status_read_comm_fault)
         End If
         Me.Cursor = Cursors.Default
         Enable_buttons_X20()

@@ -40,16 +40,16 @@ Partial Public Class FrmMain
 
         If FoundRelay = False Then
             If m = 1 Then
-                Show_Status1("Error! Wrong target relay!", 1)
+                Show_Status1("Error! Wrong target relay!", status_read_comm_fault)
             Else
-                Show_Status1("Write Error", 1)
+                Show_Status1("Write Error", status_read_comm_fault)
             End If
             Me.Cursor = Cursors.Default
             Return False
         End If
 
         ''---for sending data----
-        Show_Status1("Writing to Relay...", 0)
+        Show_Status1("Writing to Relay...", status_read_comm)
         ReDim SendData(20)
         ' Each frame is a Modbus function 16 write. The fields are slave address, function 16,
         ' start register as high then low byte, register count as two bytes, byte count, then two
@@ -228,16 +228,16 @@ Partial Public Class FrmMain
             If success = False Then GoTo kirimsalah
         End If
 
-        Show_Status1("Write OK", 0)
+        Show_Status1("Write OK", status_read_comm)
         Me.Cursor = Cursors.Default
         Return True
 
 ' Every failure path restores the default cursor before returning False.
 kirimsalah:
         If m = 1 Then
-            Show_Status1("Error! Wrong target relay!", 1)
+            Show_Status1("Error! Wrong target relay!", status_read_comm_fault)
         Else
-            Show_Status1("Write Error", 1)
+            Show_Status1("Write Error", status_read_comm_fault)
         End If
         Me.Cursor = Cursors.Default
         Return False
@@ -414,9 +414,9 @@ kirimsalah:
 
         If FoundRelay = False Then
             If m = 1 Then
-                Show_Status1("Error! Wrong target relay!", 1)
+                Show_Status1("Error! Wrong target relay!", status_read_comm_fault)
             Else
-                Show_Status1("Write Error", 1)
+                Show_Status1("Write Error", status_read_comm_fault)
             End If
             Me.Cursor = Cursors.Default
             Return False
@@ -538,7 +538,7 @@ kirimsalah:
         If success = False Then GoTo kirimsalah
 
 
-        Show_Status1("Writing to Relay...", 0)
+        Show_Status1("Writing to Relay...", status_read_comm)
         ReDim SendData(20)
         ' Six registers from 816 (3 × 256 + 48), laid out like the block at 784.
         SendData(0) = RelayAddress : SendData(1) = 16 : SendData(2) = 3
@@ -602,15 +602,15 @@ kirimsalah:
         Next
         If success = False Then GoTo kirimsalah
 
-        Show_Status1("Write OK", 0)
+        Show_Status1("Write OK", status_read_comm)
         Me.Cursor = Cursors.Default
         Return True
 
 kirimsalah:
         If m = 1 Then
-            Show_Status1("Error! Wrong target relay!", 1)
+            Show_Status1("Error! Wrong target relay!", status_read_comm_fault)
         Else
-            Show_Status1("Write Error", 1)
+            Show_Status1("Write Error", status_read_comm_fault)
         End If
         Me.Cursor = Cursors.Default
         Return False

@@ -150,9 +150,9 @@ Partial Public Class FrmMain
 ' good model check gives the plain write error.
 WRITE_ERROR:
         If (gotcha = 1) Then
-            Show_Status1("Error! Wrong target relay!", 1)
+            Show_Status1("Error! Wrong target relay!", status_read_comm_fault)
         Else
-            Show_Status1("Write Error", 1)
+            Show_Status1("Write Error", status_read_comm_fault)
         End If
         Me.Cursor = Cursors.Default
         Return (False)
@@ -398,9 +398,9 @@ WRITE_ERROR:
         Return (True)
 WRITE_ERROR:
         If (gotcha = 1) Then
-            Show_Status1("Error! Wrong target relay!", 1)
+            Show_Status1("Error! Wrong target relay!", status_read_comm_fault)
         Else
-            Show_Status1("Write Error", 1)
+            Show_Status1("Write Error", status_read_comm_fault)
         End If
         Me.Cursor = Cursors.Default
 

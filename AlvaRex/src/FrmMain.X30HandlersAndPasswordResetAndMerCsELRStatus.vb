@@ -267,17 +267,17 @@ Partial Public Class FrmMain
         Next
         If WRITE_OK3 = False Then GoTo WRITE_GET_OUR
 
-        Show_Status1("Reset Password OK", 0)
+        Show_Status1("Reset Password OK", status_read_comm)
         Exit Sub
 
 WRITE_GET_OUR:
         ' target stays 0 unless the relay answered 2, so a port that will not open or a relay that
         ' never answers both report "Write Error".
         If target = 1 Then
-            Show_Status1("Error! Wrong target relay!", 1)
+            Show_Status1("Error! Wrong target relay!", status_read_comm_fault)
             Exit Sub
         End If
-        Show_Status1("Write Error", 1)
+        Show_Status1("Write Error", status_read_comm_fault)
 
     End Sub
     Private Sub showHelpPage()
@@ -586,7 +586,7 @@ WRITE_GET_OUR:
 
         FailCount = 0
 
-        Show_Status1("Reading from Relay...", 0)
+        Show_Status1("Reading from Relay...", status_read_comm)
         ' Check the relay type and connected port
         retValue = False
         For i = 0 To 5
@@ -653,12 +653,12 @@ WRITE_GET_OUR:
         ' are not refreshed. The record grid was already updated above.
         If forcestop = 1 Then
             forcestop = 0
-            Show_Status1("Read OK", 0)
+            Show_Status1("Read OK", status_read_comm)
             Exit Sub
         End If
 
         Status_to_Display_MerCs_ELR()
-        Show_Status1("Read OK", 0)
+        Show_Status1("Read OK", status_read_comm)
         ComFail = 0
 
 
@@ -667,11 +667,11 @@ WRITE_GET_OUR:
 READ_GET_OUT:
         If forcestop = 1 Then
             forcestop = 0
-            Show_Status1("Read OK", 0)
+            Show_Status1("Read OK", status_read_comm)
             Exit Sub
         End If
 
-        Show_Status1("Read Error", 1)
+        Show_Status1("Read Error", status_read_comm_fault)
         ComFail = ComFail + 1
         'check if connection lost then stop Auto Update
         If (ComFail > 2) Then    ' Communication lost, force autoupdate off
@@ -684,12 +684,12 @@ READ_GET_OUT:
 READ_STOP_OUT:
         If forcestop = 1 Then
             forcestop = 0
-            Show_Status1("Read OK", 0)
+            Show_Status1("Read OK", status_read_comm)
         Else
             If target = 1 Then
-                Show_Status1("Error! Wrong target relay!", 1)
+                Show_Status1("Error! Wrong target relay!", status_read_comm_fault)
             Else
-                Show_Status1("Read Error", 1)
+                Show_Status1("Read Error", status_read_comm_fault)
             End If
             ctrAutoUpdate_MerCsELR.Checked = False
         End If
@@ -821,12 +821,12 @@ READ_STOP_OUT:
         Me.Cursor = Cursors.Default
         If writeOK = False Then GoTo SYN_TIME_GET_OUT
 
-        Show_Status1("Synchronize date && time OK", 0)
+        Show_Status1("Synchronize date && time OK", status_read_comm)
         Exit Sub
 
 SYN_TIME_GET_OUT:
 
-        Show_Status1("Synchronize date && time Fail", 1)
+        Show_Status1("Synchronize date && time Fail", status_read_comm_fault)
 
     End Sub
 

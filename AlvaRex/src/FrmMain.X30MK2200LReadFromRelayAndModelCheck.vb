@@ -59,7 +59,7 @@ Partial Public Class FrmMain
             GoTo OpenError
         End If
 
-        Show_Status1("Reading from Relay...", 0)
+        Show_Status1("Reading from Relay...", status_read_comm)
 
         '----- read configuration 1 -----;
         b = False
@@ -173,7 +173,7 @@ Partial Public Class FrmMain
         Set_to_Output_X30()
 
 
-        Show_Status1("Read OK", 0)
+        Show_Status1("Read OK", status_read_comm)
         Me.Cursor = Cursors.Default
 
         Enable_buttons_X30()
@@ -184,9 +184,9 @@ Partial Public Class FrmMain
 ' they were never disabled.
 OpenError:
         If targer_relay = 1 Then
-            Show_Status1("Error! Wrong target relay!", 1)
+            Show_Status1("Error! Wrong target relay!", status_read_comm_fault)
         Else
-            Show_Status1("Read Error", 1)
+            Show_Status1("Read Error", status_read_comm_fault)
         End If
 
         Me.Cursor = Cursors.Default
@@ -396,7 +396,7 @@ OpenError:
             GrpRelayIRF_MK2200L.Visible = False
         End If
 
-        Show_Status1("Reading from Relay...", 0)
+        Show_Status1("Reading from Relay...", status_read_comm)
 
         '----- read configuration 1 -----;
         b = False
@@ -525,7 +525,7 @@ OpenError:
         Set_to_Output_MK2200L()
 
 
-        Show_Status1("Read OK", 0)
+        Show_Status1("Read OK", status_read_comm)
         Me.Cursor = Cursors.Default
 
         Enable_buttons_MK2200L()
@@ -536,9 +536,9 @@ OpenError:
 ' shown.
 OpenError:
         If targer_relay = 1 Then
-            Show_Status1("Error! Wrong target relay!", 1)
+            Show_Status1("Error! Wrong target relay!", status_read_comm_fault)
         Else
-            Show_Status1("Read Error", 1)
+            Show_Status1("Read Error", status_read_comm_fault)
         End If
 
         Me.Cursor = Cursors.Default

@@ -270,9 +270,9 @@ Partial Public Class FrmMain
         ' Only results 1 and 0 are reported; any other result shows no status.
         Select Case save_file()
             Case 1
-                Show_Status1("File Saving OK", 0)
+                Show_Status1("File Saving OK", status_read_comm)
             Case 0
-                Show_Status1("File Saving Error", 1)
+                Show_Status1("File Saving Error", status_read_comm_fault)
         End Select
     End Sub
 

@@ -51,7 +51,7 @@ Partial Public Class FrmMain
         If ret = False Then GoTo SendOK0
 
 
-        Show_Status1("Reading from Relay...", 0)
+        Show_Status1("Reading from Relay...", status_read_comm)
 
         ret = False
         ' Each block below works the same way: build a request, send it up to six times, and on
@@ -222,7 +222,7 @@ Partial Public Class FrmMain
         Set_to_Protection_G2_X30()
         Set_to_Input_X30()
         Set_to_Output_X30()
-        Show_Status1("Read OK", 0)
+        Show_Status1("Read OK", status_read_comm)
 
         Me.Cursor = Cursors.Default
         ' Buttons are re-enabled on both exits, which balances Disble_buttons_X30 above.
@@ -232,9 +232,9 @@ Partial Public Class FrmMain
 SendOK0:
         ' Only a model check that answered 2 gets the wrong-relay message.
         If relayModelOK = 1 Then
-            Show_Status1("Error! Wrong target relay!", 1)
+            Show_Status1("Error! Wrong target relay!", status_read_comm_fault)
         Else
-            Show_Status1("Read Error", 1)
+            Show_Status1("Read Error", status_read_comm_fault)
         End If
         Me.Cursor = Cursors.Default
 

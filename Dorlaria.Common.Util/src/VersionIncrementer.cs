@@ -56,7 +56,7 @@ namespace Dorlaria.Common.Util
             // Matches are walked from the right and pushed on a stack, so buildNewNumber pops them
             // back in left-to-right order.
             int matchIndex = matches.Count - 1;
-            while(matchIndex >= 0)
+            while(matchIndex >= FIRST_ELEMENT_INDEX)
             {
                 Match match = matches[matchIndex];
                 string num = match.Value;
@@ -113,14 +113,14 @@ namespace Dorlaria.Common.Util
                 // With single digits, a 9 that is not at the very start of the input becomes 0 and
                 // carries left: "1.2.9" gives "1.3.0" and "9.9.9" gives "10.0.0". The check for 10
                 // or more covers only the group being raised.
-                if(mSingleDigitsOnly && num > MAX_SINGLE_DIGIT && matchIndex > 0)
+                if(mSingleDigitsOnly && num > MAX_SINGLE_DIGIT && matchIndex > FIRST_ELEMENT_INDEX)
                     throw new Exception("Trailing version number elements specified as single-digits, but digit greater than 9 detected");
 
                 if (mSingleDigitsOnly)
                 {
                     if (num == MAX_SINGLE_DIGIT)
                     {
-                        if(matchIndex > 0)
+                        if(matchIndex > FIRST_ELEMENT_INDEX)
                         {
                             mNewVersion.Push(ZERO_START);
                         }
