@@ -14,9 +14,9 @@ namespace Dorlaria.Common.Util
         /// </summary>
         public static string decode(string b64)
         {
-            ASCIIEncoding o = new ASCIIEncoding();
+            ASCIIEncoding encoding = new ASCIIEncoding();
             byte[] bytes = Convert.FromBase64String(b64);
-            return o.GetString(bytes);
+            return encoding.GetString(bytes);
         }
 
         /// <summary>
@@ -25,8 +25,8 @@ namespace Dorlaria.Common.Util
         public static string encode(string clearText)
         {
             ASCIIEncoding encoding = new ASCIIEncoding();
-            byte[] uniBytes = encoding.GetBytes(clearText);
-            return Convert.ToBase64String(uniBytes);
+            byte[] asciiBytes = encoding.GetBytes(clearText);
+            return Convert.ToBase64String(asciiBytes);
         }
     }
 }

@@ -660,15 +660,15 @@ namespace Dorlaria.Common.Util
         /// </summary>
         public string convertToExcelFile(DataTable oDataTable, string directoryPath, string fileName)
         {
-            string gexcelFullFileName = "";
+            string fullFileName = "";
 
             // A backslash is added only when the directory does not already end with one.
             if (directoryPath.EndsWith(@"\"))
-                gexcelFullFileName = directoryPath + fileName;
+                fullFileName = directoryPath + fileName;
             else
-                gexcelFullFileName = directoryPath + @"\" + fileName;
+                fullFileName = directoryPath + @"\" + fileName;
 
-            StreamWriter oStreamWriter = System.IO.File.CreateText(gexcelFullFileName);
+            StreamWriter oStreamWriter = System.IO.File.CreateText(fullFileName);
             StringBuilder stringBuilder = new StringBuilder();
             int border = 0;
 
@@ -717,7 +717,7 @@ namespace Dorlaria.Common.Util
             oStreamWriter.WriteLine(stringBuilder.ToString());
             oStreamWriter.Close();
 
-            return gexcelFullFileName;
+            return fullFileName;
         }
 
         /// <summary>
@@ -865,7 +865,7 @@ namespace Dorlaria.Common.Util
                 oRange.GetType().InvokeMember("NumberFormat", BindingFlags.SetProperty, null, oRange, Parms, ci);
             }
 
-            object o = oRange.GetType().InvokeMember("Interior", BindingFlags.GetProperty, null, oRange, null, ci);
+            object oInterior = oRange.GetType().InvokeMember("Interior", BindingFlags.GetProperty, null, oRange, null, ci);
 
             // When the cell text matches a colour key, only the background colour is set and the
             // value is not written. The cell is left coloured but empty. Text without a matching
@@ -874,7 +874,7 @@ namespace Dorlaria.Common.Util
             {
                 // ColorTranslator.ToWin32 gives the BGR integer that the late-bound Interior.Color
                 // property expects.
-                o.GetType().InvokeMember("Color", BindingFlags.SetProperty, null, o, new object[] { ColorTranslator.ToWin32(colorList[Value.ToString()]) }, ci);
+                oInterior.GetType().InvokeMember("Color", BindingFlags.SetProperty, null, oInterior, new object[] { ColorTranslator.ToWin32(colorList[Value.ToString()]) }, ci);
             }
             else
             {

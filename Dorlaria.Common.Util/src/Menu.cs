@@ -151,9 +151,9 @@ namespace Dorlaria.Common.Util
             // throws InvalidCastException. Each element must carry Name, Tag, Checked, Enabled and
             // Shortcut attributes; a missing one makes the indexer return null and throws
             // NullReferenceException.
-            foreach (XmlElement xevl in menuNode.ChildNodes)
+            foreach (XmlElement itemElement in menuNode.ChildNodes)
             {
-                string name = xevl.Attributes[("Name")].InnerXml;
+                string name = itemElement.Attributes[("Name")].InnerXml;
                 // InnerXml returns the value still escaped, so an ampersand written in the file
                 // comes back as &amp; and is turned back into the single & that marks the access
                 // key, e.g. "&amp;File" becomes "&File".
@@ -165,11 +165,11 @@ namespace Dorlaria.Common.Util
                 ToolStripMenuItem menuCmd = new ToolStripMenuItem(name,
                 null, null, name);
 
-                menuCmd.Tag = xevl.Attributes[("Tag")].InnerXml;
-                menuCmd.Checked = xevl.Attributes[(ATTR_CHECKED)].InnerXml.ToUpper().Equals(TRUE);
-                menuCmd.Enabled = xevl.Attributes[(ATTR_ENABLED)].InnerXml.ToUpper().Equals(TRUE);
+                menuCmd.Tag = itemElement.Attributes[("Tag")].InnerXml;
+                menuCmd.Checked = itemElement.Attributes[(ATTR_CHECKED)].InnerXml.ToUpper().Equals(TRUE);
+                menuCmd.Enabled = itemElement.Attributes[(ATTR_ENABLED)].InnerXml.ToUpper().Equals(TRUE);
 
-                string shortcut = xevl.Attributes[(ATTR_SHORTCUT)].InnerXml;
+                string shortcut = itemElement.Attributes[(ATTR_SHORTCUT)].InnerXml;
                 if (shortcut != string.Empty)
                 {
                     try
@@ -187,15 +187,15 @@ namespace Dorlaria.Common.Util
                 // item without an image.
                 if (imageList != null)
                 {
-                    int imageIndex = Convert.ToInt32(xevl.Attributes[(ATTR_ICON)].InnerXml);
+                    int imageIndex = Convert.ToInt32(itemElement.Attributes[(ATTR_ICON)].InnerXml);
                     if (imageIndex >= 0 && imageIndex < imageList.Images.Count)
                         menuCmd.Image = imageList.Images[imageIndex];
                 }
 
                 // Child elements become a drop-down, built recursively with no depth limit.
-                if (xevl.ChildNodes.Count > 0)
+                if (itemElement.ChildNodes.Count > 0)
                 {
-                    genSubMenuItem(menuCmd, xevl, e, imageList);
+                    genSubMenuItem(menuCmd, itemElement, e, imageList);
                 }
                 mnuCtrl.Items.Add(menuCmd);
             }
@@ -211,9 +211,9 @@ namespace Dorlaria.Common.Util
         {
             ToolStripSeparator cmdSep;
 
-            foreach (XmlElement xevl in menuNode.ChildNodes)
+            foreach (XmlElement itemElement in menuNode.ChildNodes)
             {
-                string name = xevl.Attributes[("Name")].InnerXml;
+                string name = itemElement.Attributes[("Name")].InnerXml;
                 if (name.IndexOf(AMPERSAND) != -1)
                     name = name.Replace(XML_AMPERSAND, AMPERSAND);
 
@@ -232,11 +232,11 @@ namespace Dorlaria.Common.Util
                     ToolStripMenuItem menuCmd = new ToolStripMenuItem(name,
                     null, e, name);
 
-                    menuCmd.Tag = xevl.Attributes[("Tag")].InnerXml;
-                    menuCmd.Checked = xevl.Attributes[(ATTR_CHECKED)].InnerXml.ToUpper().Equals(TRUE);
-                    menuCmd.Enabled = xevl.Attributes[(ATTR_ENABLED)].InnerXml.ToUpper().Equals(TRUE);
+                    menuCmd.Tag = itemElement.Attributes[("Tag")].InnerXml;
+                    menuCmd.Checked = itemElement.Attributes[(ATTR_CHECKED)].InnerXml.ToUpper().Equals(TRUE);
+                    menuCmd.Enabled = itemElement.Attributes[(ATTR_ENABLED)].InnerXml.ToUpper().Equals(TRUE);
 
-                    string shortcut = xevl.Attributes[(ATTR_SHORTCUT)].InnerXml;
+                    string shortcut = itemElement.Attributes[(ATTR_SHORTCUT)].InnerXml;
                     if (shortcut != string.Empty)
                     {
                         // The ShortcutKeys setter throws for combinations that are not valid
@@ -255,14 +255,14 @@ namespace Dorlaria.Common.Util
 
                     if (imageList != null)
                     {
-                        int imageIndex = Convert.ToInt32(xevl.Attributes[(ATTR_ICON)].InnerXml);
+                        int imageIndex = Convert.ToInt32(itemElement.Attributes[(ATTR_ICON)].InnerXml);
                         if (imageIndex >= 0 && imageIndex < imageList.Images.Count)
                             menuCmd.Image = imageList.Images[imageIndex];
                     }
 
-                    if (xevl.ChildNodes.Count > 0)
+                    if (itemElement.ChildNodes.Count > 0)
                     {
-                        genSubMenuItem(menuCmd, xevl, e, imageList);
+                        genSubMenuItem(menuCmd, itemElement, e, imageList);
                     }
                     menuCmdParent.DropDownItems.Add(menuCmd);
                 }

@@ -339,7 +339,7 @@ namespace Dorlaria.Common.Util
 
 			// DBType is swapped for the duration of the call and restored afterwards; the swap is
 			// not thread-safe and is not undone if formatting throws.
-			MyDBType mTempDBType = _myDBType;
+			MyDBType savedDBType = _myDBType;
 			_myDBType = dbType;
 
 			// A format value outside the three cases appends nothing, leaving just the field and
@@ -357,7 +357,7 @@ namespace Dorlaria.Common.Util
 					break;
 			}
 
-			_myDBType = mTempDBType;
+			_myDBType = savedDBType;
 
 			return sql.ToString();
 		}

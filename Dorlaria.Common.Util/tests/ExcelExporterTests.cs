@@ -31,7 +31,7 @@ public class ExcelExporterTests
         return lines;
     }
 
-    private static readonly Dictionary<string, Color> LateIsRed = new Dictionary<string, Color> { { "7", Color.Red } };
+    private static readonly Dictionary<string, Color> SevenIsRed = new Dictionary<string, Color> { { "7", Color.Red } };
 
     [Fact]
     public void ExportsATableFromRowTwo()
@@ -42,7 +42,7 @@ public class ExcelExporterTests
     [Fact]
     public void ColourKeysFillCellsInsteadOfWritingThem()
     {
-        Assert.Equal("\"B,2\",,2,y,q", Export(e => e.ExportToExcel(Sample.Table(), LateIsRed))[2]);
+        Assert.Equal("\"B,2\",,2,y,q", Export(e => e.ExportToExcel(Sample.Table(), SevenIsRed))[2]);
     }
 
     [Fact]
@@ -51,7 +51,7 @@ public class ExcelExporterTests
         string[] expected = { "Code,Qty,Status", "A1,5,Open", "\"B,2\",7,2", "C3,9,Open" };
         Assert.Equal(expected, Export(e => e.ExportToExcel(Sample.Grid(Sample.Table()))));
         expected[2] = "\"B,2\",,2";
-        Assert.Equal(expected, Export(e => e.ExportToExcel(Sample.Grid(Sample.Table()), LateIsRed)));
+        Assert.Equal(expected, Export(e => e.ExportToExcel(Sample.Grid(Sample.Table()), SevenIsRed)));
         Assert.Contains("No record is selected!",
             Assert.Throws<Exception>(() => new ExcelExporter().ExportToExcel(Sample.Grid(Sample.Table().Clone()))).Message);
     }
@@ -62,7 +62,7 @@ public class ExcelExporterTests
         GridEX grid = Sample.Grid(Sample.Table());
         grid.RootTable.ColumnSets.Add(new GridEXColumnSet { Caption = "Item", Visible = true });
         grid.RootTable.ColumnSets.Add(new GridEXColumnSet { Caption = "Count", Visible = true });
-        string[] lines = Export(e => e.ExportToExcel(grid, LateIsRed, 2));
+        string[] lines = Export(e => e.ExportToExcel(grid, SevenIsRed, 2));
         Assert.Equal("Item,Count,", lines[0].Substring(0, 11));
         Assert.Equal("\"B,2\",,2,", lines[2].Substring(0, 9));
         Assert.Equal(new[] { "", "3", "2", "1" }, new[] { 4, 6, 11, 16 }.Select(i => lines[i].Split(',')[0]));
