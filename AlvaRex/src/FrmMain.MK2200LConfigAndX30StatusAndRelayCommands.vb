@@ -180,12 +180,12 @@ err_label:
     End Sub
 
     Private Sub ctrCLPUDelay_MK2200L_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctrCLPUDelay_MK2200L.ValueChanged
-        Static g_oldvalue As Single
+        Static prev_CLPUDelay_MK2200L As Single
         ' Value and Increment are properties passed ByRef, so Visual Basic copies the adjusted
         ' values back into the control after the call, and the control raises ValueChanged again.
-        Call VarStep(g_oldvalue, ctrCLPUDelay_MK2200L.Value, ctrCLPUDelay_MK2200L.Increment)
+        Call VarStep(prev_CLPUDelay_MK2200L, ctrCLPUDelay_MK2200L.Value, ctrCLPUDelay_MK2200L.Increment)
         ctrCLPUDelay_MK2200L.DecimalPlaces = DecimalPoint(CType(ctrCLPUDelay_MK2200L.Value, Single))
-        g_oldvalue = CType(ctrCLPUDelay_MK2200L.Value, Single)
+        prev_CLPUDelay_MK2200L = CType(ctrCLPUDelay_MK2200L.Value, Single)
     End Sub
 
     ''' <summary>
@@ -331,17 +331,17 @@ err_label:
     End Sub
 
     Private Sub ctrIdmdThreshold_MK2200L_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctrIdmdThreshold_MK2200L.ValueChanged
-        Static h_oldvalue As Single
-        Call VarStep(h_oldvalue, ctrIdmdThreshold_MK2200L.Value, ctrIdmdThreshold_MK2200L.Increment)
+        Static prev_IdmdThreshold_MK2200L As Single
+        Call VarStep(prev_IdmdThreshold_MK2200L, ctrIdmdThreshold_MK2200L.Value, ctrIdmdThreshold_MK2200L.Increment)
         ctrIdmdThreshold_MK2200L.DecimalPlaces = DecimalPoint(CType(ctrIdmdThreshold_MK2200L.Value, Single))
-        h_oldvalue = CType(ctrIdmdThreshold_MK2200L.Value, Single)
+        prev_IdmdThreshold_MK2200L = CType(ctrIdmdThreshold_MK2200L.Value, Single)
     End Sub
 
     Private Sub ctrtIdmdDly_MK2200L_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctrtIdmdDly_MK2200L.ValueChanged
-        Static i_oldvalue As Single
-        Call VarStep(i_oldvalue, ctrtIdmdDly_MK2200L.Value, ctrtIdmdDly_MK2200L.Increment)
+        Static prev_tIdmdDly_MK2200L As Single
+        Call VarStep(prev_tIdmdDly_MK2200L, ctrtIdmdDly_MK2200L.Value, ctrtIdmdDly_MK2200L.Increment)
         ctrtIdmdDly_MK2200L.DecimalPlaces = DecimalPoint(CType(ctrtIdmdDly_MK2200L.Value, Single))
-        i_oldvalue = CType(ctrtIdmdDly_MK2200L.Value, Single)
+        prev_tIdmdDly_MK2200L = CType(ctrtIdmdDly_MK2200L.Value, Single)
     End Sub
 
     Private Sub setDateFormat()
@@ -672,10 +672,10 @@ esc_label:
     End Sub
 
     Private Sub ctrAutoUpdateInterval_X30_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctrAutoUpdateInterval_X30.ValueChanged
-        Static j_oldvalue As Single
-        Call VarStep(j_oldvalue, ctrAutoUpdateInterval_X30.Value, ctrAutoUpdateInterval_X30.Increment)
+        Static prev_AutoUpdateInterval_X30 As Single
+        Call VarStep(prev_AutoUpdateInterval_X30, ctrAutoUpdateInterval_X30.Value, ctrAutoUpdateInterval_X30.Increment)
         ctrAutoUpdateInterval_X30.DecimalPlaces = DecimalPoint(CType(ctrAutoUpdateInterval_X30.Value, Single))
-        j_oldvalue = CType(ctrAutoUpdateInterval_X30.Value, Single)
+        prev_AutoUpdateInterval_X30 = CType(ctrAutoUpdateInterval_X30.Value, Single)
         ' Each change applies to the running timer at once and is saved.
         Timer2.Interval = ctrAutoUpdateInterval_X30.Value * 1000
         to_Write_Window_settings("Interval")
@@ -684,10 +684,10 @@ esc_label:
         key_pressed = 1
     End Sub
     Private Sub ctrAutoUpdateInterval_MK2200L_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctrAutoUpdateInterval_MK2200L.ValueChanged
-        Static k_oldvalue As Single
-        Call VarStep(k_oldvalue, ctrAutoUpdateInterval_MK2200L.Value, ctrAutoUpdateInterval_MK2200L.Increment)
+        Static prev_AutoUpdateInterval_MK2200L As Single
+        Call VarStep(prev_AutoUpdateInterval_MK2200L, ctrAutoUpdateInterval_MK2200L.Value, ctrAutoUpdateInterval_MK2200L.Increment)
         ctrAutoUpdateInterval_MK2200L.DecimalPlaces = DecimalPoint(CType(ctrAutoUpdateInterval_MK2200L.Value, Single))
-        k_oldvalue = CType(ctrAutoUpdateInterval_MK2200L.Value, Single)
+        prev_AutoUpdateInterval_MK2200L = CType(ctrAutoUpdateInterval_MK2200L.Value, Single)
         Timer1.Interval = ctrAutoUpdateInterval_MK2200L.Value * 1000
         to_Write_Window_settings("Interval")
 

@@ -383,17 +383,17 @@ Partial Public Class FrmMain
 
 
     ''' <summary>
-    ''' ab still holds the value from before this change when VarStep runs, and is updated only
+    ''' I2low still holds the value from before this change when VarStep runs, and is updated only
     ''' afterwards. Every ValueChanged handler below follows the same order with its own field.
     ''' Swapping the two lines would hand VarStep the new value as the old one.
     ''' </summary>
     Private Sub ctrILowThreshold_G2_MK2200L_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctrILowThreshold_G2_MK2200L.ValueChanged
-        Static ab As Single
+        Static I2low As Single
 
-        VarStep(ab, ctrILowThreshold_G2_MK2200L.Value, ctrILowThreshold_G2_MK2200L.Increment)
+        VarStep(I2low, ctrILowThreshold_G2_MK2200L.Value, ctrILowThreshold_G2_MK2200L.Increment)
 
         ctrILowThreshold_G2_MK2200L.DecimalPlaces = DecimalPoint(ctrILowThreshold_G2_MK2200L.Value)
-        ab = ctrILowThreshold_G2_MK2200L.Value
+        I2low = ctrILowThreshold_G2_MK2200L.Value
 
     End Sub
 
@@ -417,12 +417,12 @@ Partial Public Class FrmMain
     End Sub
 
     Private Sub ctrILowTms_G2_MK2200L_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctrILowTms_G2_MK2200L.ValueChanged
-        Static ac As Single
+        Static I2lowTms As Single
 
-        VarStep(ac, ctrILowTms_G2_MK2200L.Value, ctrILowTms_G2_MK2200L.Increment)
+        VarStep(I2lowTms, ctrILowTms_G2_MK2200L.Value, ctrILowTms_G2_MK2200L.Increment)
 
         ctrILowTms_G2_MK2200L.DecimalPlaces = DecimalPoint(ctrILowTms_G2_MK2200L.Value)
-        ac = ctrILowTms_G2_MK2200L.Value
+        I2lowTms = ctrILowTms_G2_MK2200L.Value
 
 
     End Sub
@@ -435,12 +435,12 @@ Partial Public Class FrmMain
     End Sub
 
     Private Sub ctrILowDly_G2_MK2200L_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctrILowDly_G2_MK2200L.ValueChanged
-        Static ad As Single
+        Static I2lowTl As Single
 
-        VarStep(ad, ctrILowDly_G2_MK2200L.Value, ctrILowDly_G2_MK2200L.Increment)
+        VarStep(I2lowTl, ctrILowDly_G2_MK2200L.Value, ctrILowDly_G2_MK2200L.Increment)
 
         ctrILowDly_G2_MK2200L.DecimalPlaces = DecimalPoint(ctrILowDly_G2_MK2200L.Value)
-        ad = ctrILowDly_G2_MK2200L.Value
+        I2lowTl = ctrILowDly_G2_MK2200L.Value
 
     End Sub
 
@@ -481,11 +481,11 @@ Partial Public Class FrmMain
     End Sub
 
     Private Sub ctrIHighThreshold_G2_MK2200L_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctrIHighThreshold_G2_MK2200L.ValueChanged
-        Static ae As Single
-        VarStep(ae, ctrIHighThreshold_G2_MK2200L.Value, ctrIHighThreshold_G2_MK2200L.Increment)
+        Static I2high As Single
+        VarStep(I2high, ctrIHighThreshold_G2_MK2200L.Value, ctrIHighThreshold_G2_MK2200L.Increment)
 
         ctrIHighThreshold_G2_MK2200L.DecimalPlaces = DecimalPoint(ctrIHighThreshold_G2_MK2200L.Value)
-        ae = ctrIHighThreshold_G2_MK2200L.Value
+        I2high = ctrIHighThreshold_G2_MK2200L.Value
 
     End Sub
 
@@ -496,12 +496,12 @@ Partial Public Class FrmMain
     End Sub
 
     Private Sub ctrIHighDly_G2_MK2200L_ValueChanged(sender As Object, e As EventArgs) Handles ctrIHighDly_G2_MK2200L.ValueChanged
-        Static af As Single
+        Static I2highTl As Single
 
-        VarStep(af, ctrIHighDly_G2_MK2200L.Value, ctrIHighDly_G2_MK2200L.Increment)
+        VarStep(I2highTl, ctrIHighDly_G2_MK2200L.Value, ctrIHighDly_G2_MK2200L.Increment)
 
         ctrIHighDly_G2_MK2200L.DecimalPlaces = DecimalPoint(ctrIHighDly_G2_MK2200L.Value)
-        af = ctrIHighDly_G2_MK2200L.Value
+        I2highTl = ctrIHighDly_G2_MK2200L.Value
 
     End Sub
 
@@ -544,12 +544,12 @@ Partial Public Class FrmMain
     End Sub
 
     Private Sub ctrIxHighThreshold_G2_MK2200L_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctrIxHighThreshold_G2_MK2200L.ValueChanged
-        Static ag As Single
+        Static I2xHigh As Single
 
-        VarStep(ag, ctrIxHighThreshold_G2_MK2200L.Value, ctrIxHighThreshold_G2_MK2200L.Increment)
+        VarStep(I2xHigh, ctrIxHighThreshold_G2_MK2200L.Value, ctrIxHighThreshold_G2_MK2200L.Increment)
 
         ctrIxHighThreshold_G2_MK2200L.DecimalPlaces = DecimalPoint(ctrIxHighThreshold_G2_MK2200L.Value)
-        ag = ctrIxHighThreshold_G2_MK2200L.Value
+        I2xHigh = ctrIxHighThreshold_G2_MK2200L.Value
 
     End Sub
 
@@ -561,12 +561,12 @@ Partial Public Class FrmMain
     End Sub
 
     Private Sub ctrIxHighDly_G2_MK2200L_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctrIxHighDly_G2_MK2200L.ValueChanged
-        Static ah As Single
+        Static I2xHighTl As Single
 
-        VarStep(ah, ctrIxHighDly_G2_MK2200L.Value, ctrIxHighDly_G2_MK2200L.Increment)
+        VarStep(I2xHighTl, ctrIxHighDly_G2_MK2200L.Value, ctrIxHighDly_G2_MK2200L.Increment)
 
         ctrIxHighDly_G2_MK2200L.DecimalPlaces = DecimalPoint(ctrIxHighDly_G2_MK2200L.Value)
-        ah = ctrIxHighDly_G2_MK2200L.Value
+        I2xHighTl = ctrIxHighDly_G2_MK2200L.Value
 
     End Sub
 
@@ -684,12 +684,12 @@ Partial Public Class FrmMain
     End Sub
 
     Private Sub ctrEFLowThreshold_G2_MK2200L_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctrEFLowThreshold_G2_MK2200L.ValueChanged
-        Static ai As Single
+        Static EF2Low As Single
 
-        VarStep(ai, ctrEFLowThreshold_G2_MK2200L.Value, ctrEFLowThreshold_G2_MK2200L.Increment)
+        VarStep(EF2Low, ctrEFLowThreshold_G2_MK2200L.Value, ctrEFLowThreshold_G2_MK2200L.Increment)
 
         ctrEFLowThreshold_G2_MK2200L.DecimalPlaces = DecimalPoint(ctrEFLowThreshold_G2_MK2200L.Value)
-        ai = ctrEFLowThreshold_G2_MK2200L.Value
+        EF2Low = ctrEFLowThreshold_G2_MK2200L.Value
 
 
     End Sub
@@ -710,13 +710,13 @@ Partial Public Class FrmMain
     End Sub
 
     Private Sub ctrEFLowTms_G2_MK2200L_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctrEFLowTms_G2_MK2200L.ValueChanged
-        Static aj As Single
+        Static EF2lowTms As Single
 
 
-        VarStep(aj, ctrEFLowTms_G2_MK2200L.Value, ctrEFLowTms_G2_MK2200L.Increment)
+        VarStep(EF2lowTms, ctrEFLowTms_G2_MK2200L.Value, ctrEFLowTms_G2_MK2200L.Increment)
 
         ctrEFLowTms_G2_MK2200L.DecimalPlaces = DecimalPoint(ctrEFLowTms_G2_MK2200L.Value)
-        aj = ctrEFLowTms_G2_MK2200L.Value
+        EF2lowTms = ctrEFLowTms_G2_MK2200L.Value
 
 
     End Sub
@@ -729,13 +729,13 @@ Partial Public Class FrmMain
     End Sub
 
     Private Sub ctrEFLowDly_G2_MK2200L_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctrEFLowDly_G2_MK2200L.ValueChanged
-        Static ak As Single
+        Static EF2lowTl As Single
 
 
-        VarStep(ak, ctrEFLowDly_G2_MK2200L.Value, ctrEFLowDly_G2_MK2200L.Increment)
+        VarStep(EF2lowTl, ctrEFLowDly_G2_MK2200L.Value, ctrEFLowDly_G2_MK2200L.Increment)
 
         ctrEFLowDly_G2_MK2200L.DecimalPlaces = DecimalPoint(ctrEFLowDly_G2_MK2200L.Value)
-        ak = ctrEFLowDly_G2_MK2200L.Value
+        EF2lowTl = ctrEFLowDly_G2_MK2200L.Value
 
 
     End Sub
@@ -775,12 +775,12 @@ Partial Public Class FrmMain
     End Sub
 
     Private Sub ctrEFHighThreshold_G2_MK2200L_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctrEFHighThreshold_G2_MK2200L.ValueChanged
-        Static al As Single
+        Static EF2high As Single
 
-        VarStep(al, ctrEFHighThreshold_G2_MK2200L.Value, ctrEFHighThreshold_G2_MK2200L.Increment)
+        VarStep(EF2high, ctrEFHighThreshold_G2_MK2200L.Value, ctrEFHighThreshold_G2_MK2200L.Increment)
 
         ctrEFHighThreshold_G2_MK2200L.DecimalPlaces = DecimalPoint(ctrEFHighThreshold_G2_MK2200L.Value)
-        al = ctrEFHighThreshold_G2_MK2200L.Value
+        EF2high = ctrEFHighThreshold_G2_MK2200L.Value
 
     End Sub
 
@@ -792,12 +792,12 @@ Partial Public Class FrmMain
     End Sub
 
     Private Sub ctrEFHighDly_G2_MK2200L_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctrEFHighDly_G2_MK2200L.ValueChanged
-        Static am As Single
+        Static EF2highTl As Single
 
-        VarStep(am, ctrEFHighDly_G2_MK2200L.Value, ctrEFHighDly_G2_MK2200L.Increment)
+        VarStep(EF2highTl, ctrEFHighDly_G2_MK2200L.Value, ctrEFHighDly_G2_MK2200L.Increment)
 
         ctrEFHighDly_G2_MK2200L.DecimalPlaces = DecimalPoint(ctrEFHighDly_G2_MK2200L.Value)
-        am = ctrEFHighDly_G2_MK2200L.Value
+        EF2highTl = ctrEFHighDly_G2_MK2200L.Value
 
 
     End Sub
@@ -858,12 +858,12 @@ Partial Public Class FrmMain
     End Sub
 
     Private Sub ctrThmlThreshold_G2_MK2200L_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctrThmlThreshold_G2_MK2200L.ValueChanged
-        Static an As Single
+        Static Theta2_Setting As Single
 
-        VarStep(an, ctrThmlThreshold_G2_MK2200L.Value, ctrThmlThreshold_G2_MK2200L.Increment)
+        VarStep(Theta2_Setting, ctrThmlThreshold_G2_MK2200L.Value, ctrThmlThreshold_G2_MK2200L.Increment)
 
         ctrThmlThreshold_G2_MK2200L.DecimalPlaces = DecimalPoint(ctrThmlThreshold_G2_MK2200L.Value)
-        an = ctrThmlThreshold_G2_MK2200L.Value
+        Theta2_Setting = ctrThmlThreshold_G2_MK2200L.Value
 
 
     End Sub

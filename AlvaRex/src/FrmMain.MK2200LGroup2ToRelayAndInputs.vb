@@ -378,12 +378,12 @@ Err:
     End Sub
 
     Private Sub ctrIp1AuxTimer_MK2200L_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ctrIp1AuxTimer_MK2200L.ValueChanged
-        Static TH13 As Single
-        ' VarStep runs while TH13 still holds the previous value. TH13 takes the new value only
-        ' afterwards.
-        VarStep(TH13, ctrIp1AuxTimer_MK2200L.Value, ctrIp1AuxTimer_MK2200L.Increment)
+        Static prev_Ip1AuxTimer_MK2200L As Single
+        ' VarStep runs while prev_Ip1AuxTimer_MK2200L still holds the previous value; it takes the
+        ' new value only afterwards.
+        VarStep(prev_Ip1AuxTimer_MK2200L, ctrIp1AuxTimer_MK2200L.Value, ctrIp1AuxTimer_MK2200L.Increment)
         ctrIp1AuxTimer_MK2200L.DecimalPlaces = DecimalPoint(ctrIp1AuxTimer_MK2200L.Value)
-        TH13 = ctrIp1AuxTimer_MK2200L.Value
+        prev_Ip1AuxTimer_MK2200L = ctrIp1AuxTimer_MK2200L.Value
     End Sub
 
     Private Sub ctrIp1AuxTimer_MK2200L_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles ctrIp1AuxTimer_MK2200L.KeyPress
@@ -392,10 +392,10 @@ Err:
     End Sub
 
     Private Sub ctrIp1TCSDly_MK2200L_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ctrIp1TCSDly_MK2200L.ValueChanged
-        Static TH14 As Single
-        VarStep(TH14, ctrIp1TCSDly_MK2200L.Value, ctrIp1TCSDly_MK2200L.Increment)
+        Static prev_Ip1TCSDly_MK2200L As Single
+        VarStep(prev_Ip1TCSDly_MK2200L, ctrIp1TCSDly_MK2200L.Value, ctrIp1TCSDly_MK2200L.Increment)
         ctrIp1TCSDly_MK2200L.DecimalPlaces = DecimalPoint(ctrIp1TCSDly_MK2200L.Value)
-        TH14 = ctrIp1TCSDly_MK2200L.Value
+        prev_Ip1TCSDly_MK2200L = ctrIp1TCSDly_MK2200L.Value
     End Sub
 
     Private Sub ctrIp1TCSDly_MK2200L_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles ctrIp1TCSDly_MK2200L.KeyPress
@@ -495,10 +495,10 @@ Err:
     End Sub
 
     Private Sub ctrIp2AuxTimer_MK2200L_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ctrIp2AuxTimer_MK2200L.ValueChanged
-        Static TH15 As Single
-        VarStep(TH15, ctrIp2AuxTimer_MK2200L.Value, ctrIp2AuxTimer_MK2200L.Increment)
+        Static prev_Ip2AuxTimer_MK2200L As Single
+        VarStep(prev_Ip2AuxTimer_MK2200L, ctrIp2AuxTimer_MK2200L.Value, ctrIp2AuxTimer_MK2200L.Increment)
         ctrIp2AuxTimer_MK2200L.DecimalPlaces = DecimalPoint(ctrIp2AuxTimer_MK2200L.Value)
-        TH15 = ctrIp2AuxTimer_MK2200L.Value
+        prev_Ip2AuxTimer_MK2200L = ctrIp2AuxTimer_MK2200L.Value
     End Sub
 
     Private Sub ctrIp2AuxTimer_MK2200L_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles ctrIp2AuxTimer_MK2200L.KeyPress
@@ -506,10 +506,10 @@ Err:
     End Sub
 
     Private Sub ctrIp2TCSDly_MK2200L_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ctrIp2TCSDly_MK2200L.ValueChanged
-        Static TH16 As Single
-        VarStep(TH16, ctrIp2TCSDly_MK2200L.Value, ctrIp2TCSDly_MK2200L.Increment)
+        Static prev_Ip2TCSDly_MK2200L As Single
+        VarStep(prev_Ip2TCSDly_MK2200L, ctrIp2TCSDly_MK2200L.Value, ctrIp2TCSDly_MK2200L.Increment)
         ctrIp2TCSDly_MK2200L.DecimalPlaces = DecimalPoint(ctrIp2TCSDly_MK2200L.Value)
-        TH16 = ctrIp2TCSDly_MK2200L.Value
+        prev_Ip2TCSDly_MK2200L = ctrIp2TCSDly_MK2200L.Value
     End Sub
 
     Private Sub ctrIp2TCSDly_MK2200L_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles ctrIp2TCSDly_MK2200L.KeyPress
