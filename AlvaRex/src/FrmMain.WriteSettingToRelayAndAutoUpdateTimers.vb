@@ -650,7 +650,7 @@ A000:
     End Sub
 
     Sub StopAutoUpdate()
-        Dim anyax As Integer = 0
+        Dim anyStopped As Integer = 0
         If UiTab1.TabPages("MK2200L_Config").Selected = True Then
             If ctrAutoUpdate_MK2200L.Checked = True Then
                 ' Clearing Checked also raises the box's CheckedChanged handler, and the timer is
@@ -658,7 +658,7 @@ A000:
                 ctrAutoUpdate_MK2200L.Checked = False
                 Timer1.Enabled = False
                 AutoUpdate = 0
-                anyax = 1
+                anyStopped = 1
             End If
         End If
 
@@ -667,7 +667,7 @@ A000:
                 ctrAutoUpdate_X30.Checked = False
                 Timer2.Enabled = False
                 AutoUpdate = 0
-                anyax = 1
+                anyStopped = 1
             End If
         End If
 
@@ -676,7 +676,7 @@ A000:
                 ctrAutoUpdate_X20.Checked = False
                 Timer3.Enabled = False
                 AutoUpdate = 0
-                anyax = 1
+                anyStopped = 1
             End If
         End If
 
@@ -685,7 +685,7 @@ A000:
                 ctrAutoUpdate_X10.Checked = False
                 TimerX10.Enabled = False
                 AutoUpdate = 0
-                anyax = 1
+                anyStopped = 1
             End If
         End If
 
@@ -694,13 +694,13 @@ A000:
                 ctrAutoUpdate_MerCsELR.Checked = False
                 Timer7.Enabled = False
                 AutoUpdate = 0
-                anyax = 1
+                anyStopped = 1
             End If
         End If
 
         ' forcestop is set and the message shown only if a timer was actually running. The
         ' settings write below runs every time.
-        If anyax = 1 Then
+        If anyStopped = 1 Then
             forcestop = 1
             MsgBox("Auto Update of Status Window will be disabled")
         End If
