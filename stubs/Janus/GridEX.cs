@@ -13,7 +13,7 @@ using Janus.Windows.Common;
 
 namespace Janus.Windows.GridEX
 {
-    /// <summary>FrmMain.X20InputOutputAndX10Status.Designer.vb assigns VS2005 by its number, 2.</summary>
+    /// <summary>The X10 alarm grid's layout assigns VS2005 by its number, 2.</summary>
     public enum VisualStyle
     {
         VS2005 = 2,
