@@ -21,6 +21,10 @@ Friend Module UiThread
     Public Sub Run(ByVal body As Action)
         If worker Is Nothing Then
             worker = New Thread(Sub()
+                                    ' Mono's file dialogs open in the folder the last one closed in, kept in
+                                    ' ~/.mono/mwf_config, or else in ~/Desktop, and cannot save from a folder
+                                    ' that is gone: they start in the tests' own folder.
+                                    GetType(Form).Assembly.GetType("System.Windows.Forms.MWFConfig").GetMethod("SetValue").Invoke(Nothing, New Object() {"FileDialog", "LastFolder", Environment.CurrentDirectory})
                                     For Each work As Action In queue.GetConsumingEnumerable()
                                         work()
                                     Next
