@@ -463,8 +463,10 @@ Partial Public Class FrmMain
             Ip1TCSDly = ctrIp1TCSDly_X20.Maximum * 100
         End If
 
-        ' Ip1Rst is set to 1 on every call, whatever value it held before.
-        Ip1Rst = 1
+        ' Ip1Rst holds two reset bits, 1 trip and alarm and 2 thermal, so 0 to 3 are kept.
+        If Ip1Rst > 3 Then
+            Ip1Rst = 3
+        End If
 
 
         If Ip1Blk > 63 Then
