@@ -533,6 +533,7 @@ Partial Class FrmMain
         '
         'ctrtIdmdDly_X30
         '
+        Me.ctrtIdmdDly_X30.DecimalPlaces = 2
         Me.ctrtIdmdDly_X30.Increment = New Decimal(New Integer() {1, 0, 0, 131072})
         Me.ctrtIdmdDly_X30.Location = New System.Drawing.Point(136, 88)
         Me.ctrtIdmdDly_X30.Margin = New System.Windows.Forms.Padding(4)
