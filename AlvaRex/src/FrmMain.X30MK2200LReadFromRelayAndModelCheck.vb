@@ -100,7 +100,7 @@ Partial Public Class FrmMain
         '----- read protection group 1-----;
         b = False
         For i As Integer = 0 To 5
-            Dim tx_mess() As Byte = New Byte() {RelayAddress, &H3, &H3, &H30, &H0, &H13, &H0, &H0}
+            Dim tx_mess() As Byte = New Byte() {RelayAddress, &H3, &H3, &H0, &H0, &H43, &H0, &H0}
             If SendSerialData(tx_mess) = 1 Then
                 b = True
 
@@ -117,7 +117,7 @@ Partial Public Class FrmMain
         '----- read protection group 2-----;
         b = False
         For i As Integer = 0 To 5
-            Dim tx_mess() As Byte = New Byte() {RelayAddress, &H3, &H4, &H30, &H0, &H13, &H0, &H0}
+            Dim tx_mess() As Byte = New Byte() {RelayAddress, &H3, &H4, &H0, &H0, &H43, &H0, &H0}
             If SendSerialData(tx_mess) = 1 Then
                 b = True
 
