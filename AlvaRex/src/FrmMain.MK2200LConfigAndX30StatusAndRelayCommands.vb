@@ -58,7 +58,7 @@ Partial Public Class FrmMain
             now_time = Now
             ' Seconds and milliseconds travel as one value split across two bytes. For example, 42
             ' s 375 ms gives 42375.
-            Split_Int(CType(now_time.Second * 1000 + Now.Millisecond, UInt32), stat_addrh, stat_addrl)
+            Split_Int(CType(now_time.Second * 1000 + now_time.Millisecond, UInt32), stat_addrh, stat_addrl)
             sendbuff(13) = stat_addrh
             sendbuff(14) = stat_addrl
 
