@@ -202,6 +202,7 @@ Disp_:
         End If
     End Sub
 
+    Private RCRD_Num_X20 As New System.Collections.Generic.List(Of Byte)
     Private Sub RCRD_to_Display_X20()
         Dim ms As Integer
         Dim time As Date
@@ -212,6 +213,7 @@ Disp_:
         Dim strTemp As String
         Dim i As Integer
         i = 0
+        RCRD_Num_X20.Clear()
         ' The X20 table holds 50 records. Slots with code 0 are empty.
         For i = 0 To 49
             If RCRD_code(i) <> 0 Then
@@ -262,6 +264,7 @@ Disp_:
                         End If
                     End If
                     table.Rows.Add(strTemp)
+                    RCRD_Num_X20.Add(CByte(i + 1))
                 Catch ex As Exception
 
                 End Try
@@ -428,10 +431,10 @@ Disp_:
         End If
         in_loop = False
         For j = 0 To 5
-            ' The record number is the grid row position plus one, so the grid rows must stay in
-            ' relay record order. A value of 0 in this byte is the delete-all request, and a
+            ' The record number is looked up from the list built with the grid rows, by grid row
+            ' position. A value of 0 in this byte is the delete-all request, and a
             ' selected row always sends 1 or more.
-            temp_arr = {RelayAddress, &H6, &H1, 0, &HA, CByte(GridEX_AlarmRecX20.CurrentRow.RowIndex() + 1), 0, 0}
+            temp_arr = {RelayAddress, &H6, &H1, 0, &HA, RCRD_Num_X20(GridEX_AlarmRecX20.CurrentRow.RowIndex()), 0, 0}
             i = SendSerialData(temp_arr)
             ' A reply of 80 ends the retries like a success but means the relay refused the
             ' delete. It is reported as failed and not retried.
@@ -847,21 +850,22 @@ Disp_:
 
             ' A year before 2000 would make Now.Year - 2000 negative, and CByte throws
             ' OverflowException. A fixed byte is sent instead.
-            If (Now.Year < 2000) Then
+            Dim SyncNow As Date = Now
+            If (SyncNow.Year < 2000) Then
                 temp_arr(8) = &HA
             Else
-                temp_arr(8) = CByte(Now.Year - 2000)
+                temp_arr(8) = CByte(SyncNow.Year - 2000)
             End If
 
 
-            temp_arr(9) = CByte(Now.Month)
-            temp_arr(10) = CByte(Now.Day)
-            temp_arr(11) = CByte(Now.Hour)
-            temp_arr(12) = CByte(Now.Minute)
+            temp_arr(9) = CByte(SyncNow.Month)
+            temp_arr(10) = CByte(SyncNow.Day)
+            temp_arr(11) = CByte(SyncNow.Hour)
+            temp_arr(12) = CByte(SyncNow.Minute)
 
             ' Seconds and milliseconds go together as one 16-bit value. 45 s 123 ms is sent as
             ' 45123, and the largest possible value, 59999, still fits.
-            Split_Int((Now.Second * 1000) + Now.Millisecond, LSB, MSB)
+            Split_Int((SyncNow.Second * 1000) + SyncNow.Millisecond, LSB, MSB)
             temp_arr(13) = LSB
             temp_arr(14) = MSB
             temp_arr(15) = 0
