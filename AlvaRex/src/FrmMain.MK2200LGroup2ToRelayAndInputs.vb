@@ -346,7 +346,7 @@ Err:
                 lblTCSDelay1Inp.Location = New Point(27, 120)
                 ctrIp1TCSDly_MK2200L.Visible = True
                 ctrIp1TCSDly_MK2200L.Location = New Point(111, 117)
-                lbl_sec1_2Inp1.Visible = False
+                lbl_sec1_2Inp1.Visible = True
                 lbl_sec1_2Inp1.Location = New Point(193, 120)
 
                 GrpBoxInput1.Height = lbl_sec1_2Inp1.Location.Y + 40
@@ -467,7 +467,7 @@ Err:
                 lblTCSDelay2Inp_MK2200L.Location = New Point(27, 120)
                 ctrIp2TCSDly_MK2200L.Visible = True
                 ctrIp2TCSDly_MK2200L.Location = New Point(111, 117)
-                lbl_sec1_2Inpt2_MK2200L.Visible = False
+                lbl_sec1_2Inpt2_MK2200L.Visible = True
                 lbl_sec1_2Inpt2_MK2200L.Location = New Point(193, 120)
 
                 GrpBoxInput2.Height = lbl_sec1_2Inpt2_MK2200L.Location.Y + 40
