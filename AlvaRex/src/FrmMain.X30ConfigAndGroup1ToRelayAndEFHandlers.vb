@@ -259,7 +259,6 @@ kirimsalah:
             lblThreshold1Grp1_X30.Enabled = False : ctrEFLowThreshold_G1_X30.Enabled = False : lbl_xln1Grp1_X30.Enabled = False
             lblDelayType1Grp1_X30.Enabled = False : ctrEFLowDlyType_G1_X30.Enabled = False
 
-            lbl_xln3Grp1.Enabled = False
             ctrEFLowIDMTCurve_G1_X30.Enabled = False : lbl_IDMTCurve1Grp1_X30.Enabled = False : ctrEFLowTMS_G1_X30.Enabled = False
             lbl_ktlo1Grp1_X30.Enabled = False : ctrEFLowDly_G1_X30.Enabled = False : lbl_tlo1Grp1_X30.Enabled = False
             lbl_sec1Grp1_X30.Enabled = False
