@@ -99,8 +99,8 @@ Partial Public Class FrmMain
                     ' definition. Cell positions are right edges in twips, so 567 makes the number
                     ' column 1 cm wide. The width-10 borders at 3261 set off the Event column.
                     FileStream.WriteLine("\clbrdrl\brdrw5\brdrs\brdrcf1\clbrdrt\brdrw5\brdrs\brdrcf1\clbrdrr\brdrw5\brdrs\brdrcf1\clbrdrb\brdrw5\brdrs\brdrcf1 \cellx567\clbrdrt\brdrw5\brdrs\brdrcf1\clbrdrr\brdrw5\brdrs\brdrcf1\clbrdrb\brdrw5\brdrs\brdrcf1 \cellx1843\clbrdrt\brdrw5\brdrs\brdrcf1\clbrdrr\brdrw10\brdrs\clbrdrb\brdrw5\brdrs\brdrcf1 \cellx3261\clbrdrl\brdrw10\brdrs\clbrdrt\brdrw5\brdrs\brdrcf1\clbrdrr\brdrw10\brdrs\clbrdrb\brdrw5\brdrs\brdrcf1 \cellx6521\pard\intbl\nowidctlpar\cf1\b\fs20 \b No\cell Date\cell Time\cell Event\b0\cell\row\trowd\trgaph10\trleft-10\trpaddl10\trpaddr10\trpaddfl3\trpaddfr3")
-                    ' At i = 250 the check on the next slot reads index 251, so each RCRD_ array
-                    ' needs at least 252 entries for the last row to be written.
+                    ' The loop and the check on later slots read indexes up to 250, so each RCRD_
+                    ' array needs at least 251 entries for the last row to be written.
                     For i = 0 To 250
                         ' A zero code marks an unused slot. Rows are numbered i + 1, so skipped
                         ' slots leave gaps in the numbering.
@@ -121,11 +121,11 @@ Partial Public Class FrmMain
                                 s2 = dt.ToString("HH:mm:ss.fff")
                                 s3 = RECORD_CODE(RCRD_code(i))
                                 s4 = Show_RCRD_value(i, 1)
-                                ' An empty next slot marks the last row. That row gets bottom
+                                ' The last used slot marks the last row. That row gets bottom
                                 ' borders and ends the table with \pard...\par. Every other row
                                 ' ends by opening the next row definition with \trowd, so the two
                                 ' branches must stay paired.
-                                If RCRD_code(i + 1) = 0 Then
+                                If NoLaterCode(i) Then
                                     FileStream.WriteLine("\clbrdrl\brdrw5\brdrs\brdrcf1\clbrdrr\brdrw5\brdrs\brdrcf1\clbrdrb\brdrw5\brdrs\brdrcf1 \cellx567\clbrdrr\brdrw5\brdrs\brdrcf1\clbrdrb\brdrw5\brdrs\brdrcf1 \cellx1843\clbrdrr\brdrw10\brdrs\clbrdrb\brdrw5\brdrs\brdrcf1 \cellx3261\clbrdrl\brdrw10\brdrs\clbrdrr\brdrw10\brdrs\clbrdrb\brdrw5\brdrs\brdrcf1 \cellx6521\pard\intbl\nowidctlpar " & i + 1 & "\cell " & s1 & "\cell " & s2 & "\cell " & s3 & s4 & "\cell" & "\row" & "\pard\nowidctlpar\cf0\f0\fs24\par")
                                 Else
                                     ' Middle rows carry only side borders, so the table has no
@@ -252,7 +252,7 @@ Partial Public Class FrmMain
                                 s5 = " " & Get_Curr(i)
                                 s6 = RCRD_Sensitivity(i) & "A"
                                 s7 = RCRD_TripCurr(i) & "A"
-                                If RCRD_Day(i + 1) = 0 Then
+                                If NoLaterDay(i) Then
                                     FileStream.WriteLine("\clbrdrl\brdrw1\brdrs\brdrcf1\clbrdrr\brdrw1\brdrs\brdrcf1\clbrdrb\brdrw1\brdrs\brdrcf1 \cellx381" _
                                                          & "\clbrdrr\brdrw1\brdrs\brdrcf1\clbrdrb\brdrw1\brdrs\brdrcf1 \cellx1782" _
                                                          & "\clbrdrr\brdrw1\brdrs\brdrcf1\clbrdrb\brdrw1\brdrs\brdrcf1 \cellx3183" _
@@ -334,6 +334,20 @@ Partial Public Class FrmMain
             Show_Status1("Export Error", status_read_comm_fault)
         End If
     End Sub
+
+    Private Function NoLaterCode(ByVal i As Integer) As Boolean
+        For j As Integer = i + 1 To 250
+            If RCRD_code(j) <> 0 Then Return False
+        Next j
+        Return True
+    End Function
+
+    Private Function NoLaterDay(ByVal i As Integer) As Boolean
+        For j As Integer = i + 1 To 250
+            If RCRD_Day(j) <> 0 Then Return False
+        Next j
+        Return True
+    End Function
 
 
 End Class
