@@ -231,7 +231,7 @@ label:
     'X30
     Private Sub loadParameters_X30()
         Read_Window_setting_X30_Status()
-        ToolTip1.SetToolTip(ctrSynTime_MK2200L, "Check this to write PC date and time to the relay")
+        ToolTip1.SetToolTip(ctrSynTime_X30, "Check this to write PC date and time to the relay")
         StatusLabel1.Text = "Ready"
         ' Runs before any Items.Add below. The Set_to_ methods use stored numbers as list
         ' positions, so each list must hold exactly these entries in this order.
