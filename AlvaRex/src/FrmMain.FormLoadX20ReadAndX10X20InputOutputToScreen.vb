@@ -117,7 +117,7 @@ Partial Public Class FrmMain
         explorerBarHome.Groups("GrpAdmin").Items("Password").ToolTipText = "Set/Change Password"
 
 
-        If HSA_Module = True Then
+        If ELR = True Then
 
             MyName = "ME-ELR"
 
