@@ -83,7 +83,7 @@ Partial Public Class FrmMain
 
         If ILowDlyType_G1 > 1 Then ILowDlyType_G1 = 1
 
-        If ILowIDMTCurve_G1 > 5 Then ILowIDMTCurve_G1 = 4
+        If ILowIDMTCurve_G1 > 4 Then ILowIDMTCurve_G1 = 4
 
         If ILowTms_G1 < 1 Then ILowTms_G1 = 1
         If ILowTms_G1 > 100 Then ILowTms_G1 = 100
@@ -168,7 +168,7 @@ Partial Public Class FrmMain
 
         If ILowDlyType_G2 > 1 Then ILowDlyType_G2 = 1
 
-        If ILowIDMTCurve_G2 > 5 Then ILowIDMTCurve_G2 = 4
+        If ILowIDMTCurve_G2 > 4 Then ILowIDMTCurve_G2 = 4
 
         If ILowTms_G2 < 1 Then ILowTms_G2 = 1
         If ILowTms_G2 > 100 Then ILowTms_G2 = 100
