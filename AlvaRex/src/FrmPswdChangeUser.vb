@@ -11,7 +11,7 @@ Public Class FrmPswdChangeUser
         Enabled_disabled_OK()
     End Sub
 
-    Private Sub TextBox3_TextChanged(sender As Object, e As EventArgs)
+    Private Sub TextBox3_TextChanged(sender As Object, e As EventArgs) Handles txtConfirmNewPwd.TextChanged
         Enabled_disabled_OK()
     End Sub
 
