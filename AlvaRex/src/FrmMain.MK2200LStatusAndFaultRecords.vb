@@ -168,12 +168,12 @@ Partial Public Class FrmMain
         If Not read_ok Then GoTo L0
         ' read records
 
+        Force_read_rcrd = 0
         If (RlyStatus And 8192) Then
             If (RlyStatus And 32768) Then Force_read_rcrd = 1
         ElseIf (RlyStatus And 16384) Then
             Force_read_rcrd = 1
         End If
-        Force_read_rcrd = 0
 
         ' Runs with 0 and 15 only, reading two blocks of records that start at those slots.
         For status_timer_index = 0 To 15 Step 15
