@@ -450,7 +450,7 @@ Partial Module Global_Module
                         TableResult.Rows.Add("Aux 1", "Yes")
                     Else
                         '  Aux 1
-                        TableResult.Rows.Add("Aux 1 (Alarm)", "No")
+                        TableResult.Rows.Add("Aux 1", "No")
 
                     End If
 
