@@ -202,18 +202,18 @@ Partial Module Global_Module
 
       If IxHighYesNo_G1 = 0 Then
          DeviceSettings.Rows.Add("Phase Overcurrent I>>>", "No")
-         DeviceSettings.Rows.Add("I>> Sample", "None")
-         DeviceSettings.Rows.Add("I>> Threshold", "None")
-         DeviceSettings.Rows.Add("tI>>", "None")
+         DeviceSettings.Rows.Add("I>>> Sample", "None")
+         DeviceSettings.Rows.Add("I>>> Threshold", "None")
+         DeviceSettings.Rows.Add("tI>>>", "None")
       Else
          DeviceSettings.Rows.Add("Phase Overcurrent I>>>", "Yes")
          If IxHighSample_G1 = 0 Then
-            DeviceSettings.Rows.Add("I>> Sample", "No")
+            DeviceSettings.Rows.Add("I>>> Sample", "No")
          Else
-            DeviceSettings.Rows.Add("I>> Sample", "Yes")
+            DeviceSettings.Rows.Add("I>>> Sample", "Yes")
          End If
-         DeviceSettings.Rows.Add("I>> Threshold", (Convert.ToDouble(IxHighThreshold_G1) / 100).ToString(TwoDecimal) + " x ln")
-         DeviceSettings.Rows.Add("tI>>", (Convert.ToDouble(IxHighDly_G1) / 100).ToString(TwoDecimal) + " sec")
+         DeviceSettings.Rows.Add("I>>> Threshold", (Convert.ToDouble(IxHighThreshold_G1) / 100).ToString(TwoDecimal) + " x ln")
+         DeviceSettings.Rows.Add("tI>>>", (Convert.ToDouble(IxHighDly_G1) / 100).ToString(TwoDecimal) + " sec")
       End If
 
       If EFLowYesNo_G1 = 0 Then
@@ -319,18 +319,18 @@ Partial Module Global_Module
 
       If IxHighYesNo_G2 = 0 Then
          DeviceSettings.Rows.Add("Phase Overcurrent I>>>", "No")
-         DeviceSettings.Rows.Add("I>> Sample", "None")
-         DeviceSettings.Rows.Add("I>> Threshold", "None")
-         DeviceSettings.Rows.Add("tI>>", "None")
+         DeviceSettings.Rows.Add("I>>> Sample", "None")
+         DeviceSettings.Rows.Add("I>>> Threshold", "None")
+         DeviceSettings.Rows.Add("tI>>>", "None")
       Else
          DeviceSettings.Rows.Add("Phase Overcurrent I>>>", "Yes")
          If IxHighSample_G2 = 0 Then
-            DeviceSettings.Rows.Add("I>> Sample", "No")
+            DeviceSettings.Rows.Add("I>>> Sample", "No")
          Else
-            DeviceSettings.Rows.Add("I>> Sample", "Yes")
+            DeviceSettings.Rows.Add("I>>> Sample", "Yes")
          End If
-         DeviceSettings.Rows.Add("I>> Threshold", (Convert.ToDouble(IxHighThreshold_G2) / 100).ToString(OneDecimal) + " x ln")
-         DeviceSettings.Rows.Add("tI>>", (Convert.ToDouble(IxHighDly_G2) / 100).ToString(OneDecimal) + " sec")
+         DeviceSettings.Rows.Add("I>>> Threshold", (Convert.ToDouble(IxHighThreshold_G2) / 100).ToString(TwoDecimal) + " x ln")
+         DeviceSettings.Rows.Add("tI>>>", (Convert.ToDouble(IxHighDly_G2) / 100).ToString(TwoDecimal) + " sec")
       End If
 
       If EFLowYesNo_G2 = 0 Then
@@ -629,17 +629,17 @@ Partial Module Global_Module
          If Op2Link And &H20US Then
             DeviceSettings.Rows.Add("Thermal OL", "Yes")
          Else
-            DeviceSettings.Rows.Add("Thermal OL (Alarm)", "No")
+            DeviceSettings.Rows.Add("Thermal OL", "No")
          End If
          If Op2Link And &H40US Then
             DeviceSettings.Rows.Add("Aux 1", "Yes")
          Else
-            DeviceSettings.Rows.Add("Aux 1 (Alarm)", "No")
+            DeviceSettings.Rows.Add("Aux 1", "No")
          End If
          If Op2Link And &H80US Then
             DeviceSettings.Rows.Add("Aux 2", "Yes")
          Else
-            DeviceSettings.Rows.Add("Aux 2 (Alarm)", "No")
+            DeviceSettings.Rows.Add("Aux 2", "No")
          End If
          If Op2Link And &H100US Then
             DeviceSettings.Rows.Add("Remote", "Yes")
