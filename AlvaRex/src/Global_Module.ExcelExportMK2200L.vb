@@ -264,22 +264,22 @@ Partial Module Global_Module
         ' Highest-Set Overcurrent I>>>
         If IxHighYesNo_G1 = 0 Then
             objDataTable.Rows.Add("Phase Overcurrent I>>>", "No")
-            objDataTable.Rows.Add("I>> Sample", "None")
-            objDataTable.Rows.Add("I>> Threshold", "None")
-            objDataTable.Rows.Add("tI>>", "None")
+            objDataTable.Rows.Add("I>>> Sample", "None")
+            objDataTable.Rows.Add("I>>> Threshold", "None")
+            objDataTable.Rows.Add("tI>>>", "None")
         Else
             objDataTable.Rows.Add("Phase Overcurrent I>>>", "Yes")
             If IxHighSample_G1 = 0 Then
                 ' A sample value of 0 is No. Any other value is Yes.
-                objDataTable.Rows.Add("I>> Sample", "No")
+                objDataTable.Rows.Add("I>>> Sample", "No")
             Else
-                objDataTable.Rows.Add("I>> Sample", "Yes")
+                objDataTable.Rows.Add("I>>> Sample", "Yes")
             End If
             doTemp = IxHighThreshold_G1 / 100
-            objDataTable.Rows.Add("I>> Threshold", doTemp.ToString(TwoDecimal) + " x ln")
+            objDataTable.Rows.Add("I>>> Threshold", doTemp.ToString(TwoDecimal) + " x ln")
 
             doTemp = IxHighDly_G1 / 100
-            objDataTable.Rows.Add("tI>>", doTemp.ToString(TwoDecimal) + " sec")
+            objDataTable.Rows.Add("tI>>>", doTemp.ToString(TwoDecimal) + " sec")
         End If
 
         ' Low-Set Earthfault Io>
@@ -416,22 +416,22 @@ Partial Module Global_Module
         ' Highest-Set Overcurrent I>>>
         If IxHighYesNo_G2 = 0 Then
             objDataTable.Rows.Add("Phase Overcurrent I>>>", "No")
-            objDataTable.Rows.Add("I>> Sample", "None")
-            objDataTable.Rows.Add("I>> Threshold", "None")
-            objDataTable.Rows.Add("tI>>", "None")
+            objDataTable.Rows.Add("I>>> Sample", "None")
+            objDataTable.Rows.Add("I>>> Threshold", "None")
+            objDataTable.Rows.Add("tI>>>", "None")
         Else
             objDataTable.Rows.Add("Phase Overcurrent I>>>", "Yes")
             If IxHighSample_G2 = 0 Then
-                objDataTable.Rows.Add("I>> Sample", "No")
+                objDataTable.Rows.Add("I>>> Sample", "No")
             Else
-                objDataTable.Rows.Add("I>> Sample", "Yes")
+                objDataTable.Rows.Add("I>>> Sample", "Yes")
             End If
 
             doTemp = IxHighThreshold_G2 / 100
-            objDataTable.Rows.Add("I>> Threshold", doTemp.ToString(OneDecimal) + " x ln")
+            objDataTable.Rows.Add("I>>> Threshold", doTemp.ToString(TwoDecimal) + " x ln")
 
             doTemp = IxHighDly_G2 / 100
-            objDataTable.Rows.Add("tI>>", doTemp.ToString(OneDecimal) + " sec")
+            objDataTable.Rows.Add("tI>>>", doTemp.ToString(TwoDecimal) + " sec")
         End If
 
         ' Low-Set Earthfault Io>
@@ -886,19 +886,19 @@ Partial Module Global_Module
             If (Op2Link And &H20) <> 0 Then
                 objDataTable.Rows.Add("Thermal OL", "Yes")
             Else
-                objDataTable.Rows.Add("Thermal OL (Alarm)", "No")
+                objDataTable.Rows.Add("Thermal OL", "No")
             End If
 
             If (Op2Link And &H40) <> 0 Then
                 objDataTable.Rows.Add("Aux 1", "Yes")
             Else
-                objDataTable.Rows.Add("Aux 1 (Alarm)", "No")
+                objDataTable.Rows.Add("Aux 1", "No")
             End If
 
             If (Op2Link And &H80) <> 0 Then
                 objDataTable.Rows.Add("Aux 2", "Yes")
             Else
-                objDataTable.Rows.Add("Aux 2 (Alarm)", "No")
+                objDataTable.Rows.Add("Aux 2", "No")
             End If
 
             If (Op2Link And &H100) <> 0 Then
@@ -1030,19 +1030,19 @@ Partial Module Global_Module
             If (Op3Link And &H20) <> 0 Then
                 objDataTable.Rows.Add("Thermal OL", "Yes")
             Else
-                objDataTable.Rows.Add("Thermal OL (Alarm)", "No")
+                objDataTable.Rows.Add("Thermal OL", "No")
             End If
 
             If (Op3Link And &H40) <> 0 Then
                 objDataTable.Rows.Add("Aux 1", "Yes")
             Else
-                objDataTable.Rows.Add("Aux 1 (Alarm)", "No")
+                objDataTable.Rows.Add("Aux 1", "No")
             End If
 
             If (Op3Link And &H80) <> 0 Then
                 objDataTable.Rows.Add("Aux 2", "Yes")
             Else
-                objDataTable.Rows.Add("Aux 2 (Alarm)", "No")
+                objDataTable.Rows.Add("Aux 2", "No")
             End If
 
             If (Op3Link And &H100) <> 0 Then
@@ -1171,19 +1171,19 @@ Partial Module Global_Module
             If (Op4Link And &H20) <> 0 Then
                 objDataTable.Rows.Add("Thermal OL", "Yes")
             Else
-                objDataTable.Rows.Add("Thermal OL (Alarm)", "No")
+                objDataTable.Rows.Add("Thermal OL", "No")
             End If
 
             If (Op4Link And &H40) <> 0 Then
                 objDataTable.Rows.Add("Aux 1", "Yes")
             Else
-                objDataTable.Rows.Add("Aux 1 (Alarm)", "No")
+                objDataTable.Rows.Add("Aux 1", "No")
             End If
 
             If (Op4Link And &H80) <> 0 Then
                 objDataTable.Rows.Add("Aux 2", "Yes")
             Else
-                objDataTable.Rows.Add("Aux 2 (Alarm)", "No")
+                objDataTable.Rows.Add("Aux 2", "No")
             End If
 
             If (Op4Link And &H100) <> 0 Then
