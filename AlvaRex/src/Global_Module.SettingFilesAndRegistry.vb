@@ -9,7 +9,7 @@ Partial Module Global_Module
     ''' the dialog was cancelled.
     ''' </summary>
     Function save_file() As Integer
-        Dim output As System.IO.StreamWriter
+        Dim output As System.IO.StreamWriter = Nothing
 
         Dim savefilefile As New SaveFileDialog()
         savefilefile.Filter = "Setting Files (*.dat)|*.dat"
@@ -159,6 +159,12 @@ Partial Module Global_Module
 
             Catch ex As Exception
                 MsgBox("File cannot be saved!" & Chr(13) & ex.Message, MsgBoxStyle.Exclamation)
+                If output IsNot Nothing Then
+                    Try
+                        output.Close()
+                    Catch
+                    End Try
+                End If
                 Return 0
             End Try
         Else
@@ -173,7 +179,7 @@ Partial Module Global_Module
     ''' </summary>
     Function load_file_X10() As Integer
 
-        Dim fileReader As System.IO.StreamReader
+        Dim fileReader As System.IO.StreamReader = Nothing
 
         Dim openfilefile As New OpenFileDialog()
         Dim checksum_recover As UInteger
@@ -282,6 +288,7 @@ Partial Module Global_Module
                 MsgBox("Cannot read file", MsgBoxStyle.Exclamation)
                 Return 0
             Finally
+                If fileReader IsNot Nothing Then fileReader.Close()
 
             End Try
 
@@ -296,7 +303,7 @@ Partial Module Global_Module
     ''' </summary>
     Function load_file() As Integer
 
-        Dim fileReader As System.IO.StreamReader
+        Dim fileReader As System.IO.StreamReader = Nothing
 
         Dim openfilefile As New OpenFileDialog()
         Dim checksum_recover As UInteger
@@ -474,6 +481,7 @@ Partial Module Global_Module
                 MsgBox("Cannot read file", MsgBoxStyle.Exclamation)
                 Return 0
             Finally
+                If fileReader IsNot Nothing Then fileReader.Close()
 
             End Try
 
@@ -493,7 +501,7 @@ Partial Module Global_Module
     ByVal Value As Object) As Boolean
 
         Dim objRegParentKey As RegistryKey
-        Dim objRegSubKey As RegistryKey
+        Dim objRegSubKey As RegistryKey = Nothing
 
         Try
             ' A hive value not listed here leaves objRegParentKey as Nothing. The next call then
@@ -529,6 +537,8 @@ Partial Module Global_Module
             WriteToRegistry = True
         Catch ex As Exception
             WriteToRegistry = False
+        Finally
+            If objRegSubKey IsNot Nothing Then objRegSubKey.Close()
         End Try
 
     End Function
