@@ -257,8 +257,8 @@ Partial Public Class FrmMain
         If Ip1AuxTimer > ctrIp1AuxTimer_X30.Maximum * 100 Then Ip1AuxTimer = ctrIp1AuxTimer_X30.Maximum * 100
         If Ip1TCSDly < ctrIp1TCSDly_X30.Minimum * 100 Then Ip1TCSDly = ctrIp1TCSDly_X30.Minimum * 100
         If Ip1TCSDly > ctrIp1TCSDly_X30.Maximum * 100 Then Ip1TCSDly = ctrIp1TCSDly_X30.Maximum * 100
-        ' This is overwritten with 1 whatever value was loaded.
-        Ip1Rst = 1
+        ' Two reset bits, 1 trip and alarm and 2 thermal, so 0 to 3 are kept.
+        If Ip1Rst > 3 Then Ip1Rst = 3
         ' This is clamped, not masked, so 64 becomes 63.
         If Ip1Blk > 63 Then Ip1Blk = 63
 
@@ -271,8 +271,7 @@ Partial Public Class FrmMain
         If Ip2AuxTimer > ctrIp2AuxTimer_X30.Maximum * 100 Then Ip2AuxTimer = ctrIp2AuxTimer_X30.Maximum * 100
         If Ip2TCSDly < ctrIp2TCSDly_X30.Minimum * 100 Then Ip2TCSDly = ctrIp2TCSDly_X30.Minimum * 100
         If Ip2TCSDly > ctrIp2TCSDly_X30.Maximum * 100 Then Ip2TCSDly = ctrIp2TCSDly_X30.Maximum * 100
-        ' This is overwritten with 1 whatever value was loaded.
-        Ip2Rst = 1
+        If Ip2Rst > 3 Then Ip2Rst = 3
         If Ip2Blk > 63 Then Ip2Blk = 63
 
         If Op1Rst >= ctrOp1Rst_X30.Items.Count Then Op1Rst = ctrOp1Rst_X30.Items.Count - 1
