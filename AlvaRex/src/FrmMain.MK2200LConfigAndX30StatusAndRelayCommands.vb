@@ -488,6 +488,7 @@ err_label:
 
         End If
 
+        Force_read_rcrd = 0
         If (RlyStatus And &H2000) <> 0 Then
             If (RlyStatus And &H8000) <> 0 Then
                 Force_read_rcrd = 1
@@ -497,8 +498,6 @@ err_label:
             Force_read_rcrd = 1
 
         End If
-
-        Force_read_rcrd = 0
 
         ' read_index takes only 0 and 15; the display below walks 30 record slots.
         For read_index = 0 To 15 Step 15

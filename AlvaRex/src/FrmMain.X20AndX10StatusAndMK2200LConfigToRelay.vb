@@ -59,6 +59,7 @@ Partial Public Class FrmMain
         If in_loop = False Then
             GoTo Read_Err_
         End If
+        Force_read_rcrd = 0
         If (RlyStatus And MASK_BIT13) <> 0 Then
             If (RlyStatus And MASK_BIT15) <> 0 Then
                 Force_read_rcrd = 1
@@ -66,8 +67,6 @@ Partial Public Class FrmMain
         ElseIf (RlyStatus And MASK_BIT14) <> 0 Then
             Force_read_rcrd = 1
         End If
-        ' Force_read_rcrd always leaves this block as 0, whatever the status bits are.
-        Force_read_rcrd = 0
         'Read record.
         For start_address = 0 To 15 Step 15
             in_loop = Read_EventRecord(start_address)
