@@ -544,11 +544,10 @@ LABEL_STOP:
                                 temp_event_type = RECORD_CODE_X10(RCRD_code(no_rd))
                                 temp_DI_status = Show_RCRD_value_X10(no_rd, 1)
 
-                                ' Reads one slot past no_rd except for the final slot, which is
-                                ' always treated as the last row. A zero code in the next
-                                ' slot marks the last row, which gets the bottom border and closes
-                                ' the table. Otherwise the row ends by opening the next one.
-                                If no_rd = 250 OrElse RCRD_code(no_rd + 1) = 0 Then
+                                ' The last used slot marks the last row, which gets the bottom
+                                ' border and closes the table. Otherwise the row ends by opening
+                                ' the next one.
+                                If NoLaterCode(no_rd) Then
                                     objWriter.WriteLine("\clbrdrl\brdrw5\brdrs\brdrcf1\clbrdrr\brdrw5\brdrs\brdrcf1\clbrdrb\brdrw5\brdrs\brdrcf1 \cellx567\clbrdrr\brdrw5\brdrs\brdrcf1\clbrdrb\brdrw5\brdrs\brdrcf1 \cellx1843\clbrdrr\brdrw10\brdrs\clbrdrb\brdrw5\brdrs\brdrcf1 \cellx3261\clbrdrl\brdrw10\brdrs\clbrdrr\brdrw10\brdrs\clbrdrb\brdrw5\brdrs\brdrcf1 \cellx6521\pard\intbl\nowidctlpar " & (no_rd + 1) & "\cell " & temp_date & "\cell " & temp_time & "\cell " & temp_event_type & temp_DI_status & "\cell\row\pard\nowidctlpar\cf0\f0\fs24\par")
                                 Else
                                     objWriter.WriteLine("\clbrdrl\brdrw5\brdrs\brdrcf1\clbrdrr\brdrw5\brdrs\brdrcf1 \cellx567\clbrdrr\brdrw5\brdrs\brdrcf1 \cellx1843\clbrdrr\brdrw10\brdrs \cellx3261\clbrdrl\brdrw10\brdrs\clbrdrr\brdrw10\brdrs \cellx6521\pard\intbl\nowidctlpar " & (no_rd + 1) & "\cell " & temp_date & "\cell " & temp_time & "\cell " & temp_event_type & temp_DI_status & "\cell\row\trowd\trgaph10\trleft-10\trpaddl10\trpaddr10\trpaddfl3\trpaddfr3")
