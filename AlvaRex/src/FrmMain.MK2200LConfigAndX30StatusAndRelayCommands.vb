@@ -41,21 +41,15 @@ Partial Public Class FrmMain
             If now_time.Year < 2000 Then
                 sendbuff(8) = 10
             Else
-                now_time = Now
                 sendbuff(8) = CType(now_time.Year - 2000, Byte)
             End If
 
 
-            now_time = Now
             sendbuff(9) = now_time.Month
-            now_time = Now
             sendbuff(10) = now_time.Day
-            now_time = Now
             sendbuff(11) = now_time.Hour
-            now_time = Now
             sendbuff(12) = now_time.Minute
 
-            now_time = Now
             ' Seconds and milliseconds travel as one value split across two bytes. For example, 42
             ' s 375 ms gives 42375.
             Split_Int(CType(now_time.Second * 1000 + now_time.Millisecond, UInt32), stat_addrh, stat_addrl)

@@ -546,20 +546,21 @@ WriteError:
 
             ' Years before 2000 are always sent as 10. Later years are sent as the offset from
             ' 2000, for example 2024 gives 24.
-            If Now.Year < 2000 Then
+            Dim SyncNow As Date = Now
+            If SyncNow.Year < 2000 Then
                 SendData(8) = 10
             Else
-                SendData(8) = Now.Year - 2000
+                SendData(8) = SyncNow.Year - 2000
             End If
 
-            SendData(9) = Now.Month
-            SendData(10) = Now.Day
-            SendData(11) = Now.Hour
-            SendData(12) = Now.Minute
+            SendData(9) = SyncNow.Month
+            SendData(10) = SyncNow.Day
+            SendData(11) = SyncNow.Hour
+            SendData(12) = SyncNow.Minute
             ' Seconds and milliseconds are packed into one count. For example, 59 s 999 ms gives
             ' 59 * 1000 + 999 = 59999, and even 60 s 999 ms gives 60999. Both fit in the two bytes
             ' 13 and 14.
-            Dim temp_var As UInteger = Now.Second * 1000 + Now.Millisecond
+            Dim temp_var As UInteger = SyncNow.Second * 1000 + SyncNow.Millisecond
             Call Split_Int(temp_var, high6bit, low8bit)
             SendData(13) = high6bit
             SendData(14) = low8bit

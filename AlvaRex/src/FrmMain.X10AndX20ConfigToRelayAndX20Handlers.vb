@@ -152,21 +152,22 @@ Partial Public Class FrmMain
             ' A PC clock set before 2000 would give a negative year offset, so 10 is sent in its
             ' place. Otherwise the year goes as an offset from 2000, for example 2031 is sent as
             ' 31. Index 7 stays 0, the high byte of the year register.
-            If (Now.Year < 2000) Then
+            Dim SyncNow As Date = Now
+            If (SyncNow.Year < 2000) Then
                 check_data(8) = 10
             Else
                 ' Now is read again on each pass, so each repeat carries the current time, not the
                 ' time of the first send.
-                check_data(8) = Now.Year - 2000 ' Year
+                check_data(8) = SyncNow.Year - 2000 ' Year
             End If
-            check_data(9) = Now.Month ' Month
-            check_data(10) = Now.Day ' Day
-            check_data(11) = Now.Hour ' hour
-            check_data(12) = Now.Minute  ' minute
+            check_data(9) = SyncNow.Month ' Month
+            check_data(10) = SyncNow.Day ' Day
+            check_data(11) = SyncNow.Hour ' hour
+            check_data(12) = SyncNow.Minute  ' minute
             ' Seconds and milliseconds go as one 16-bit count, at most 59999, so it always fits.
             ' For example, 42.517 s becomes 42517 = 0xA615, which splits into high byte 0xA6 and
             ' low byte 0x15.
-            Split_Int(Now.Second * 1000 + Now.Millisecond, High_byte, Low_byte) ' seconds and millisecs
+            Split_Int(SyncNow.Second * 1000 + SyncNow.Millisecond, High_byte, Low_byte) ' seconds and millisecs
             check_data(13) = High_byte
             check_data(14) = Low_byte
             check_data(15) = 0  ' CRC high 
@@ -323,16 +324,17 @@ Partial Public Class FrmMain
                         writedata(4) = &H0 ' Number of addresses (High)
                         writedata(5) = &H4 ' Number of addresses  (Low)
                         writedata(6) = &H8 ' Number of bytes 
-                        If (Now.Year < 2000) Then
+                        Dim SyncNow As Date = Now
+                        If (SyncNow.Year < 2000) Then
                             writedata(8) = 10
                         Else
-                            writedata(8) = Now.Year - 2000 ' Year
+                            writedata(8) = SyncNow.Year - 2000 ' Year
                         End If
-                        writedata(9) = Now.Month ' Month
-                        writedata(10) = Now.Day ' Day
-                        writedata(11) = Now.Hour ' hour
-                        writedata(12) = Now.Minute  ' minute
-                        Split_Int(Now.Second * 1000 + Now.Millisecond, High_byte, Low_byte) ' seconds and millisecs
+                        writedata(9) = SyncNow.Month ' Month
+                        writedata(10) = SyncNow.Day ' Day
+                        writedata(11) = SyncNow.Hour ' hour
+                        writedata(12) = SyncNow.Minute  ' minute
+                        Split_Int(SyncNow.Second * 1000 + SyncNow.Millisecond, High_byte, Low_byte) ' seconds and millisecs
                         writedata(13) = High_byte
                         writedata(14) = Low_byte
                         writedata(15) = 0  ' CRC high 
@@ -503,16 +505,17 @@ Partial Public Class FrmMain
                             writedata(4) = &H0 ' Number of addresses (High)
                             writedata(5) = &H4 ' Number of addresses  (Low)
                             writedata(6) = &H8 ' Number of bytes 
-                            If (Now.Year < 2000) Then
+                            Dim SyncNow As Date = Now
+                            If (SyncNow.Year < 2000) Then
                                 writedata(8) = 10
                             Else
-                                writedata(8) = Now.Year - 2000 ' Year
+                                writedata(8) = SyncNow.Year - 2000 ' Year
                             End If
-                            writedata(9) = Now.Month ' Month
-                            writedata(10) = Now.Day ' Day
-                            writedata(11) = Now.Hour ' hour
-                            writedata(12) = Now.Minute  ' minute
-                            Split_Int(Now.Second * 1000 + Now.Millisecond, High_byte, Low_byte) ' seconds and millisecs
+                            writedata(9) = SyncNow.Month ' Month
+                            writedata(10) = SyncNow.Day ' Day
+                            writedata(11) = SyncNow.Hour ' hour
+                            writedata(12) = SyncNow.Minute  ' minute
+                            Split_Int(SyncNow.Second * 1000 + SyncNow.Millisecond, High_byte, Low_byte) ' seconds and millisecs
                             writedata(13) = High_byte
                             writedata(14) = Low_byte
                             writedata(15) = 0  ' CRC high 

@@ -197,20 +197,21 @@ Partial Public Class FrmMain
 
             ' The year is sent as an offset from 2000 so it fits one byte. A clock earlier than
             ' 2000 sends 10 instead.
-            If Now.Year < 2000 Then
+            Dim SyncNow As Date = Now
+            If SyncNow.Year < 2000 Then
                 SendData(8) = 10
             Else
-                SendData(8) = CByte(Now.Year - 2000) 'year
+                SendData(8) = CByte(SyncNow.Year - 2000) 'year
             End If
-            SendData(9) = CByte(Now.Month)
-            SendData(10) = CByte(Now.Day)
-            SendData(11) = CByte(Now.Hour)
-            SendData(12) = CByte(Now.Minute)
+            SendData(9) = CByte(SyncNow.Month)
+            SendData(10) = CByte(SyncNow.Day)
+            SendData(11) = CByte(SyncNow.Hour)
+            SendData(12) = CByte(SyncNow.Minute)
             Dim nilaimili As UInt32
             ' Seconds and milliseconds share one register. For example, 45.250 s gives 45 × 1000 +
             ' 250 = 45250, sent as 176 and 194 (176 × 256 + 194). The largest value, 59999, fits
             ' in 16 bits.
-            nilaimili = Now.Second * 1000 + Now.Millisecond
+            nilaimili = SyncNow.Second * 1000 + SyncNow.Millisecond
             Split_Int(nilaimili, addr_tinggi_lama, addr_rendah_lama)
             SendData(13) = CByte(addr_tinggi_lama)
             SendData(14) = CByte(addr_rendah_lama)

@@ -794,17 +794,18 @@ READ_STOP_OUT:
 
         ' The year is sent as a two-digit offset from 2000, so 2024 becomes 24. A clock set before
         ' 2000 sends 10 instead.
-        If Now.Year < 2000 Then
+        Dim SyncNow As Date = Now
+        If SyncNow.Year < 2000 Then
             data(8) = CByte(10)
         Else
-            data(8) = CByte(Now.Year - 2000)
+            data(8) = CByte(SyncNow.Year - 2000)
         End If
-        data(9) = CByte(Now.Month)
-        data(10) = CByte(Now.Day)
-        data(11) = CByte(Now.Hour)
-        data(12) = CByte(Now.Minute)
+        data(9) = CByte(SyncNow.Month)
+        data(10) = CByte(SyncNow.Day)
+        data(11) = CByte(SyncNow.Hour)
+        data(12) = CByte(SyncNow.Minute)
         data(13) = 0
-        data(14) = CByte(Now.Second)
+        data(14) = CByte(SyncNow.Second)
         data(15) = 0
         data(16) = 0
 
