@@ -553,6 +553,7 @@ esc_label:
         Exit Sub
 
     End Sub
+    Private RCRD_Num_X30 As New System.Collections.Generic.List(Of Byte)
     Private Sub RCRD_to_Display_X30()
 
         Dim record_as_second As Integer
@@ -565,6 +566,7 @@ esc_label:
         DescrieODF.Clear()
         DescrieODF.Columns.Clear()
         DescrieODF.Columns.Add("Records", GetType(String))
+        RCRD_Num_X30.Clear()
 
         For cnt = 0 To 29
             ' Code 0 marks an empty slot.
@@ -623,6 +625,7 @@ esc_label:
                     End If
 
                     DescrieODF.Rows.Add(mystr)
+                    RCRD_Num_X30.Add(CByte(cnt + 1))
 
                 Catch ex As Exception
 
@@ -823,9 +826,9 @@ err_label:
             sendbuff(2) = &H1
             sendbuff(3) = &H0
             sendbuff(4) = &HA ' data upper
-            ' The low byte carries the 1-based grid row, so the third row sends 0x0A03. A low byte
-            ' of 0 deletes all records.
-            sendbuff(5) = CType(GridEX_AlarmRecX30.CurrentRow.RowIndex + 1, Byte) ' data low
+            ' The low byte carries the record number of the selected row, so record 3 sends 0x0A03.
+            ' A low byte of 0 deletes all records.
+            sendbuff(5) = RCRD_Num_X30(GridEX_AlarmRecX30.CurrentRow.RowIndex) ' data low
             'crc 
             sendbuff(6) = &H0
             sendbuff(7) = &H0
@@ -1048,10 +1051,10 @@ err_label:
     End Sub
 
     ''' <summary>
-    ''' The low byte carries the 1-based grid row, as in ClearSelected_X30.
+    ''' The low byte carries the selected row's record number, as in ClearSelected_X30.
     ''' </summary>
     Private Sub ClearSelected_MK2200L()
-        Relay_Command(AddressOf check_model_1_Iraq_Dorlaria, &HA00UI + CUInt(GridEX_AlarmRecMK2200L.CurrentRow.RowIndex + 1), ctrAutoUpdate_MK2200L, AddressOf ReadStatus_MK2200L, "Delete 1 Record OK", ClearSelectedRq)
+        Relay_Command(AddressOf check_model_1_Iraq_Dorlaria, &HA00UI + RCRD_Num_MK2200L(GridEX_AlarmRecMK2200L.CurrentRow.RowIndex), ctrAutoUpdate_MK2200L, AddressOf ReadStatus_MK2200L, "Delete 1 Record OK", ClearSelectedRq)
     End Sub
 
     Private Sub DeleteAllRCRD_MK2200L()

@@ -427,6 +427,7 @@ L1:
 
     End Function
 
+    Private RCRD_Num_MK2200L As New System.Collections.Generic.List(Of Byte)
     Private Sub RCRD_to_Display_MK2200L()
         Dim record_no As Integer
         Dim Faultrecord As String
@@ -436,6 +437,7 @@ L1:
         c.Clear()
         c.Columns.Clear()
         c.Columns.Add("Records", GetType(String))
+        RCRD_Num_MK2200L.Clear()
 
         ' Only the first 30 record slots are listed. A code of 0 marks an empty or rejected slot.
         For loop_index = 0 To 29
@@ -488,6 +490,7 @@ L1:
 
                     End If
                     c.Rows.Add(New Object() {Faultrecord})
+                    RCRD_Num_MK2200L.Add(CByte(loop_index + 1))
 
                 Catch ex As Exception
 

@@ -117,6 +117,7 @@ Disp_:
     End Sub
 
     'Display each record based on record code.
+    Private RCRD_Num_X10 As New System.Collections.Generic.List(Of Byte)
     Private Sub RCRD_to_Display_X10()
         Dim ms As Integer
         Dim time As Date
@@ -127,6 +128,7 @@ Disp_:
         Dim strTemp As String
         Dim i As Integer
         i = 0
+        RCRD_Num_X10.Clear()
         ' The X10 table holds 30 records. Slots with code 0 are empty and are skipped.
         For i = 0 To 29
             If RCRD_code(i) <> 0 Then
@@ -171,6 +173,7 @@ Disp_:
                         End If
                     End If
                     table.Rows.Add(strTemp)
+                    RCRD_Num_X10.Add(CByte(i + 1))
                 Catch ex As Exception
 
                 End Try
@@ -1058,7 +1061,7 @@ esc_label:
     End Sub
 
     Private Sub ClearSelected_X10()
-        Relay_Command(AddressOf check_model_X10, &HA00UI + CUInt(GridEX_AlarmRecX10.CurrentRow.RowIndex + 1), ctrAutoUpdate_X10, AddressOf ReadStatus_X10, "Delete 1 Record OK", ClearSelectedRq)
+        Relay_Command(AddressOf check_model_X10, &HA00UI + RCRD_Num_X10(GridEX_AlarmRecX10.CurrentRow.RowIndex), ctrAutoUpdate_X10, AddressOf ReadStatus_X10, "Delete 1 Record OK", ClearSelectedRq)
     End Sub
 
     Private Sub btnDeleteAllRCRD_X10_Click(sender As Object, e As EventArgs) Handles btnDeleteAllRCRD_X10.Click

@@ -313,6 +313,7 @@ WRITE_GET_OUR:
         If ReEntry <> 0 Then Exit Sub
         ReadStatus_MerCs_ELR()
     End Sub
+    Private RCRD_Num_MerCsELR As New System.Collections.Generic.List(Of Byte)
     Private Sub RCRD_to_Display_MerCs_ELR()
         Dim ret As Integer
         Dim data_table As New DataTable
@@ -323,6 +324,7 @@ WRITE_GET_OUR:
         data_table.Columns.Clear()
 
         data_table.Columns.Add("Records", GetType(String))
+        RCRD_Num_MerCsELR.Clear()
 
         ' Only the first 30 slots are listed. A code of 0 marks an empty slot.
         For ret = 0 To 30 - 1
@@ -344,6 +346,7 @@ WRITE_GET_OUR:
                     cellItemData = cellItemData + Show_RCRD_value_MerCsELR(ret, 0)
 
                     data_table.Rows.Add(cellItemData)
+                    RCRD_Num_MerCsELR.Add(CByte(ret + 1))
 
                 Catch ex As Exception
 
@@ -716,7 +719,7 @@ READ_STOP_OUT:
     End Sub
 
     Private Sub ClearSelected_MerCsELR()
-        Relay_Command(AddressOf check_model_MerCsELR, &HA00UI + CUInt(GridEX_AlarmRecMerCsELR.CurrentRow.RowIndex + 1), ctrAutoUpdate_MerCsELR, AddressOf ReadStatus_MerCs_ELR, "Delete 1 Record OK", ClearSelectedRq)
+        Relay_Command(AddressOf check_model_MerCsELR, &HA00UI + RCRD_Num_MerCsELR(GridEX_AlarmRecMerCsELR.CurrentRow.RowIndex), ctrAutoUpdate_MerCsELR, AddressOf ReadStatus_MerCs_ELR, "Delete 1 Record OK", ClearSelectedRq)
     End Sub
 
     Private Sub DeleteAllRCRD_MerCsELR()
