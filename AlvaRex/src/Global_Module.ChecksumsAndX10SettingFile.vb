@@ -307,7 +307,7 @@ Partial Module Global_Module
         'return 2 canceled
         'return 0 failed
 
-        Dim sw As System.IO.StreamWriter
+        Dim sw As System.IO.StreamWriter = Nothing
         Dim sfd As New SaveFileDialog
 
         sfd.Filter = "Setting Files (*.dat)|*.dat"
@@ -382,6 +382,12 @@ Partial Module Global_Module
             Catch ex As Exception
                 ' Chr(13) puts the exception text on its own line in the message box.
                 MsgBox("File cannot be saved!" & Chr(13) & ex.Message, MsgBoxStyle.Exclamation)
+                If sw IsNot Nothing Then
+                    Try
+                        sw.Close()
+                    Catch
+                    End Try
+                End If
                 Return 0
             End Try
         Else
