@@ -171,22 +171,30 @@ Public Class SettingsTests
                      End Sub)
     End Sub
 
-    ''' <summary>A loaded file's values are held to their limits, as the relay's are on a read.</summary>
-    <Fact>
-    Public Sub Loaded_values_out_of_their_limits_are_held_to_them()
-        OnTab("MK2200L", Sub(link, f)
-                             Dim file As String = TempFile("limits.dat")
-                             AnswerFile(file)
-                             f.tsbSave.PerformClick()
-                             Dim lines() As String = IO.File.ReadAllLines(file)
-                             lines(4) = "20000"
-                             lines(7) = "7"
-                             lines(lines.Length - 1) = CStr(Not lines.Skip(2).Take(lines.Length - 3).Sum(Function(line) CInt(line)) And &HFFFF)
-                             IO.File.WriteAllLines(file, lines)
-                             f.tsbLoad.PerformClick()
-                             Assert.Equal(f.ctrLCTPri_MK2200L.Maximum, f.ctrLCTPri_MK2200L.Value)
-                             Assert.Equal(f.ctrDateFormat_MK2200L.Items.Count - 1, f.ctrDateFormat_MK2200L.SelectedIndex)
-                         End Sub)
+    ''' <summary>
+    ''' A loaded file's values are held to their limits, as the relay's are on a read: line 4 is the
+    ''' line CT, 7 the date format and 23 the group 1 curve, one past the last of the five curves.
+    ''' </summary>
+    <Theory>
+    <InlineData("MK2200L", 10000)>
+    <InlineData("X30", 3000)>
+    Public Sub Loaded_values_out_of_their_limits_are_held_to_them(ByVal model As String, ByVal heldLineCT As Integer)
+        OnTab(model, Sub(link, f)
+                         Dim file As String = TempFile("limits.dat")
+                         AnswerFile(file)
+                         f.tsbSave.PerformClick()
+                         Dim lines() As String = IO.File.ReadAllLines(file)
+                         lines(4) = "20000"
+                         lines(7) = "7"
+                         lines(23) = "5"
+                         lines(lines.Length - 1) = CStr(Not lines.Skip(2).Take(lines.Length - 3).Sum(Function(line) CInt(line)) And &HFFFF)
+                         IO.File.WriteAllLines(file, lines)
+                         f.tsbLoad.PerformClick()
+                         Assert.Equal(CDec(heldLineCT), CType(Member(f, "ctrLCTPri_" & model), NumericUpDown).Value)
+                         For Each list As ComboBox In {Member(f, "ctrDateFormat_" & model), Member(f, "ctrILowIDMTCurve_G1_" & model)}
+                             Assert.Equal(list.Items.Count - 1, list.SelectedIndex)
+                         Next
+                     End Sub)
     End Sub
 
     ''' <summary>The workbook holds the tab's settings as the fields show them, not as last read.</summary>

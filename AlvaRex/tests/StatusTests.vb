@@ -131,15 +131,19 @@ Public Class StatusTests
                End Sub)
     End Sub
 
-    ''' <summary>The X10 deletes reach the relay through their own buttons.</summary>
+    ''' <summary>
+    ''' The X10 deletes reach the relay through their own buttons. The selected row sends its
+    ''' record number: the last row is record 8, as record 7 is empty.
+    ''' </summary>
     <Fact>
     Public Sub X10_delete_buttons_write_their_commands()
         OnPage("X10", "GrpX10", "X10_Status",
                Sub(f, link)
                    f.BtnUpdateStatus_X10.PerformClick()
+                   f.GridEX_AlarmRecX10.Row = 6
                    f.btnDeleteSelectedRCRD_X10.Enabled = True
                    f.btnDeleteSelectedRCRD_X10.PerformClick()
-                   Assert.Equal(&HA01, link.Written()(CommandRegister))
+                   Assert.Equal(&HA08, link.Written()(CommandRegister))
                    f.btnDeleteAllRCRD_X10.Enabled = True
                    f.btnDeleteAllRCRD_X10.PerformClick()
                    Assert.Equal(&HA00, link.Written()(CommandRegister))
