@@ -559,13 +559,13 @@ esc_label:
         Dim record_as_second As Integer
         Dim mystr As String
         Dim cnt As Integer
-        Dim DescrieODF As New DataTable()
+        Dim table As New DataTable()
         Dim date_listvew As Date
 
 
-        DescrieODF.Clear()
-        DescrieODF.Columns.Clear()
-        DescrieODF.Columns.Add("Records", GetType(String))
+        table.Clear()
+        table.Columns.Clear()
+        table.Columns.Add("Records", GetType(String))
         RCRD_Num_X30.Clear()
 
         For cnt = 0 To 29
@@ -624,7 +624,7 @@ esc_label:
                         End If
                     End If
 
-                    DescrieODF.Rows.Add(mystr)
+                    table.Rows.Add(mystr)
                     RCRD_Num_X30.Add(CByte(cnt + 1))
 
                 Catch ex As Exception
@@ -634,7 +634,7 @@ esc_label:
             End If
         Next
 
-        GridEX_AlarmRecX30.SetDataBinding(DescrieODF, "")
+        GridEX_AlarmRecX30.SetDataBinding(table, "")
 
         GridEX_AlarmRecX30.MoveFirst()
         GridEX_AlarmRecX30.Focus()

@@ -431,12 +431,12 @@ L1:
     Private Sub RCRD_to_Display_MK2200L()
         Dim record_no As Integer
         Dim Faultrecord As String
-        Dim c As New DataTable
+        Dim table As New DataTable
         Dim loop_index As Integer
         Dim date_reg As Date
-        c.Clear()
-        c.Columns.Clear()
-        c.Columns.Add("Records", GetType(String))
+        table.Clear()
+        table.Columns.Clear()
+        table.Columns.Add("Records", GetType(String))
         RCRD_Num_MK2200L.Clear()
 
         ' Only the first 30 record slots are listed. A code of 0 marks an empty or rejected slot.
@@ -489,7 +489,7 @@ L1:
                         If RCRD_value(loop_index) And &H8US Then Faultrecord = Faultrecord & " R4"
 
                     End If
-                    c.Rows.Add(New Object() {Faultrecord})
+                    table.Rows.Add(New Object() {Faultrecord})
                     RCRD_Num_MK2200L.Add(CByte(loop_index + 1))
 
                 Catch ex As Exception
@@ -500,7 +500,7 @@ L1:
 
         ' Binding a new table replaces every grid row, so records dropped by this read disappear
         ' from view.
-        GridEX_AlarmRecMK2200L.SetDataBinding(c, "")
+        GridEX_AlarmRecMK2200L.SetDataBinding(table, "")
 
         GridEX_AlarmRecMK2200L.MoveFirst()
         GridEX_AlarmRecMK2200L.Focus()
