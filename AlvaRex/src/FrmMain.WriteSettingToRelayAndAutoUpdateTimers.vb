@@ -485,7 +485,7 @@ A010:
         tx_data1(1) = &H10
         tx_data1(2) = &H2
         ' This uses the same start register as the X20 input frame, but only four registers for
-        ' one input. Ip1Type and Ip1Func share the first register as its high and low byte.
+        ' one input. Ip1Func and Ip1Type share the first register as its high and low byte.
         tx_data1(3) = &H40
         tx_data1(4) = &H0
         tx_data1(5) = &H4
