@@ -825,6 +825,10 @@ Err1:
             Exit Sub
         End If
         Dim msg_style = MsgBoxStyle.YesNo Or MsgBoxStyle.DefaultButton2
+        If (MsgBox("Are you sure you want to clear ALL records?", _
+                          msg_style, "Comfirm Record Clear") <> vbYes) Then
+            Exit Sub
+        End If
         If Not OpenSerialPort() Then
             GoTo Err1
         End If

@@ -37,7 +37,7 @@ Public Class RecordsTests
 
     ''' <summary>
     ''' Delete Selected and Delete All, whose buttons the designer keeps hidden on this tab, write
-    ''' 0x09nn and 0x0900; Delete All asks first.
+    ''' 0x09nn and 0x0900; Delete All asks first, and No writes nothing.
     ''' </summary>
     <Fact>
     Public Sub Event_records_show_and_delete()
@@ -53,9 +53,12 @@ Public Class RecordsTests
                           f.btnDeleteSelectedRCRD_EventRecords.Enabled = True
                           f.btnDeleteSelectedRCRD_EventRecords.PerformClick()
                           Assert.Equal(&H904, link.Written()(CommandRegister))
-                          Answer(DialogResult.Yes)
+                          Answer(DialogResult.No)
                           f.btnDeleteAllRCRD_EventRecords.Visible = True
                           f.btnDeleteAllRCRD_EventRecords.Enabled = True
+                          f.btnDeleteAllRCRD_EventRecords.PerformClick()
+                          Assert.Equal(&H904, link.Written()(CommandRegister))
+                          Answer(DialogResult.Yes)
                           f.btnDeleteAllRCRD_EventRecords.PerformClick()
                           Assert.Equal(&H900, link.Written()(CommandRegister))
                       End Sub)
