@@ -229,14 +229,10 @@ Partial Public Class FrmMain
                                          & "\clbrdrl\brdrw1\brdrs\brdrcf1\clbrdrt\brdrw1\brdrs\brdrcf1\clbrdrr\brdrw1\brdrs\brdrcf1\clbrdrb\brdrw1\brdrs\brdrcf1 \cellx7324" _
                                          & "\clbrdrl\brdrw1\brdrs\brdrcf1\clbrdrt\brdrw1\brdrs\brdrcf1\clbrdrr\brdrw1\brdrs\brdrcf1\clbrdrb\brdrw1\brdrs\brdrcf1 \cellx8507" _
                                          & "\clbrdrl\brdrw1\brdrs\brdrcf1\clbrdrt\brdrw1\brdrs\brdrcf1\clbrdrr\brdrw1\brdrs\brdrcf1\clbrdrb\brdrw1\brdrs\brdrcf1 \cellx9689" _
-                                         & "\clbrdrl\brdrw1\brdrs\brdrcf1\clbrdrt\brdrw1\brdrs\brdrcf1\clbrdrr\brdrw1\brdrs\brdrcf1\clbrdrb\brdrw1\brdrs\brdrcf1 \cellx10871" _
-                                         & "\clbrdrl\brdrw1\brdrs\brdrcf1\clbrdrt\brdrw1\brdrs\brdrcf1\clbrdrr\brdrw1\brdrs\brdrcf1\clbrdrb\brdrw1\brdrs\brdrcf1 \cellx12053" _
-                                         & "\clbrdrl\brdrw1\brdrs\brdrcf1\clbrdrt\brdrw1\brdrs\brdrcf1\clbrdrr\brdrw1\brdrs\brdrcf1\clbrdrb\brdrw1\brdrs\brdrcf1 \cellx13236" _
-                                         & "\pard\intbl\cf1\b\f1\fs20 No\cell Date\cell Time\cell Threshold\cell Source\cell Magnitude\cell Active\par")
-                    ' The \par inside the seventh header cell stacks "Active" over "Group" in one
-                    ' cell. Together with IL1 to Io, the header has eleven cells to match the
-                    ' eleven \cellx edges.
-                    FileStream.WriteLine("\cf0 Group\cell\cf1 IL1\cell IL2\cell IL3\cell Io\cell\row" _
+                                         & "\pard\intbl\cf1\b\f1\fs20 No\cell Date\cell Time\cell Group\cell Frequency\cell Current\cell Sensitivity\cell")
+                    ' The header has eight cells, as each record row below, to match the eight
+                    ' \cellx edges.
+                    FileStream.WriteLine("Trip Current\cell\row" _
                                          & "\trowd\trgaph10\trleft-30\trpaddl10\trpaddr10\trpaddfl3\trpaddfr3")
                     For i = 0 To 250
                         ' A fault slot counts as used when its day is non-zero, not by its code.
@@ -261,9 +257,6 @@ Partial Public Class FrmMain
                                                          & "\clbrdrl\brdrw1\brdrs\brdrcf1\clbrdrr\brdrw1\brdrs\brdrcf1\clbrdrb\brdrw1\brdrs\brdrcf1 \cellx7324" _
                                                          & "\clbrdrl\brdrw1\brdrs\brdrcf1\clbrdrr\brdrw1\brdrs\brdrcf1\clbrdrb\brdrw1\brdrs\brdrcf1 \cellx8507" _
                                                          & "\clbrdrl\brdrw1\brdrs\brdrcf1\clbrdrr\brdrw1\brdrs\brdrcf1\clbrdrb\brdrw1\brdrs\brdrcf1 \cellx9689" _
-                                                         & "\clbrdrl\brdrw1\brdrs\brdrcf1\clbrdrr\brdrw1\brdrs\brdrcf1\clbrdrb\brdrw1\brdrs\brdrcf1 \cellx10871" _
-                                                         & "\clbrdrl\brdrw1\brdrs\brdrcf1\clbrdrr\brdrw1\brdrs\brdrcf1\clbrdrb\brdrw1\brdrs\brdrcf1 \cellx12053" _
-                                                         & "\clbrdrl\brdrw1\brdrs\brdrcf1\clbrdrr\brdrw1\brdrs\brdrcf1\clbrdrb\brdrw1\brdrs\brdrcf1 \cellx13236" _
                                                          & "\pard\intbl " & i + 1 & "\cell " & s1 & "\cell " & s2 & "\cell " & s3 & "\cell " & s4 & "\cell " & s5 & "\cell " & s6 & "\cell " & s7 & "\cell" & "\row" _
                                                          & "\pard\cf0\f0\fs24\par")
                                 Else
@@ -276,9 +269,6 @@ Partial Public Class FrmMain
                                                          & "\clbrdrl\brdrw1\brdrs\brdrcf1\clbrdrr\brdrw1\brdrs\brdrcf1 \cellx7324" _
                                                          & "\clbrdrl\brdrw1\brdrs\brdrcf1\clbrdrr\brdrw1\brdrs\brdrcf1 \cellx8507" _
                                                          & "\clbrdrl\brdrw1\brdrs\brdrcf1\clbrdrr\brdrw1\brdrs\brdrcf1 \cellx9689" _
-                                                         & "\clbrdrl\brdrw1\brdrs\brdrcf1\clbrdrr\brdrw1\brdrs\brdrcf1 \cellx10871" _
-                                                         & "\clbrdrl\brdrw1\brdrs\brdrcf1\clbrdrr\brdrw1\brdrs\brdrcf1 \cellx12053" _
-                                                         & "\clbrdrl\brdrw1\brdrs\brdrcf1\clbrdrr\brdrw1\brdrs\brdrcf1 \cellx13236" _
                                                          & "\pard\intbl\b0 " & i + 1 & "\cell " & s1 & "\cell " & s2 & "\cell " & s3 & "\cell " & s4 & "\cell " & s5 & "\cell " & s6 & "\cell " & s7 & "\cell" & "\row" _
                                                          & "\trowd\trgaph10\trleft-30\trpaddl10\trpaddr10\trpaddfl3\trpaddfr3")
                                 End If

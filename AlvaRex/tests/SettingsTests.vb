@@ -237,6 +237,23 @@ Public Class SettingsTests
                      End Sub)
     End Sub
 
+    ''' <summary>The X10 fault export's RTF table heads the eight fields its record rows hold.</summary>
+    <Fact>
+    Public Sub X10_fault_export_heads_the_fields_its_rows_hold()
+        UiThread.Run(Sub()
+                         Dim file As String = TempFile("faults.rtf")
+                         Using link As New RelayLink("X10"), f As FrmMain = StartTests.StartProgram()
+                             StartTests.ClickItem(f, "GrpAnalyse", "FaultRecords")
+                             f.BtnUpdateRecord_FaultRecords.PerformClick()
+                             AnswerFile(file)
+                             f.tsbExportRecords.PerformClick()
+                             Dim text As String = IO.File.ReadAllText(file)
+                             Assert.Contains("Sensitivity\cell" & Environment.NewLine & "Trip Current\cell\row", text)
+                             Assert.DoesNotContain("\cellx10871", text)
+                         End Using
+                     End Sub)
+    End Sub
+
     ''' <summary>
     ''' Fields follow their Yes/No choice and the input type chosen, the setting group can be chosen
     ''' only from the menu, and the delays and CT primaries step onto their grids; another page can
