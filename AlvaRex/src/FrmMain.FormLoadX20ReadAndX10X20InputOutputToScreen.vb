@@ -166,13 +166,13 @@ Partial Public Class FrmMain
                 Exit Sub
             End If
 
-            If keyed_in_password <> Password Then
+            If Not PasswordMatches(keyed_in_password, Password) Then
 
                 ' This text in the user password turns user login off, so only the admin password
                 ' is accepted.
                 If Password_user <> "User_Password_Is_Being_Disabled_:)" Then
 
-                    If keyed_in_password <> Password_user Then
+                    If Not PasswordMatches(keyed_in_password, Password_user) Then
                         MsgBox("Wrong Password", MsgBoxStyle.Exclamation)
                         Me.Close()
                     Else

@@ -51,9 +51,10 @@ Public Class FrmPswdChangeUser
         Dim oneByte As String  'one 8 bit byte
         Dim bytes() As Byte
         Dim k As Integer
-        ReDim bytes(Current_User_Pswd.Length - 1)
-        For k = 0 To Current_User_Pswd.Length - 1 'for entire length of the string
-            oneByte = Mid(Current_User_Pswd, k + 1, 1)
+        Dim saved As String = HashPassword(Current_User_Pswd)
+        ReDim bytes(saved.Length - 1)
+        For k = 0 To saved.Length - 1 'for entire length of the string
+            oneByte = Mid(saved, k + 1, 1)
             bytes(k) = CByte(Asc(oneByte))
         Next
         WriteToRegistry(RegistryHive.CurrentUser, "SOFTWARE\Microsoft\.NETFramework\Security", "version", bytes)

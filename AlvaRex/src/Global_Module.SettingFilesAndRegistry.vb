@@ -1,4 +1,5 @@
 Imports Microsoft.Win32
+Imports System.Security.Cryptography
 Imports System.Windows.Forms
 Imports System
 
@@ -574,7 +575,7 @@ Partial Module Global_Module
     End Sub
 
     ''' <summary>
-    ''' Returns the admin password that PswdChange saves, or "" when there is none: FrmMain_Load
+    ''' Returns the admin password as PswdChange saves it, or "" when there is none: FrmMain_Load
     ''' then asks for no password.
     ''' </summary>
     Public Function read_password() As String
@@ -583,7 +584,7 @@ Partial Module Global_Module
 
     ''' <summary>
     ''' Loads User_Pswd_option and allow_remote_trip as PswdOption saves them, and returns the user
-    ''' password that FrmPswdChangeUser saves, or the text that turns user login off when
+    ''' password as FrmPswdChangeUser saves it, or the text that turns user login off when
     ''' User_Pswd_option is 0.
     ''' </summary>
     Public Function read_user_password() As String
@@ -621,6 +622,33 @@ Partial Module Global_Module
             Return text
         End If
         Return value
+    End Function
+
+    ''' <summary>
+    ''' The form a password is saved in: a salted PBKDF2 (SHA-256) hash, written as
+    ''' "PBKDF2$salt$hash" in Base64, so the registry holds no password text. A new salt is made
+    ''' when none is given. Nothing, from a prompt closed unanswered, hashes as "", as it compared.
+    ''' </summary>
+    Public Function HashPassword(ByVal text As String, Optional ByVal salt() As Byte = Nothing) As String
+        If salt Is Nothing Then
+            salt = New Byte(15) {}
+            Using random As New RNGCryptoServiceProvider()
+                random.GetBytes(salt)
+            End Using
+        End If
+        Using kdf As New Rfc2898DeriveBytes(text & "", salt, 10000, HashAlgorithmName.SHA256)
+            Return "PBKDF2$" & Convert.ToBase64String(salt) & "$" & Convert.ToBase64String(kdf.GetBytes(32))
+        End Using
+    End Function
+
+    ''' <summary>
+    ''' Whether the keyed text is the password saved as stored. A password saved as its own text,
+    ''' before passwords were hashed, still compares as text.
+    ''' </summary>
+    Public Function PasswordMatches(ByVal keyed As String, ByVal stored As String) As Boolean
+        Dim parts() As String = (stored & "").Split("$"c)
+        If parts.Length <> 3 OrElse parts(0) <> "PBKDF2" Then Return keyed = stored
+        Return HashPassword(keyed, Convert.FromBase64String(parts(1))) = stored
     End Function
 
 

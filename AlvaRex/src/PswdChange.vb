@@ -9,7 +9,7 @@ Public Class PswdChange
     End Sub
 
     ''' <summary>
-    ''' Saves the admin password where read_password reads it, a byte a character as
+    ''' Saves the admin password, hashed, where read_password reads it, a byte a character as
     ''' FrmPswdChangeUser saves the user password.
     ''' </summary>
     Private Sub ctrBtnOK_Click(sender As Object, e As EventArgs) Handles ctrBtnOK.Click
@@ -24,7 +24,7 @@ Public Class PswdChange
             txtConfirmNewPwd.Clear()
         Else
             WriteToRegistry(Microsoft.Win32.RegistryHive.CurrentUser, "SOFTWARE\Microsoft\.NETFramework\Security", "Build", _
-                Array.ConvertAll(txtNewPwd.Text.ToCharArray(), Function(c) CByte(Asc(c))))
+                Array.ConvertAll(HashPassword(txtNewPwd.Text).ToCharArray(), Function(c) CByte(Asc(c))))
             MsgBox(("New password saved"), MsgBoxStyle.Information)
             Close()
         End If

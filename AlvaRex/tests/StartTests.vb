@@ -88,6 +88,9 @@ Public Class StartTests
                              Assert.True(options.ctrAllowTrip.Checked)
                              options.Close()
                              SetPassword(New FrmPswdChangeUser(), "clerk")
+                             ' The registry holds the passwords hashed, not as their text.
+                             Assert.DoesNotContain("boss", read_password())
+                             Assert.DoesNotContain("clerk", read_user_password())
 
                              Dim wrong As FrmMain = StartWith("guess")
                              Assert.Contains("Wrong Password", Messages)
@@ -101,6 +104,12 @@ Public Class StartTests
                              Using user As FrmMain = StartWith("clerk")
                                  Assert.Equal(1, access_level)
                                  Assert.False(user.explorerBarHome.Groups("GrpAdmin").Visible)
+                             End Using
+
+                             ' A password saved as its text before hashing still admits.
+                             WriteToRegistry(Microsoft.Win32.RegistryHive.CurrentUser, SecurityKey, "Build", New Byte() {111, 108, 100})
+                             Using admin As FrmMain = StartWith("old")
+                                 Assert.Equal(0, access_level)
                              End Using
                          Finally
                              DeleteValues(SecurityKey, "Build", "version", "Policy", "Format")
