@@ -107,7 +107,7 @@ Public Class StartTests
                              End Using
 
                              ' A password saved as its text before hashing still admits.
-                             WriteToRegistry(Microsoft.Win32.RegistryHive.CurrentUser, SecurityKey, "Build", New Byte() {111, 108, 100})
+                             WriteToRegistry(Microsoft.Win32.RegistryHive.CurrentUser, SecurityKey, "Build", Text.Encoding.ASCII.GetBytes("old"))
                              Using admin As FrmMain = StartWith("old")
                                  Assert.Equal(0, access_level)
                              End Using
